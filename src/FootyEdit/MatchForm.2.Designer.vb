@@ -1,0 +1,70 @@
+Namespace FootyEdit
+Partial Class MatchForm
+    Inherits System.Windows.Forms.Form
+
+    Private WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Private WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Private WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents EditToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents FootyStatTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents VideoSettingsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BufferMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents VideoTagTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents VideoTagMainLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents VideoTagMediaPlayer As AxWMPLib.AxWindowsMediaPlayer
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents VideoTagButton As System.Windows.Forms.Button
+    Friend WithEvents VideoTagQuarterComboBox As System.Windows.Forms.ComboBox
+    Private WithEvents FootyStatToolStrip As System.Windows.Forms.ToolStrip
+    Friend WithEvents Quarter1Button As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Quarter2Button As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Quarter3Button As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Quarter4Button As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents RegionFieldButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RegionCentreBounceButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RegionAroundBounceButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RegionThrowInButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RegionHomeKickInButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents RegionAwayKickInButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ZoneBackButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ZoneMidfieldButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ZoneForwardButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataTagMatchTimer As System.Windows.Forms.Timer
+    Friend WithEvents DataTagTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents DataTagToolStrip As System.Windows.Forms.ToolStrip
+    Private WithEvents DataTagUndoButton As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Private WithEvents DataTagStartQuarterButton As System.Windows.Forms.ToolStripButton
+    Private WithEvents DataTagPauseQuarterButton As System.Windows.Forms.ToolStripButton
+    Private WithEvents DataTagCurrentTimeLabel As System.Windows.Forms.ToolStripLabel
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents DataTagRightLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents DataTagListView As LanmeRel.FootyEdit.ListViewEX
+    Friend WithEvents DataTagCheckColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DataTagQuarterColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DataTagStartTimeColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents DataTagNameColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TableLayoutPanel5 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents DataTagCompileButton As System.Windows.Forms.Button
+    Friend WithEvents DataTagSelectAllCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents DataTagImportButton As System.Windows.Forms.Button
+    Friend WithEvents DataTagExportButton As System.Windows.Forms.Button
+    Friend WithEvents DataTagPanel As System.Windows.Forms.Panel
+    Friend WithEvents TableLayoutPanel7 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents VideoTagImportButton As System.Windows.Forms.Button
+    Friend WithEvents VideoTagExportButton As System.Windows.Forms.Button
+    Friend WithEvents VideoTagRightLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents VideoTagCompileButton As System.Windows.Forms.Button
+    Friend WithEvents VideoTagSelectAllCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents VideoTagListView As LanmeRel.FootyEdit.ListViewEX
+    Friend WithEvents VideoTagCheckColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents VideoTagQuarterColumn As System.Windows.Forms.ColumnHeader
+End Class
+End Namespace

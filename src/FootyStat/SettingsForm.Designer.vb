@@ -1,0 +1,73 @@
+Namespace FootyStat
+Partial Class SettingsForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ImportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ExportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents StatisticsTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents CompareGridTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents CompareGridDownButton As System.Windows.Forms.Button
+    Friend WithEvents CompareGridUpButton As System.Windows.Forms.Button
+    Friend WithEvents CompareGridListView As System.Windows.Forms.ListView
+    Friend WithEvents CompareGridHeadingColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents CompareGridTypeColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents OkButton As System.Windows.Forms.Button
+    Friend WithEvents TeamGridTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents CompareGridDeleteButton As System.Windows.Forms.Button
+    Friend WithEvents CompareGridAddButton As System.Windows.Forms.Button
+    Friend WithEvents CompareGridStatisticColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PercenterGridTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents CompareGridGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents CompareGridForeColourLabel As System.Windows.Forms.Label
+    Friend WithEvents CompareGridBackColourLabel As System.Windows.Forms.Label
+    Friend WithEvents CompareGridForeColourPanel As System.Windows.Forms.Panel
+    Friend WithEvents CompareGridBackColourPanel As System.Windows.Forms.Panel
+    Friend WithEvents CompareGridTypeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CompareGridApplyButton As System.Windows.Forms.Button
+    Friend WithEvents CompareGridStatisticLabel As System.Windows.Forms.Label
+    Friend WithEvents CompareGridTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents CompareGridStatisticComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CompareGridHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents CompareGridHeadingTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TeamGridDeleteButton As System.Windows.Forms.Button
+    Friend WithEvents TeamGridAddButton As System.Windows.Forms.Button
+    Friend WithEvents TeamGridGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents TeamGridForeColourLabel As System.Windows.Forms.Label
+    Friend WithEvents TeamGridBackColourLabel As System.Windows.Forms.Label
+    Friend WithEvents TeamGridForeColourPanel As System.Windows.Forms.Panel
+    Friend WithEvents TeamGridBackColourPanel As System.Windows.Forms.Panel
+    Friend WithEvents TeamGridTypeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents TeamGridApplyButton As System.Windows.Forms.Button
+    Friend WithEvents TeamGridStatisticLabel As System.Windows.Forms.Label
+    Friend WithEvents TeamGridTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents TeamGridStatisticComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents TeamGridHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents TeamGridHeadingTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TeamGridDownButton As System.Windows.Forms.Button
+    Friend WithEvents TeamGridUpButton As System.Windows.Forms.Button
+    Friend WithEvents TeamGridListView As System.Windows.Forms.ListView
+    Friend WithEvents TeamGridHeadingColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TeamGridTypeColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents TeamGridStatisticColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PercenterGridDeleteButton As System.Windows.Forms.Button
+    Friend WithEvents PercenterGridAddButton As System.Windows.Forms.Button
+    Friend WithEvents PercenterGridGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents PercenterGridForeColourLabel As System.Windows.Forms.Label
+    Friend WithEvents PercenterGridBackColourLabel As System.Windows.Forms.Label
+    Friend WithEvents PercenterGridForeColourPanel As System.Windows.Forms.Panel
+    Friend WithEvents PercenterGridBackColourPanel As System.Windows.Forms.Panel
+    Friend WithEvents PercenterGridTypeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents PercenterGridApplyButton As System.Windows.Forms.Button
+    Friend WithEvents PercenterGridStatisticLabel As System.Windows.Forms.Label
+    Friend WithEvents PercenterGridTypeLabel As System.Windows.Forms.Label
+    Friend WithEvents PercenterGridStatisticComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents PercenterGridHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents PercenterGridHeadingTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PercenterGridDownButton As System.Windows.Forms.Button
+End Class
+End Namespace

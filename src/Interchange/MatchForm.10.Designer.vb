@@ -1,0 +1,77 @@
+Namespace Interchange
+Partial Class MatchForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents HomePlayerPanelAlertUpButton As System.Windows.Forms.Button
+    Friend WithEvents HomePlayerPanelWarningDownButton As System.Windows.Forms.Button
+    Friend WithEvents HomePlayerPanelWarningUpButton As System.Windows.Forms.Button
+    Friend WithEvents HomePlayerPanelStatusHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelStatusComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents HomePlayerPanelRotationGroupHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelRotationGroupComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents HomePlayerPanelOptionsHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelCloseButton As System.Windows.Forms.PictureBox
+    Friend WithEvents HomePlayerPanelRotationsLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelRotationsHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelMatchLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelQuarterLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelCurrentLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelTimeHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelMatchHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelQuarterHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelCurrentHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelWarningTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents HomePlayerPanelApplyPlayerButton As System.Windows.Forms.Button
+    Friend WithEvents HomePlayerPanelAlertHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelReportButton As System.Windows.Forms.Button
+    Friend WithEvents HomePlayerPanelApplyQuarterButton As System.Windows.Forms.Button
+    Friend WithEvents HomePlayerPanelApplyButton As System.Windows.Forms.Button
+    Friend WithEvents HomePlayerPanelBenchLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelAlertLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelWarningLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePlayerPanelBenchTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents HomePlayerPanelAlertTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents HomePlayerPanelNameLabel As System.Windows.Forms.Label
+    Private WithEvents HomeSplitContainer1 As System.Windows.Forms.SplitContainer
+    Private WithEvents HomeBenchListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents HomeBenchNumberColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeBenchNameColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeBenchCurrentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeBenchQuarterColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeBenchBenchColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeBenchQuarterPercentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeBenchMatchColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeBenchMatchPercentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeBenchRotationsColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeSplitContainer2 As System.Windows.Forms.SplitContainer
+    Private WithEvents HomeFieldListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents HomeFieldNumberColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldNameColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldCurrentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldQuarterColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldBenchColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldQuarterPercentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldMatchColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldMatchPercentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldRotationsColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents HomeMonitorNumberColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorNameColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorCurrentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorQuarterColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorBenchColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorQuarterPercentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorMatchColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorMatchPercentColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeMonitorRotationsColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents HomePositionRotationsMatchLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePositionRotationsMatchRateLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePositionRotationsMatchSpeedLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePositionRotationsMatchCountLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePositionRotationsQuarterLabel As System.Windows.Forms.Label
+    Friend WithEvents HomePositionRotationsLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents ShowPlayerPanelsMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HomeLogoPictureBox As System.Windows.Forms.PictureBox
+    Friend WithEvents AwayLogoPictureBox As System.Windows.Forms.PictureBox
+End Class
+End Namespace

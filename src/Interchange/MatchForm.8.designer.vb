@@ -1,0 +1,74 @@
+Namespace Interchange
+Partial Class MatchForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents InterchangeContextItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SwitchTeamsContextMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HomePositionTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents HomePositionLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents HomePositionPanel As System.Windows.Forms.Panel
+    Friend WithEvents HomePositionMidfieldLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents HomePositionForwardLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents HomePositionBackLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents RotationSpeedMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents HomeRotationsSpeedColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AwayRotationsSpeedColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents FieldTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents FieldMainPanel As System.Windows.Forms.Panel
+    Friend WithEvents FieldMainLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents FieldAwayBenchPanel As System.Windows.Forms.Panel
+    Friend WithEvents FieldHomeBenchPanel As System.Windows.Forms.Panel
+    Friend WithEvents FieldFieldPanel As PanelEX
+    Friend WithEvents HomeNameLabel As System.Windows.Forms.Label
+    Friend WithEvents AwayNameLabel As System.Windows.Forms.Label
+    Friend WithEvents AwayRotationClearButton As System.Windows.Forms.Button
+    Friend WithEvents AwayRotationConfirmButton As System.Windows.Forms.Button
+    Friend WithEvents HomeRotationClearButton As System.Windows.Forms.Button
+    Friend WithEvents HomeRotationConfirmButton As System.Windows.Forms.Button
+    Friend WithEvents FieldPlayerPanel As System.Windows.Forms.Panel
+    Friend WithEvents FieldPlayerPanelReportButton As System.Windows.Forms.Button
+    Friend WithEvents FieldPlayerPanelNameLabel As System.Windows.Forms.Label
+    Private WithEvents AwayFieldRotationsListView As ListViewEX
+    Private WithEvents AwayFieldRotationsQuarterColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents AwayFieldRotationsTimeColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents AwayFieldRotationsCountColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents HomeRotationListView As ListViewEX
+    Friend WithEvents HomeRotationNumberColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents HomeRotationPlayerColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents HomeRotationTimeColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldRotationsListView As ListViewEX
+    Private WithEvents HomeFieldRotationsQuarterColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents HomeFieldRotationsTimeColumn As System.Windows.Forms.ColumnHeader
+    Private WithEvents HomeFieldRotationsCountColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents FieldRotationCountQuarterLabel As System.Windows.Forms.Label
+    Friend WithEvents IcedUpContextItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents FieldPlayerPanelMatchLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelQuarterLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelCurrentLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelTimeHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelMatchHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelQuarterHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelCurrentHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelRotationsLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelRotationsHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelCloseButton As System.Windows.Forms.PictureBox
+    Friend WithEvents FieldPlayerPanelStatusHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelStatusComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents FieldPlayerPanelRotationGroupHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelRotationGroupComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents FieldPlayerPanelOptionsHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelApplyPlayerButton As System.Windows.Forms.Button
+    Friend WithEvents FieldPlayerPanelAlertHeadingLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelApplyQuarterButton As System.Windows.Forms.Button
+    Friend WithEvents FieldPlayerPanelApplyButton As System.Windows.Forms.Button
+    Friend WithEvents FieldPlayerPanelBenchLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelAlertLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelWarningLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldPlayerPanelBenchTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents FieldPlayerPanelAlertTextBox As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents PlayerMatchReportMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HomePlayerMatchReportMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
+End Namespace

@@ -1,0 +1,91 @@
+Namespace Interchange
+Public Class RotationBreakdownReportForm
+	Private _teamType As String
+	Private Sub PlayerMatchReportForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+		Me.Icon = My.Resources.LanmeRelIcon
+		Me.Text = String.Format("Rotation Breakdown Report{0}", GlobalCertificate.TitleExtension())
+		CreateReport()
+	End Sub
+	''' <summary>
+	''' Set this before the form loads, since Load builds the report from it.
+	''' </summary>
+	Public WriteOnly Property TeamType() As String
+		Set(ByVal value As String)
+			_teamType = value
+		End Set
+	End Property
+	Sub CreateReport()
+		Const CONTEXT As String = "RotationBreakdownReportForm.CreateReport"
+		Try
+			Dim _rotation As New List(Of FTReports.RotationBreakdownReport)
+
+			For Each _player As MatchPlayer In GlobalMatch.Team(_teamType).Players
+				If GlobalMatch.InProgress Then UpdatePlayerTimeline(_player)
+				For q As Integer = 1 To 4
+					For Each _entry As MatchPlayerTimeline In _player.Quarter(q).Timeline
+						If _rotation.Count = 0 Then
+							_rotation.Add(New FTReports.RotationBreakdownReport(_player, q, _entry.Status, _entry))
+						Else
+							' Consecutive entries of the same player and quarter merge into the
+							' last row; a new player or quarter always starts a new row.
+							If _rotation(_rotation.Count - 1).ID = _player.ID And _rotation(_rotation.Count - 1).Quarter = q Then
+								Dim _curStatus As Integer
+								With _entry
+									Select Case .Type
+										Case MatchPosition.InMatchPlayer.INTERCHANGE_ON, MatchPosition.InMatchPlayer.INTERCHANGE_OFF,
+										   MatchPosition.InMatchPlayer.INTERCHANGE_INJURY, MatchPosition.InMatchPlayer.SUBSTITUTE_ON, MatchPosition.InMatchPlayer.SUBSTITUTE_OFF,
+										   MatchPosition.InMatchPlayer.SUBSTITUTE_INJURY, MatchPosition.InMatchPlayer.STARTED_ON_BENCH
+											_curStatus = .Status
+										' Other entry types swap the status: in play becomes on
+										' the bench, on the bench becomes in play, in the stands
+										' becomes on the bench.
+										Case Else
+											If _entry.Status = MatchPosition.Status.IN_PLAY Then
+												_curStatus = MatchPosition.Status.ON_BENCH
+											ElseIf _entry.Status = MatchPosition.Status.ON_BENCH Then
+												_curStatus = MatchPosition.Status.IN_PLAY
+											ElseIf _entry.Status = MatchPosition.Status.IN_STANDS Then
+												_curStatus = MatchPosition.Status.ON_BENCH
+											End If
+									End Select
+								End With
+								' A matching status extends the last row, e.g. lengths 4 and 6
+								' become one row of 10.
+								If _rotation(_rotation.Count - 1).Status = _curStatus Then
+									_rotation(_rotation.Count - 1).Rotation.Length += _entry.Length
+								Else
+									_rotation.Add(New FTReports.RotationBreakdownReport(_player, q, _curStatus, _entry))
+								End If
+							Else
+								' The first entry of a player's quarter keeps its own status,
+								' unswapped.
+								_rotation.Add(New FTReports.RotationBreakdownReport(_player, q, _entry.Status, _entry))
+							End If
+						End If
+					Next
+				Next
+			Next
+
+			LogoHeaderBindingSource.DataSource = New FTReports.LogoHeader(GlobalMatch.Team(_teamType).Name)
+			MatchHeaderBindingSource.DataSource = New FTReports.MatchHeader(GlobalMatch)
+			RotationBreakdownReportBindingSource.DataSource = _rotation
+			MainReport.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
+			MainReport.LocalReport.DisplayName = "Rotation Breakdown - LanmeRel"
+			MainReport.Refresh()
+		Catch ex As Exception
+			LogMessage(LogEventID.REPORT_ERROR, ex.Message)
+		End Try
+	End Sub
+
+	Private Sub PrintMenuItem_Click(sender As Object, e As EventArgs) Handles PrintMenuItem.Click
+		MainReport.PrintDialog()
+	End Sub
+	Private Sub ExitMenuitem_Click(sender As Object, e As EventArgs) Handles ExitMenuitem.Click
+		Me.Close()
+	End Sub
+	Private Sub AboutMenuItem_Click(sender As Object, e As EventArgs) Handles AboutMenuItem.Click
+		AboutForm.ShowDialog()
+	End Sub
+
+End Class
+End Namespace

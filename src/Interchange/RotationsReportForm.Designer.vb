@@ -1,0 +1,221 @@
+Namespace Interchange
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class RotationsReportForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim ReportDataSource1 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Dim ReportDataSource2 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Dim ReportDataSource3 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Dim ReportDataSource4 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Dim ReportDataSource5 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Dim ReportDataSource6 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Dim ReportDataSource7 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Dim ReportDataSource8 As Microsoft.Reporting.WinForms.ReportDataSource = New Microsoft.Reporting.WinForms.ReportDataSource()
+        Me.MatchHeaderBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.RotationsHeaderBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.LogoHeaderBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.BenchFooterBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.RotationsQ1ReportBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.RotationsQ2ReportBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.RotationsQ3ReportBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.RotationsQ4ReportBindingSource = New System.Windows.Forms.BindingSource(Me.components)
+        Me.MenuStrip = New System.Windows.Forms.MenuStrip()
+        Me.FileMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PrintMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ExitMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.HelpMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.AboutMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.MainReport = New Microsoft.Reporting.WinForms.ReportViewer()
+        CType(Me.MatchHeaderBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RotationsHeaderBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.LogoHeaderBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.BenchFooterBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RotationsQ1ReportBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RotationsQ2ReportBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RotationsQ3ReportBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.RotationsQ4ReportBindingSource, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.MenuStrip.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'MatchHeaderBindingSource
+        '
+        Me.MatchHeaderBindingSource.DataSource = GetType(FTReports.MatchHeader)
+        '
+        'RotationsHeaderBindingSource
+        '
+        Me.RotationsHeaderBindingSource.DataSource = GetType(FTReports.RotationsHeader)
+        '
+        'LogoHeaderBindingSource
+        '
+        Me.LogoHeaderBindingSource.DataSource = GetType(FTReports.LogoHeader)
+        '
+        'BenchFooterBindingSource
+        '
+        Me.BenchFooterBindingSource.DataSource = GetType(FTReports.BenchFooter)
+        '
+        'RotationsQ1ReportBindingSource
+        '
+        Me.RotationsQ1ReportBindingSource.DataSource = GetType(FTReports.RotationsQ1Report)
+        '
+        'RotationsQ2ReportBindingSource
+        '
+        Me.RotationsQ2ReportBindingSource.DataSource = GetType(FTReports.RotationsQ2Report)
+        '
+        'RotationsQ3ReportBindingSource
+        '
+        Me.RotationsQ3ReportBindingSource.DataSource = GetType(FTReports.RotationsQ3Report)
+        '
+        'RotationsQ4ReportBindingSource
+        '
+        Me.RotationsQ4ReportBindingSource.DataSource = GetType(FTReports.RotationsQ4Report)
+        '
+        'MenuStrip
+        '
+        Me.MenuStrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileMenuItem, Me.HelpMenuItem})
+        Me.MenuStrip.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip.Name = "MenuStrip"
+        Me.MenuStrip.Size = New System.Drawing.Size(784, 24)
+        Me.MenuStrip.TabIndex = 0
+        Me.MenuStrip.Text = "MenuStrip1"
+        '
+        'FileMenuItem
+        '
+        Me.FileMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PrintMenuItem, Me.ToolStripSeparator1, Me.ExitMenuItem})
+        Me.FileMenuItem.Name = "FileMenuItem"
+        Me.FileMenuItem.Size = New System.Drawing.Size(37, 20)
+        Me.FileMenuItem.Text = "File"
+        '
+        'PrintMenuItem
+        '
+        Me.PrintMenuItem.Name = "PrintMenuItem"
+        Me.PrintMenuItem.Size = New System.Drawing.Size(108, 22)
+        Me.PrintMenuItem.Text = "Print..."
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(105, 6)
+        '
+        'ExitMenuItem
+        '
+        Me.ExitMenuItem.Name = "ExitMenuItem"
+        Me.ExitMenuItem.Size = New System.Drawing.Size(108, 22)
+        Me.ExitMenuItem.Text = "Exit"
+        '
+        'HelpMenuItem
+        '
+        Me.HelpMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.AboutMenuItem})
+        Me.HelpMenuItem.Name = "HelpMenuItem"
+        Me.HelpMenuItem.Size = New System.Drawing.Size(44, 20)
+        Me.HelpMenuItem.Text = "Help"
+        '
+        'AboutMenuItem
+        '
+        Me.AboutMenuItem.Name = "AboutMenuItem"
+        Me.AboutMenuItem.Size = New System.Drawing.Size(175, 22)
+        Me.AboutMenuItem.Text = "About LanmeRel..."
+        '
+        'MainReport
+        '
+        Me.MainReport.Dock = System.Windows.Forms.DockStyle.Fill
+        ReportDataSource1.Name = "MatchHeader"
+        ReportDataSource1.Value = Me.MatchHeaderBindingSource
+        ReportDataSource2.Name = "RotationsHeader"
+        ReportDataSource2.Value = Me.RotationsHeaderBindingSource
+        ReportDataSource3.Name = "LogoHeader"
+        ReportDataSource3.Value = Me.LogoHeaderBindingSource
+        ReportDataSource4.Name = "BenchFooter"
+        ReportDataSource4.Value = Me.BenchFooterBindingSource
+        ReportDataSource5.Name = "Q1Rotations"
+        ReportDataSource5.Value = Me.RotationsQ1ReportBindingSource
+        ReportDataSource6.Name = "Q2Rotations"
+        ReportDataSource6.Value = Me.RotationsQ2ReportBindingSource
+        ReportDataSource7.Name = "Q3Rotations"
+        ReportDataSource7.Value = Me.RotationsQ3ReportBindingSource
+        ReportDataSource8.Name = "Q4Rotations"
+        ReportDataSource8.Value = Me.RotationsQ4ReportBindingSource
+        Me.MainReport.LocalReport.DataSources.Add(ReportDataSource1)
+        Me.MainReport.LocalReport.DataSources.Add(ReportDataSource2)
+        Me.MainReport.LocalReport.DataSources.Add(ReportDataSource3)
+        Me.MainReport.LocalReport.DataSources.Add(ReportDataSource4)
+        Me.MainReport.LocalReport.DataSources.Add(ReportDataSource5)
+        Me.MainReport.LocalReport.DataSources.Add(ReportDataSource6)
+        Me.MainReport.LocalReport.DataSources.Add(ReportDataSource7)
+        Me.MainReport.LocalReport.DataSources.Add(ReportDataSource8)
+        Me.MainReport.LocalReport.EnableExternalImages = True
+        Me.MainReport.LocalReport.ReportEmbeddedResource = "LanmeRel.InterchangeRotationsReport.rdlc"
+        Me.MainReport.Location = New System.Drawing.Point(0, 24)
+        Me.MainReport.Name = "MainReport"
+        Me.MainReport.ShowBackButton = False
+        Me.MainReport.ShowFindControls = False
+        Me.MainReport.ShowStopButton = False
+        Me.MainReport.Size = New System.Drawing.Size(784, 537)
+        Me.MainReport.TabIndex = 1
+        '
+        'RotationsReportForm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(784, 561)
+        Me.Controls.Add(Me.MainReport)
+        Me.Controls.Add(Me.MenuStrip)
+        Me.MainMenuStrip = Me.MenuStrip
+        Me.Name = "RotationsReportForm"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Tag = "Interchange"
+        Me.Text = "RotationsReportForm"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        CType(Me.MatchHeaderBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RotationsHeaderBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.LogoHeaderBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.BenchFooterBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RotationsQ1ReportBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RotationsQ2ReportBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RotationsQ3ReportBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.RotationsQ4ReportBindingSource, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.MenuStrip.ResumeLayout(False)
+        Me.MenuStrip.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MainReport As Microsoft.Reporting.WinForms.ReportViewer
+    Friend WithEvents MatchHeaderBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents RotationsHeaderBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents LogoHeaderBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents BenchFooterBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents RotationsQ1ReportBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents RotationsQ2ReportBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents RotationsQ3ReportBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents RotationsQ4ReportBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents PrintMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ExitMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents HelpMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutMenuItem As System.Windows.Forms.ToolStripMenuItem
+End Class
+End Namespace
