@@ -44,7 +44,7 @@ Partial Class MatchForm
     Private WithEvents DataTagCurrentTimeLabel As System.Windows.Forms.ToolStripLabel
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents DataTagRightLayoutPanel As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents DataTagListView As LanmeRel.FootyEdit.ListViewEX
+    Friend WithEvents DataTagListView As LanmeRel.ListViewEX
     Friend WithEvents DataTagCheckColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents DataTagQuarterColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents DataTagStartTimeColumn As System.Windows.Forms.ColumnHeader
@@ -63,7 +63,7 @@ Partial Class MatchForm
     Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents VideoTagCompileButton As System.Windows.Forms.Button
     Friend WithEvents VideoTagSelectAllCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents VideoTagListView As LanmeRel.FootyEdit.ListViewEX
+    Friend WithEvents VideoTagListView As LanmeRel.ListViewEX
     Friend WithEvents VideoTagCheckColumn As System.Windows.Forms.ColumnHeader
     Friend WithEvents VideoTagQuarterColumn As System.Windows.Forms.ColumnHeader
 End Class

@@ -320,8 +320,6 @@ Partial Public Class MatchForm
 	Private Delegate Sub _addStatDelegate(ByVal statItem As FTLibrary.MatchStat)
 	Private Delegate Sub _deleteStatDelegate(ByVal id As Integer)
 	Private Delegate Sub _networkMessageDelegate(ByVal networkMessage As Boolean)
-	Private Delegate Sub _addScoreDelegate(ByVal team As String, ByVal player As Integer)
-	Private Delegate Sub _updateNetworkControlsDelegate(ByVal status As Integer)
 	''' <summary>
 	''' Must match the ShowNotifyIcon signature so the method can re-invoke itself on the UI thread.
 	''' </summary>

@@ -82,7 +82,7 @@ Partial Class MatchForm
 
     Friend WithEvents DeleteStatButton As System.Windows.Forms.Button
 
-    Friend WithEvents HistoryListView As LanmeRel.FootyStat.ListViewEX
+    Friend WithEvents HistoryListView As LanmeRel.ListViewEX
 
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
 
@@ -124,7 +124,7 @@ Partial Class MatchForm
 
     Friend WithEvents HomeTabPage As System.Windows.Forms.TabPage
 
-    Friend WithEvents HomeTeamListView As LanmeRel.FootyStat.ListViewEX
+    Friend WithEvents HomeTeamListView As LanmeRel.ListViewEX
 
     Friend WithEvents CompareTabPage As System.Windows.Forms.TabPage
 

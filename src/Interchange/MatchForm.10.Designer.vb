@@ -33,7 +33,7 @@ Partial Class MatchForm
     Friend WithEvents HomePlayerPanelAlertTextBox As System.Windows.Forms.MaskedTextBox
     Friend WithEvents HomePlayerPanelNameLabel As System.Windows.Forms.Label
     Private WithEvents HomeSplitContainer1 As System.Windows.Forms.SplitContainer
-    Private WithEvents HomeBenchListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents HomeBenchListView As LanmeRel.ListViewEX
     Private WithEvents HomeBenchNumberColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeBenchNameColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeBenchCurrentColumn As System.Windows.Forms.ColumnHeader
@@ -44,7 +44,7 @@ Partial Class MatchForm
     Private WithEvents HomeBenchMatchPercentColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeBenchRotationsColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeSplitContainer2 As System.Windows.Forms.SplitContainer
-    Private WithEvents HomeFieldListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents HomeFieldListView As LanmeRel.ListViewEX
     Private WithEvents HomeFieldNumberColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeFieldNameColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeFieldCurrentColumn As System.Windows.Forms.ColumnHeader
@@ -54,7 +54,7 @@ Partial Class MatchForm
     Private WithEvents HomeFieldMatchColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeFieldMatchPercentColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeFieldRotationsColumn As System.Windows.Forms.ColumnHeader
-    Private WithEvents HomeMonitorListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents HomeMonitorListView As LanmeRel.ListViewEX
     Private WithEvents HomeMonitorNumberColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeMonitorNameColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents HomeMonitorCurrentColumn As System.Windows.Forms.ColumnHeader

@@ -10,7 +10,6 @@ Namespace Interchange
 Partial Public Class MatchForm
     Inherits System.Windows.Forms.Form
 
-    Private Delegate Sub _addUndoRotationDelegate(ByVal team As String)
     Private Delegate Sub _handleNetworkMessageDelegate(ByVal receivedMessage As Long)
     Private Delegate Sub _networkMessageDelegate(ByVal networkMessage As Boolean)
     Private Delegate Sub _playerColourDelegate(ByVal player As MatchPlayer, ByVal displaySwitch As Boolean)
@@ -26,7 +25,6 @@ Partial Public Class MatchForm
     Private Delegate Sub _tickHomePlayerDelegate(ByVal homePlayer As MatchPlayer)
     Private Delegate Sub _undoDelegate(ByVal undoItem As Undo)
     Private Delegate Sub _undoGoalDelegate(ByVal team As String)
-    Private Delegate Sub _undoInjuryDelegate(ByVal team As String, ByVal player As MatchPlayer)
     Private Delegate Sub _updateNetworkControlsDelegate(ByVal status As Integer)
 
 #Region "Menu Bar"

@@ -34,7 +34,7 @@ Partial Class MatchForm
     Private WithEvents ReportsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents OptionsMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents ContextMenuSeperator5 As System.Windows.Forms.ToolStripSeparator
-    Private WithEvents HomeRotationsListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents HomeRotationsListView As LanmeRel.ListViewEX
     Private WithEvents HomeRotationsTimeColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents RunServerMenuItem As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
@@ -56,7 +56,7 @@ Partial Class MatchForm
     Private WithEvents AwayTabPage As System.Windows.Forms.TabPage
     Private WithEvents AwayTableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Private WithEvents AwaySplitContainer1 As System.Windows.Forms.SplitContainer
-    Private WithEvents AwayBenchListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents AwayBenchListView As LanmeRel.ListViewEX
     Private WithEvents AwayBenchNumberColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayBenchNameColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayBenchCurrentColumn As System.Windows.Forms.ColumnHeader
@@ -67,7 +67,7 @@ Partial Class MatchForm
     Private WithEvents AwayBenchMatchPercentColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayBenchRotationsColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwaySplitContainer2 As System.Windows.Forms.SplitContainer
-    Private WithEvents AwayFieldListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents AwayFieldListView As LanmeRel.ListViewEX
     Private WithEvents AwayFieldNumberColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayFieldNameColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayFieldCurrentColumn As System.Windows.Forms.ColumnHeader

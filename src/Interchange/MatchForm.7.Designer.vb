@@ -4,7 +4,7 @@ Partial Class MatchForm
 
     Private WithEvents AwayFieldMatchPercentColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayFieldRotationsColumn As System.Windows.Forms.ColumnHeader
-    Private WithEvents AwayMonitorListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents AwayMonitorListView As LanmeRel.ListViewEX
     Private WithEvents AwayMonitorNumberColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayMonitorNameColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayMonitorCurrentColumn As System.Windows.Forms.ColumnHeader
@@ -15,7 +15,7 @@ Partial Class MatchForm
     Private WithEvents AwayMonitorMatchPercentColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayMonitorRotationsColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayTableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
-    Private WithEvents AwayRotationsListView As LanmeRel.Interchange.ListViewEX
+    Private WithEvents AwayRotationsListView As LanmeRel.ListViewEX
     Private WithEvents AwayRotationsQuarterColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayRotationsTimeColumn As System.Windows.Forms.ColumnHeader
     Private WithEvents AwayRotationsCountColumn As System.Windows.Forms.ColumnHeader

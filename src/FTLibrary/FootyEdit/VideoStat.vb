@@ -1,0 +1,11 @@
+Namespace FTLibrary.FootyEdit
+
+    <Serializable>
+    Public Class VideoStat
+
+        Public CalcStartTime As Object
+        Public EndTime As Object
+
+    End Class
+
+End Namespace

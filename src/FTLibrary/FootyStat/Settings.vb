@@ -1,0 +1,9 @@
+Namespace FTLibrary.FootyStat
+
+    <Serializable>
+    Public Class Settings
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class BenchFooter
+
+
+    End Class
+
+End Namespace

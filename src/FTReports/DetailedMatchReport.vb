@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class DetailedMatchReport
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports.FootyStat
+
+    <Serializable>
+    Public Class AwayMatchReport
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports.FootyStat
+
+    <Serializable>
+    Public Class HomeMatchReport
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class GoalSummaryReport
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class LogoHeader
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class MatchHeader
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class MatchReport
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PlayerMatchReport
+
+
+    End Class
+
+End Namespace

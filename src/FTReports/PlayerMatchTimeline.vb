@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PlayerMatchTimeline
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PlayerQ2Rotation
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PlayerQ2Timeline
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PlayerQ3Rotation
+
+
+    End Class
+
+End Namespace

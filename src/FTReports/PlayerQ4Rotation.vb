@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PlayerQ4Rotation
+
+
+    End Class
+
+End Namespace

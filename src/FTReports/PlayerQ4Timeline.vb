@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PlayerQ4Timeline
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PositionBackReport
+
+
+    End Class
+
+End Namespace

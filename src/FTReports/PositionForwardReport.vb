@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PositionForwardReport
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class PositionMidfieldReport
+
+
+    End Class
+
+End Namespace

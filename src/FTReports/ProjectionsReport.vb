@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class ProjectionsReport
+
+
+    End Class
+
+End Namespace

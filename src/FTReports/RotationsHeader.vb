@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class RotationsHeader
+
+
+    End Class
+
+End Namespace

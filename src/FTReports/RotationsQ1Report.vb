@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class RotationsQ1Report
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class RotationsQ2Report
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,9 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class RotationsQ4Report
+
+
+    End Class
+
+End Namespace

@@ -1,0 +1,22 @@
+Namespace FTReports
+
+    <Serializable>
+    Public Class SeasonQ3Report
+
+        Public Opposition As Object
+        Public Result As Object
+        Public ResultTotal As Object
+        Public Rotations As Object
+        Public RotationsAverage As Object
+        Public RoundNumber As Object
+        Public Score As Object
+        Public ScoreTotal As Object
+        Public Speed As Object
+        Public SpeedAverage As Object
+        Public Team As Object
+        Public Time As Object
+        Public TimeAverage As Object
+
+    End Class
+
+End Namespace
