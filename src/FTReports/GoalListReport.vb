@@ -1,16 +1,21 @@
 Namespace FTReports
 
+    ''' <summary>
+    ''' One line of the goal list, filled by the goal report: the first line of a goal carries its
+    ''' quarter, time and the scoring team, each line a player on the field and one on the bench
+    ''' with their rotation colours, and the goal's last line a solid border.
+    ''' </summary>
     <Serializable>
     Public Class GoalListReport
 
-        Public BenchBackColour As Object
-        Public BenchName As Object
-        Public BorderStyle As Object
-        Public FieldBackColour As Object
-        Public FieldName As Object
-        Public Quarter As Object
-        Public Team As Object
-        Public Time As Object
+        Public Property Quarter As String
+        Public Property Time As String
+        Public Property Team As String
+        Public Property FieldName As String
+        Public Property FieldBackColour As String
+        Public Property BenchName As String
+        Public Property BenchBackColour As String
+        Public Property BorderStyle As String
 
     End Class
 

@@ -1,10 +1,11 @@
 Namespace FTReports
 
+    ''' <summary>The player season report's header: the player and the year.</summary>
     <Serializable>
     Public Class PlayerHeader
 
-        Public Name As Object
-        Public Year As Object
+        Public Property Name As String
+        Public Property Year As String
 
     End Class
 

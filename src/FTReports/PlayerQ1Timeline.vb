@@ -1,8 +1,15 @@
+Imports FTLibrary
+
 Namespace FTReports
 
+    ''' <summary>The totals of the player's quarter 1 timeline.</summary>
     <Serializable>
     Public Class PlayerQ1Timeline
+        Inherits PlayerTimeline
 
+        Public Sub New(ByVal timeline As IEnumerable(Of MatchPlayerTimeline))
+            MyBase.New(timeline)
+        End Sub
 
     End Class
 

@@ -1,8 +1,15 @@
+Imports FTLibrary
+
 Namespace FTReports
 
+    ''' <summary>A player's row of the midfield position table.</summary>
     <Serializable>
     Public Class PositionMidfieldReport
+        Inherits PositionReport
 
+        Public Sub New(ByVal match As Match, ByVal player As MatchPlayer, ByVal teamType As String, ByVal rightToLeft As Boolean, ByVal showAlerts As Boolean)
+            MyBase.New(match, player, "Midfield", rightToLeft, showAlerts)
+        End Sub
 
     End Class
 

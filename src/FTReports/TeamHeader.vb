@@ -1,10 +1,11 @@
 Namespace FTReports
 
+    ''' <summary>The season report's header: the league with its year, and the team.</summary>
     <Serializable>
     Public Class TeamHeader
 
-        Public League As Object
-        Public Team As Object
+        Public Property League As String
+        Public Property Team As String
 
     End Class
 

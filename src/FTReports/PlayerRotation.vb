@@ -1,0 +1,25 @@
+Imports FTLibrary
+
+Namespace FTReports
+
+    ''' <summary>One entry of a player's quarter timeline: when it began, how long it lasted, where and in which colour.</summary>
+    <Serializable>
+    Public MustInherit Class PlayerRotation
+
+        Public Property Time As String
+        Public Property Length As String
+        Public Property Status As String
+        Public Property Position As String
+        Public Property Colour As String
+
+        Protected Sub New(ByVal entry As MatchPlayerTimeline)
+            Time = Minutes(entry.QuarterTime)
+            Length = Minutes(entry.Length)
+            Status = StatusName(entry.Status)
+            Position = entry.Position
+            Colour = ColourName(entry.RotationColour)
+        End Sub
+
+    End Class
+
+End Namespace
