@@ -53,9 +53,9 @@ Namespace FTReports
             Return text
         End Function
 
-        ''' <summary>The player's default name (display mode 0) without the number, which has its own column.</summary>
+        ''' <summary>The player's first and last name (display mode 4, as GetPlayerName shows it) without the number, which has its own column.</summary>
         Friend Function PlayerName(ByVal player As Player) As String
-            Return player.FullName(0, False)
+            Return player.FullName(4, False)
         End Function
 
         Friend Function GoalsFor(ByVal player As MatchPlayer) As Integer
