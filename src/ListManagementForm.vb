@@ -318,7 +318,7 @@ Public Class ListManagementForm
                 'Add player to selected (manage) team; declare update for LeagueUpdate list
                 _manageLeague.Teams.Find(AddressOf FindTeamPredicate).Players.Add(selectedPlayer)
                 ' The update refers to the same Player object just added to the team.
-                _manageLeague.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdateType.Addition, .Team = _manageTeam, .Player = selectedPlayer})
+                _manageLeague.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdate.Types.Addition, .Team = _manageTeam, .Player = selectedPlayer})
                 'Save league
                 SaveLeague(_manageLeague)
                 'Display complete information to user
@@ -381,7 +381,7 @@ Public Class ListManagementForm
                 End If
                 'Add player to selected (manage) team; declare update for LeagueUpdate list
                 _manageLeague.Teams.Find(AddressOf FindTeamPredicate).Players.Add(newPlayer)
-                _manageLeague.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdateType.Addition, .Team = _manageTeam, .Player = newPlayer})
+                _manageLeague.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdate.Types.Addition, .Team = _manageTeam, .Player = newPlayer})
                 'Save league
                 SaveLeague(_manageLeague)
                 'Increment LastPlayerID
@@ -518,7 +518,7 @@ Public Class ListManagementForm
 ' the second case nothing was replaced, yet the revision is still logged and the league saved.
 PlayerReplaced:
                 'Declare update for LeagueUpdate list
-                _manageLeague.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdateType.Revision, .Team = _manageTeam, .Player = editPlayer})
+                _manageLeague.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdate.Types.Update, .Team = _manageTeam, .Player = editPlayer})
                 'Save league
                 SaveLeague(_manageLeague)
                 'Display complete information to user
@@ -539,7 +539,7 @@ PlayerReplaced:
                 'Delete player from team
                 _manageLeague.Teams.Find(AddressOf FindTeamPredicate).Players.Remove(deletePlayer)
                 'Declare update for LeagueUpdate list
-                _manageLeague.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdateType.Deletion, .Team = _manageTeam, .Player = deletePlayer})
+                _manageLeague.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdate.Types.Removal, .Team = _manageTeam, .Player = deletePlayer})
                 'Save league
                 SaveLeague(_manageLeague)
                 'Display complete information to user

@@ -1,12 +1,19 @@
 Namespace FTLibrary
 
+    ''' <summary>One change to a team's player list made in List Management.</summary>
     <Serializable>
     Public Class LeagueUpdate
 
-        Public Player As Object
-        Public Team As Object
-        Public Type As Object
-        Public Types As Object
+        Public Enum Types
+            Addition = 0
+            Update = 1
+            Removal = 2
+        End Enum
+
+        Public Property Type As Types
+        ''' <summary>The name of the team changed.</summary>
+        Public Property Team As String = ""
+        Public Property Player As Player
 
     End Class
 

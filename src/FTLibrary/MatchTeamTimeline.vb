@@ -1,13 +1,35 @@
 Namespace FTLibrary
 
+    ''' <summary>
+    ''' One entry of a team's quarter timeline, written when a player changes place: a copy of the
+    ''' player at that moment, the quarter and match clocks, and the seconds the player then spent
+    ''' there (Length, filled in at the player's next change).
+    ''' </summary>
     <Serializable>
     Public Class MatchTeamTimeline
 
-        Public MatchTime As Object
-        Public Player As Object
-        Public QuarterTime As Object
-        Public TimelineTypes As Object
-        Public Type As Object
+        ''' <summary>
+        ''' The move recorded. The Interchange forms pass the plain numbers 1, 3 and 4 for
+        ''' ReplaceOut, InjuryOut and SubRecall.
+        ''' </summary>
+        Public Enum TimelineTypes
+            ''' <summary>Onto the field from the bench.</summary>
+            ReplaceIn = 0
+            ''' <summary>Off the field to the bench: an interchange, counted as a rotation.</summary>
+            ReplaceOut = 1
+            ''' <summary>Onto the field from the substitutes.</summary>
+            InjuryIn = 2
+            ''' <summary>To the substitutes.</summary>
+            InjuryOut = 3
+            ''' <summary>From the substitutes back to the bench; takes no length.</summary>
+            SubRecall = 4
+        End Enum
+
+        Public Property Type As TimelineTypes
+        Public Property Player As MatchPlayerExtended
+        Public Property QuarterTime As Integer
+        Public Property MatchTime As Integer
+        Public Property Length As Integer
 
     End Class
 

@@ -534,7 +534,7 @@ Partial Public Class MatchForm
                 CreatePlayerTimeline(player, 3)
 
                 'Create team current timeline
-                CreateHomeTimeline(player, FTLibrary.Team.TimelineAction.FieldFromBench)
+                CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.ReplaceIn)
 
                 'Reset player times
                 player.CurrentTime = 0
@@ -576,7 +576,7 @@ Partial Public Class MatchForm
                 CreatePlayerTimeline(player, 3)
 
                 'Create team current timeline
-                CreateHomeTimeline(player, FTLibrary.Team.TimelineAction.FieldFromSubstitute)
+                CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryIn)
 
                 'Reset player times
                 player.CurrentTime = 0

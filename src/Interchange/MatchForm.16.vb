@@ -435,7 +435,7 @@ Partial Public Class MatchForm
                     UpdatePlayerTimeline(player)
                     UpdateAwayTimeline(player)
                     CreatePlayerTimeline(player, TimelineEventValue.OnField)
-                    CreateAwayTimeline(player, TimelineEventValue.OnField)
+                    CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.ReplaceIn)
 
                     player.CurrentTime = 0
                     player.StatusTime = 0
@@ -476,8 +476,8 @@ Partial Public Class MatchForm
                     UpdateAwayTimeline(player)
                     CreatePlayerTimeline(player, TimelineEventValue.OnField)
                     ' The player timeline records OnField, but the team timeline records
-                    ' OnFieldFromSub to mark an entry from the substitutes.
-                    CreateAwayTimeline(player, TimelineEventValue.OnFieldFromSub)
+                    ' InjuryIn to mark an entry from the substitutes.
+                    CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryIn)
 
                     player.CurrentTime = 0
                     player.StatusTime = 0

@@ -319,7 +319,7 @@ Namespace Interchange
 					HomePositionDetailsPanel.Visible = False
 
 					' The field panel is shown only when the opposition is not being recorded.
-					If Not GlobalMatch.RecordOpposition Then FieldPlayerPanel.Visible = True
+					If Not GlobalMatch.RecordOppositionInterchange Then FieldPlayerPanel.Visible = True
 
 				End If
 

@@ -350,7 +350,7 @@ Partial Public Class MatchForm
                             ' alert system to be on. The order sets priority: injury alert, then
                             ' field alert, then field warning, then ready-to-go.
                             If GlobalMatch.CurrentQuarter > 0 And Not awayPlayer.Settings.DisableAlerts And GlobalSettings.Interchange.AlertSystem Then
-                                If awayPlayer.AlertStatus = PlayerAlertType.Injury Then
+                                If awayPlayer.AlertStatus = SystemAlert.ManualAlert Then
                                     BackgroundColour = AlertColour
                                     ForegroundColour = AlertForeColour
                                 ElseIf awayPlayer.Status = PlayerMatchStatus.Interchange And awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldAlert(awayPlayer.CurrentTime) Then

@@ -32,9 +32,9 @@ Public Class RotationBreakdownReportForm
 								Dim _curStatus As Integer
 								With _entry
 									Select Case .Type
-										Case MatchPosition.InMatchPlayer.INTERCHANGE_ON, MatchPosition.InMatchPlayer.INTERCHANGE_OFF,
-										   MatchPosition.InMatchPlayer.INTERCHANGE_INJURY, MatchPosition.InMatchPlayer.SUBSTITUTE_ON, MatchPosition.InMatchPlayer.SUBSTITUTE_OFF,
-										   MatchPosition.InMatchPlayer.SUBSTITUTE_INJURY, MatchPosition.InMatchPlayer.STARTED_ON_BENCH
+										Case TimelineEventValue.StartOnBench, TimelineEventValue.StartAsSubstitute,
+										   TimelineEventValue.Assessing, TimelineEventValue.Injured,
+										   TimelineEventValue.Iced
 											_curStatus = .Status
 										' Other entry types swap the status: in play becomes on
 										' the bench, on the bench becomes in play, in the stands

@@ -155,7 +155,7 @@ Module UpgradeModule
                         For Each timeline In matchItem.Team(team).Quarter(q).Timeline
                             ' An interchange counts only inside the window (previousTempTime,
                             ' tempTime], so each one lands in exactly one event.
-                            If timeline.Type = MatchEventTimelineType.Interchange And timeline.QuarterTime <= tempTime And timeline.QuarterTime > previousTempTime Then
+                            If timeline.Type = MatchTeamTimeline.TimelineTypes.ReplaceOut And timeline.QuarterTime <= tempTime And timeline.QuarterTime > previousTempTime Then
                                 timelineEvent.Rotations += 1
                             End If
                         Next
