@@ -427,15 +427,15 @@ Module GlobalModule
                 ' started (CurrentQuarter > 0), so a game in progress can be finished.
                 If GlobalCertificate.FootyEditFlag() And (GlobalMatch.CurrentQuarter > 0 Or Not GlobalCertificate.FootyEditIsExpired()) And Not networkConnection Then
 
-                    MyNetworkType = FTLibrary.NetworkType.FootyEdit
+                    MyNetworkType = NetworkType.FootyEdit
                     My.Forms.LanmeRel_FootyEdit_MatchForm.Show()
                     ShowMatchForm = True
 
                 ElseIf GlobalCertificate.FootyStatFlag() And (GlobalMatch.CurrentQuarter > 0 Or Not GlobalCertificate.FootyStatIsExpired()) Then
 
-                    MyNetworkType = FTLibrary.NetworkType.StatMaster
+                    MyNetworkType = NetworkType.Server
                     ' The version message is sent before the match form is created.
-                    NetworkModule.SendNetworkMessage(FTLibrary.MessageType.Version, CStr(4))
+                    NetworkModule.SendNetworkMessage(NetworkMessage.InitialiseClient, CStr(NetworkType.FootyStatClient))
 
                     FootyStatFormThread = New FootyStat.MatchForm
                     FootyStatFormThread.Show()
@@ -443,8 +443,8 @@ Module GlobalModule
 
                 ElseIf GlobalCertificate.InterchangeFlag() And (GlobalMatch.CurrentQuarter > 0 Or Not GlobalCertificate.InterchangeIsExpired()) Then
 
-                    MyNetworkType = FTLibrary.NetworkType.InterchangeMan
-                    NetworkModule.SendNetworkMessage(FTLibrary.MessageType.Version, CStr(4))
+                    MyNetworkType = NetworkType.InterchangeServer
+                    NetworkModule.SendNetworkMessage(NetworkMessage.InitialiseClient, CStr(NetworkType.InterchangeClient))
 
                     InterchangeFormThread = New Interchange.MatchForm
                     InterchangeFormThread.Show()

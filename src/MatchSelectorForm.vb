@@ -133,22 +133,22 @@ Public Class MatchSelectorForm
             Case 1 'FootyEdit
                 FootyStatFormThread = Nothing
                 InterchangeFormThread = Nothing
-                MyNetworkType = NetworkTypes.FootyEdit
+                MyNetworkType = NetworkType.FootyEdit
                 My.Forms.LanmeRel_FootyEdit_MatchForm.Show()
                 Close()
 
             Case 2 'FootyStat
                 InterchangeFormThread = Nothing
-                MyNetworkType = NetworkTypes.FootyStat
-                SendNetworkMessage(MessageTypes.NetworkType, NetworkTypes.FootyStat)
+                MyNetworkType = NetworkType.Server
+                SendNetworkMessage(NetworkMessage.InitialiseClient, NetworkType.FootyStatClient)
                 FootyStatFormThread = New FootyStat.MatchForm
                 FootyStatFormThread.Show()
                 Close()
 
             Case 3 'Interchange
                 FootyStatFormThread = Nothing
-                MyNetworkType = NetworkTypes.Interchange
-                SendNetworkMessage(MessageTypes.NetworkType, NetworkTypes.Interchange)
+                MyNetworkType = NetworkType.InterchangeServer
+                SendNetworkMessage(NetworkMessage.InitialiseClient, NetworkType.InterchangeClient)
                 InterchangeFormThread = New Interchange.MatchForm
                 InterchangeFormThread.Show()
                 Close()

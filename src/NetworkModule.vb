@@ -5,6 +5,52 @@ Imports System.Net.Sockets
 
 Module NetworkModule
 
+    ''' <summary>
+    ''' The role of this copy (MyNetworkType), which is also the type a client registers with the
+    ''' server and the first digit of the messages relayed to clients of that type: FootyStat sends
+    ''' 3xx and Interchange 4xx. Server and Client name the FootyStat and Interchange roles.
+    ''' </summary>
+    Public Enum NetworkType
+        FootyEdit = 0
+        Server = 3
+        FootyStatClient = 3
+        InterchangeServer = 4
+        InterchangeClient = 4
+        Client = 4
+    End Enum
+
+    ''' <summary>
+    ''' Message IDs, the three digits after the sender in [100+sender][ID][data]. The first digit is
+    ''' the recipient: 1 the server, 2 all, 3 FootyStat clients, 4 Interchange clients.
+    ''' </summary>
+    Public Enum NetworkMessage
+        InitialiseClient = 101
+        UpdatePlayer = 103
+        HomePlayer = 403
+        HomePlayerField = 404
+        PlayerFieldLocation = 407
+        AwayFieldPlayerMove = 408
+        ClearHomeFieldPlayerSwitchList = 410
+        MatchPlayerInjuryStatus = 414
+        ChangePlayerPositionToBack = 416
+        ChangePlayerPositionToForward = 417
+        ChangePlayerPositionToMidfield = 418
+        SetPlayerRotation = 421
+        MatchPlayerFieldToBench = 422
+        ManualAlertPlayer = 424
+        MatchPlayerSwitch = 425
+        HomePositionSwitch = 426
+        UndoLastEvent = 427
+    End Enum
+
+    ''' <summary>
+    ''' The states passed to the match forms' UpdateNetworkControls.
+    ''' </summary>
+    Public Enum ControlMode
+        NetworkDisconnect = 0
+        NetworkConnect = 1
+    End Enum
+
     Public Sub Disconnect(ByVal manualDisconnect As Boolean)
         Try
             'is this a client, and if they are connected to a server, then disconnect

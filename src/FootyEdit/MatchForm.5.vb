@@ -111,7 +111,7 @@ Partial Public Class MatchForm
                     Loop
                 End Using
             Catch ex As Exception
-                LogMessage(LogType.DataTagImportError, ex.Message)
+                LogMessage(LogMessageType.DataTagImportError, ex.Message)
                 MessageBox.Show(String.Format("Error: Unable to import selected DataTag CSV.{0}{1}", vbNewLine, ex.Message), My.Resources.Resources.MessageBoxCAption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
             ' This runs whether or not the import failed, so rows added before an error still
@@ -144,7 +144,7 @@ Partial Public Class MatchForm
                     Next
                 End Using
             Catch ex As Exception
-                LogMessage(LogType.DataTagExportError, ex.Message)
+                LogMessage(LogMessageType.DataTagExportError, ex.Message)
                 MessageBox.Show(String.Format("Error: Unable to export DataTag CSV.{0}{1}", vbNewLine, ex.Message), My.Resources.Resources.MessageBoxCAption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
         End If
@@ -167,7 +167,7 @@ Partial Public Class MatchForm
                     Loop
                 End Using
             Catch ex As Exception
-                LogMessage(LogType.VideoTagImportError, ex.Message)
+                LogMessage(LogMessageType.VideoTagImportError, ex.Message)
                 MessageBox.Show(String.Format("Error: Unable to import selected VideoTag CSV.{0}{1}", vbNewLine, ex.Message), My.Resources.Resources.MessageBoxCAption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
             FillVideoTags()
@@ -193,7 +193,7 @@ Partial Public Class MatchForm
                     Next
                 End Using
             Catch ex As Exception
-                LogMessage(LogType.VideoTagExportError, ex.Message)
+                LogMessage(LogMessageType.VideoTagExportError, ex.Message)
                 MessageBox.Show(String.Format("Error: Unable to export VideoTag CSV.{0}{1}", vbNewLine, ex.Message), My.Resources.Resources.MessageBoxCAption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
         End If

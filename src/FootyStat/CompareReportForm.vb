@@ -146,7 +146,7 @@ Public Class CompareReportForm
         Catch ex As Exception
             ' Only the message is logged. The viewer keeps whatever had been bound before the
             ' failure.
-            LogMessage(ErrorLevel.Exception, ex.Message)
+            LogMessage(LogMessageType.Exception, ex.Message)
         End Try
 
     End Sub

@@ -211,17 +211,17 @@ Partial Public Class MatchForm
     Private Sub PowerChanged(sender As Object, e As PowerModeChangedEventArgs)
         If e.Mode = PowerModes.Resume Then
 
-            LogModule.LogMessage(LogEventType.Notification, "Power Changed - Resume")
+            LogModule.LogMessage(LogMessageType.Notification, "Power Changed - Resume")
 
         ElseIf e.Mode = PowerModes.Suspend Then
 
-            LogModule.LogMessage(LogEventType.Notification, "Power Changed - Suspend")
+            LogModule.LogMessage(LogMessageType.Notification, "Power Changed - Suspend")
             ' Suspend drops the network connection. Resume only logs and does not reconnect.
             Disconnect(False)
 
         Else
 
-            LogModule.LogMessage(LogEventType.Notification, "Power Changed - " & e.Mode)
+            LogModule.LogMessage(LogMessageType.Notification, "Power Changed - " & e.Mode)
 
         End If
     End Sub
@@ -432,7 +432,7 @@ Partial Public Class MatchForm
                 SetButtonStates()
 
             Catch ex As Exception
-                LogModule.LogMessage(LogEventType.Error, ex.Message)
+                LogModule.LogMessage(LogMessageType.Error, ex.Message)
             End Try
         End If
     End Sub
@@ -451,7 +451,7 @@ Partial Public Class MatchForm
                 SetButtonStates()
                 SpacePress()
             Catch ex As Exception
-                LogModule.LogMessage(LogEventType.Error, ex.Message)
+                LogModule.LogMessage(LogMessageType.Error, ex.Message)
             End Try
 
             'Save the match, then delete the backup file.
@@ -464,7 +464,7 @@ Partial Public Class MatchForm
                     File.Delete(Path.Combine(GlobalSettings.MatchFileDirectory, "Backup" & My.Resources.MatchFileExtension))
                 End If
             Catch ex As Exception
-                LogModule.LogMessage(LogEventType.Error, ex.Message)
+                LogModule.LogMessage(LogMessageType.Error, ex.Message)
             End Try
 
             Try
@@ -480,7 +480,7 @@ Partial Public Class MatchForm
                     ScoreboardForm.ShowDialog()
                 End If
             Catch ex As Exception
-                LogModule.LogMessage(LogEventType.Error, ex.Message)
+                LogModule.LogMessage(LogMessageType.Error, ex.Message)
             End Try
         End If
     End Sub
@@ -511,7 +511,7 @@ Partial Public Class MatchForm
                 SetButtonStates()
                 SpacePress()
             Catch ex As Exception
-                LogModule.LogMessage(LogEventType.Error, ex.Message)
+                LogModule.LogMessage(LogMessageType.Error, ex.Message)
             End Try
         End If
     End Sub

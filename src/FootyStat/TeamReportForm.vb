@@ -88,7 +88,7 @@ Public Class TeamReportForm
         Catch ex As Exception
             ' Any failure, including a list view with fewer than two rows, is only logged and the
             ' viewer stays cleared.
-            LogMessage(LogEntryType.ErrorMessage, ex.Message)
+            LogMessage(LogMessageType.ErrorMessage, ex.Message)
         End Try
     End Sub
 

@@ -21,7 +21,7 @@ Partial Public Class MatchForm
                     PlayerMatchReportForm.Show()
                 Else
                     'Send player data
-                    SendNetworkMessage(MessageCode.HomePlayer, Format(DirectCast(sender, Button).Tag, "00"))
+                    SendNetworkMessage(NetworkMessage.HomePlayer, Format(DirectCast(sender, Button).Tag, "00"))
                     ' Tag is the player's MatchID and indexes Players directly.
                     DoHomePlayer(GlobalMatch.HomeTeam.Players(CInt(DirectCast(sender, Button).Tag)), False)
                 End If
@@ -54,7 +54,7 @@ Partial Public Class MatchForm
                        _playerFieldStart.X = GlobalMatch.HomeTeam.Players(CInt(DirectCast(sender, Button).Tag)).FieldLocation.X And _
                        _playerFieldStart.Y = GlobalMatch.HomeTeam.Players(CInt(DirectCast(sender, Button).Tag)).FieldLocation.Y Then
 
-                        SendNetworkMessage(MessageCode.HomePlayerField, Format(DirectCast(sender, Button).Tag, "00")) 'Send player data
+                        SendNetworkMessage(NetworkMessage.HomePlayerField, Format(DirectCast(sender, Button).Tag, "00")) 'Send player data
                         DoHomePlayerField(GlobalMatch.HomeTeam.Players(CInt(DirectCast(sender, Button).Tag)), False)
                     End If
 
@@ -233,14 +233,14 @@ Partial Public Class MatchForm
                         ' The payload is "1" plus both IDs padded to two digits, always player1
                         ' first. For example, 7 and 12 give "10712". IDs of 100 or more add
                         ' digits.
-                        SendNetworkMessage(MessageCode.HomeSwitch, 1 & Format(player1.MatchID, "00") & Format(player2.MatchID, "00")) 'Send substitute message and wait for confirmation
+                        SendNetworkMessage(NetworkMessage.MatchPlayerSwitch, 1 & Format(player1.MatchID, "00") & Format(player2.MatchID, "00")) 'Send substitute message and wait for confirmation
                     Else
                         'Nothing, do nothing
                         Exit Sub
                     End If
                 ElseIf GlobalMatch.CurrentQuarter > 0 And player2.Status = FTLibrary.Player.PlayerStatus.Substitute Then
                     If Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted with [{1}]{2}Do you want to continue?", player1.ToString, player2.ToString, vbCrLf), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
-                        SendNetworkMessage(MessageCode.HomeSwitch, 1 & Format(player1.MatchID, "00") & Format(player2.MatchID, "00")) 'Send substitute message and wait for confirmation
+                        SendNetworkMessage(NetworkMessage.MatchPlayerSwitch, 1 & Format(player1.MatchID, "00") & Format(player2.MatchID, "00")) 'Send substitute message and wait for confirmation
                     Else
                         'Nothing, do nothing
                         Exit Sub

@@ -41,7 +41,7 @@ Partial Public Class MatchForm
                         ' The payload is "2" followed by both MatchIDs padded to two digits, so
                         ' MatchIDs 5 and 12 give "20512". Player order stays player1 then player2
                         ' whichever of the two is the substitute.
-                        SendNetworkMessage(NetworkMessageConstants.AwaySwitchPlayer, String.Concat(2, Format(player1.MatchID, "00"), Format(player2.MatchID, "00")))
+                        SendNetworkMessage(NetworkMessage.MatchPlayerSwitch, String.Concat(2, Format(player1.MatchID, "00"), Format(player2.MatchID, "00")))
 
                     Else
 
@@ -53,7 +53,7 @@ Partial Public Class MatchForm
 
                     If MessageBox.Show(String.Format("[{0}] will be substituted with [{1}]" & vbCrLf & "Do you want to continue?", player1.ToString, player2.ToString), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
 
-                        SendNetworkMessage(NetworkMessageConstants.AwaySwitchPlayer, String.Concat(2, Format(player1.MatchID, "00"), Format(player2.MatchID, "00")))
+                        SendNetworkMessage(NetworkMessage.MatchPlayerSwitch, String.Concat(2, Format(player1.MatchID, "00"), Format(player2.MatchID, "00")))
 
                     Else
 
@@ -212,7 +212,7 @@ Partial Public Class MatchForm
         Catch ex As Exception
 
             ' Any exception is only logged, and steps already completed are not rolled back.
-            LogMessage(LogMessages.DoAwayPlayerSwitchError, ex.Message)
+            LogMessage(LogMessageType.DoAwayPlayerSwitchError, ex.Message)
 
         End Try
 
@@ -253,7 +253,7 @@ Partial Public Class MatchForm
 
             Catch ex As Exception
 
-                LogMessage(LogMessages.DoAwayPlayerRotationError, ex.Message)
+                LogMessage(LogMessageType.DoAwayPlayerRotationError, ex.Message)
 
             End Try
 
@@ -367,7 +367,7 @@ Partial Public Class MatchForm
 
             Catch ex As Exception
 
-                LogMessage(LogMessages.UndoAwayPlayerSwitchError, ex.Message)
+                LogMessage(LogMessageType.UndoAwayPlayerSwitchError, ex.Message)
 
             End Try
 
@@ -402,7 +402,7 @@ Partial Public Class MatchForm
 
         Catch ex As Exception
 
-            LogMessage(LogMessages.DoAwayPlayerToFieldError, ex.Message)
+            LogMessage(LogMessageType.DoAwayPlayerToFieldError, ex.Message)
 
         End Try
 
@@ -445,7 +445,7 @@ Partial Public Class MatchForm
 
             Catch ex As Exception
 
-                LogMessage(LogMessages.DoAwayPlayerToFieldFromBenchError, ex.Message)
+                LogMessage(LogMessageType.DoAwayPlayerToFieldFromBenchError, ex.Message)
 
             End Try
 
@@ -487,7 +487,7 @@ Partial Public Class MatchForm
 
             Catch ex As Exception
 
-                LogMessage(LogMessages.DoAwayPlayerToFieldFromSubstituteError, ex.Message)
+                LogMessage(LogMessageType.DoAwayPlayerToFieldFromSubstituteError, ex.Message)
 
             End Try
 
@@ -519,7 +519,7 @@ Partial Public Class MatchForm
 
         Catch ex As Exception
 
-            LogMessage(LogMessages.UndoAwayPlayerToFieldError, ex.Message)
+            LogMessage(LogMessageType.UndoAwayPlayerToFieldError, ex.Message)
 
         End Try
 
@@ -579,7 +579,7 @@ Partial Public Class MatchForm
 
             Catch ex As Exception
 
-                LogMessage(LogMessages.UndoAwayPlayerToFieldFromBenchError, ex.Message)
+                LogMessage(LogMessageType.UndoAwayPlayerToFieldFromBenchError, ex.Message)
 
             End Try
 
@@ -632,7 +632,7 @@ Partial Public Class MatchForm
 
             Catch ex As Exception
 
-                LogMessage(LogMessages.UndoAwayPlayerToFieldFromSubstituteError, ex.Message)
+                LogMessage(LogMessageType.UndoAwayPlayerToFieldFromSubstituteError, ex.Message)
 
             End Try
 
@@ -666,7 +666,7 @@ Partial Public Class MatchForm
 
         Catch ex As Exception
 
-            LogMessage(LogMessages.DoAwayPlayerToBenchError, ex.Message)
+            LogMessage(LogMessageType.DoAwayPlayerToBenchError, ex.Message)
 
         End Try
 

@@ -49,7 +49,7 @@ Namespace Interchange
 
 					' Send command only to opposition. Don't send to self (refreshed then removed).
 
-					SendNetworkMessage(MatchNetworkMessageType.AwayFieldPlayerMove, Format(CType(sender, Button).Tag, "00") _
+					SendNetworkMessage(NetworkMessage.AwayFieldPlayerMove, Format(CType(sender, Button).Tag, "00") _
 									   & location.X.ToString.PadLeft(4, "0"c) _
 									   & location.Y.ToString.PadLeft(4, "0"c))
 
@@ -94,7 +94,7 @@ Namespace Interchange
 			Catch ex As Exception
 				' Errors are logged and not rethrown, so a bad Tag or lookup ends the drop
 				' quietly.
-				LogMessage(My.Resources.LogMessages.ArrangePlayersError, ex.Message)
+				LogMessage(LogMessageType.ArrangePlayersError, ex.Message)
 			End Try
 
 		End Sub
@@ -356,7 +356,7 @@ Namespace Interchange
 			Handles HomePlayerPanelCloseButton.Click, HomePositionPlayerPanelCloseButton.Click, FieldPlayerPanelCloseButton.Click
 
 			' Linked devices are told to clear the switch list before it is cleared here.
-			SendNetworkMessage(MatchNetworkMessageType.ClearHomeFieldPlayerSwitchList, "")
+			SendNetworkMessage(NetworkMessage.ClearHomeFieldPlayerSwitchList, "")
 			ClearHomeFieldRotations()
 
 		End Sub
@@ -619,7 +619,7 @@ Namespace Interchange
 
 				' Inform opposition if any and update home players.
 
-				SendNetworkMessage(MatchNetworkMessageType.ChangeHomePlayerInjuryStatus, CType(1, Byte) _
+				SendNetworkMessage(NetworkMessage.MatchPlayerInjuryStatus, CType(1, Byte) _
 								   & Format(_homeFieldSwitchList(0), "00") _
 								   & CType(sel, Byte))
 

@@ -119,7 +119,7 @@ Partial Public Class MatchForm
                     Next
                 End If
             Catch ex As Exception
-                LogMessage(MessageType.ProgramLog, ex.Message)
+                LogMessage(LogMessageType.ProgramLog, ex.Message)
             End Try
         End If
     End Sub
@@ -186,13 +186,13 @@ Partial Public Class MatchForm
             Select Case CType(sender, LinkLabel).Tag
                 Case "Midfield"
                     ' send network message
-                    SendNetworkMessage(NetworkMessageType.HomePositionSwitch, 1 & Format(GlobalMatch.HomeTeam.FieldSwitchID, "00") & 1)
+                    SendNetworkMessage(NetworkMessage.HomePositionSwitch, 1 & Format(GlobalMatch.HomeTeam.FieldSwitchID, "00") & 1)
                 Case "Back"
                     ' send network message
-                    SendNetworkMessage(NetworkMessageType.HomePositionSwitch, 1 & Format(GlobalMatch.HomeTeam.FieldSwitchID, "00") & 2)
+                    SendNetworkMessage(NetworkMessage.HomePositionSwitch, 1 & Format(GlobalMatch.HomeTeam.FieldSwitchID, "00") & 2)
                 Case "Forward"
                     ' send network message
-                    SendNetworkMessage(NetworkMessageType.HomePositionSwitch, 1 & Format(GlobalMatch.HomeTeam.FieldSwitchID, "00") & 3)
+                    SendNetworkMessage(NetworkMessage.HomePositionSwitch, 1 & Format(GlobalMatch.HomeTeam.FieldSwitchID, "00") & 3)
             End Select
             ClearHomeFieldRotations()
             SortHomePositionPlayers()

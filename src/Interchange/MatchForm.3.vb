@@ -45,7 +45,7 @@ Partial Public Class MatchForm
                         NetworkServer.NetworkServerModule.StopServer()
                         ' The controls go back to the Undefined state only after the server has
                         ' stopped, so the menu offers starting again.
-                        UpdateNetworkControls(NetworkType.Undefined)
+                        UpdateNetworkControls(ControlMode.NetworkDisconnect)
 
                     End If
 
@@ -61,7 +61,7 @@ Partial Public Class MatchForm
                         NetworkModule.Disconnect(True)
                         ' Undefined is the same state used after stopping the server, so
                         ' disconnecting also leaves no network mode selected.
-                        UpdateNetworkControls(NetworkType.Undefined)
+                        UpdateNetworkControls(ControlMode.NetworkDisconnect)
 
                     End If
 

@@ -39,7 +39,7 @@ Partial Public Class MatchForm
                         HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorMatchPercentColumn.Index).Text = CalcPercent(homePlayer.MatchTime, GlobalMatch.MatchTime, True)
                     End If
                 Catch ex As Exception
-                    If _homeLogTimerError Then LogModule.LogMessage(enuLogMessage.TickHomePlayersError, ex.Message)
+                    If _homeLogTimerError Then LogModule.LogMessage(LogMessageType.TickHomePlayersError, ex.Message)
                 End Try
             Next
         End If
@@ -102,7 +102,7 @@ Partial Public Class MatchForm
                     TickHomePlayerAlert(homePlayer)
                 End If
             Catch ex As Exception
-                If _homeLogTimerError Then LogModule.LogMessage(enuLogMessage.TickHomeFieldPlayerError, ex.Message)
+                If _homeLogTimerError Then LogModule.LogMessage(LogMessageType.TickHomeFieldPlayerError, ex.Message)
             End Try
         End If
     End Sub
@@ -139,7 +139,7 @@ Partial Public Class MatchForm
                     TickHomePlayerAlert(homePlayer)
                 End If
             Catch ex As Exception
-                If _homeLogTimerError Then LogModule.LogMessage(enuLogMessage.TickHomeBenchPlayerError, ex.Message)
+                If _homeLogTimerError Then LogModule.LogMessage(LogMessageType.TickHomeBenchPlayerError, ex.Message)
             End Try
         End If
     End Sub
@@ -193,7 +193,7 @@ Partial Public Class MatchForm
                 If homePlayer.Status = enuPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldMatchPercentColumn.Index).BackColor = percentageColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchMatchPercentColumn.Index).BackColor = percentageColour
                 If homePlayer.IsMonitored Then HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorMatchPercentColumn.Index).BackColor = percentageColour
             Catch ex As Exception
-                If _homeLogTimerError Then LogModule.LogMessage(enuLogMessage.TickHomePlayerAlertError, ex.Message)
+                If _homeLogTimerError Then LogModule.LogMessage(LogMessageType.TickHomePlayerAlertError, ex.Message)
             End Try
         End If
     End Sub
@@ -255,7 +255,7 @@ Partial Public Class MatchForm
                     Loop
                 End If
             Catch ex As Exception
-                If _awayLogTimerError Then LogModule.LogMessage(enuLogMessage.TickAwayTeamError, ex.Message)
+                If _awayLogTimerError Then LogModule.LogMessage(LogMessageType.TickAwayTeamError, ex.Message)
             End Try
         End If
     End Sub
@@ -289,7 +289,7 @@ Partial Public Class MatchForm
                         AwayMonitorListView.Items(awayPlayer.MonitorListID).SubItems(AwayMonitorMatchPercentColumn.Index).Text = CalcPercent(awayPlayer.MatchTime, GlobalMatch.MatchTime, True)
                     End If
                 Catch ex As Exception
-                    If _awayLogTimerError Then LogModule.LogMessage(enuLogMessage.TickAwayPlayersError, ex.Message)
+                    If _awayLogTimerError Then LogModule.LogMessage(LogMessageType.TickAwayPlayersError, ex.Message)
                 End Try
             Next
         End If

@@ -95,7 +95,7 @@ Public Class PositionReportForm
         Catch ex As Exception
 
             'Log the error
-            LogMessage(LogTypeEnum.Error_, ex.Message)
+            LogMessage(LogMessageType.Error_, ex.Message)
 
         End Try
 

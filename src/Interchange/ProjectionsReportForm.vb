@@ -100,7 +100,7 @@ Public Class ProjectionsReportForm
 
         Catch ex As Exception
 
-            LogMessage(Severity.Fatal, ex.Message)
+            LogMessage(LogMessageType.Fatal, ex.Message)
 
         End Try
 

@@ -73,7 +73,7 @@ Public Class RotationBreakdownReportForm
 			MainReport.LocalReport.DisplayName = "Rotation Breakdown - LanmeRel"
 			MainReport.Refresh()
 		Catch ex As Exception
-			LogMessage(LogEventID.REPORT_ERROR, ex.Message)
+			LogMessage(LogMessageType.REPORT_ERROR, ex.Message)
 		End Try
 	End Sub
 

@@ -114,7 +114,7 @@ Module NetworkServerModule
                     End If
             End Select
         Catch ex As Exception
-            LogModule.LogMessage(ErrorMessage.ErrorRecordID.DisconnectClient, ex.Message)
+            LogModule.LogMessage(LogMessageType.DisconnectClient, ex.Message)
         End Try
     End Sub
 
@@ -156,7 +156,7 @@ Module NetworkServerModule
 
             MessageBox.Show("Server stopped. All clients have been disconnected.", My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         Catch ex As Exception
-            LogModule.LogMessage(ErrorMessage.ErrorRecordID.StopServer, ex.Message)
+            LogModule.LogMessage(LogMessageType.StopServer, ex.Message)
         End Try
     End Sub
 
@@ -167,7 +167,7 @@ Module NetworkServerModule
             _serverThread = Nothing
             _messageThread = Nothing
         Catch ex As Exception
-            LogModule.LogMessage(ErrorMessage.ErrorRecordID.SetToNothing, ex.Message)
+            LogModule.LogMessage(LogMessageType.SetToNothing, ex.Message)
         End Try
     End Sub
 
@@ -182,7 +182,7 @@ Module NetworkServerModule
             _serverSocket = New TcpListener(IPAddress.Any, GlobalSettings.PortNumber)
             _serverSocket.Start()
         Catch ex As Exception
-            LogModule.LogMessage(ErrorMessage.ErrorRecordID.StartServer, ex.Message)
+            LogModule.LogMessage(LogMessageType.StartServer, ex.Message)
         End Try
 
         ' Start listening for clients
@@ -199,7 +199,7 @@ Module NetworkServerModule
                         End If
                     End SyncLock
                 Catch ex As Exception
-                    LogModule.LogMessage(ErrorMessage.ErrorRecordID.AcceptClientSynclocked, ex.Message)
+                    LogModule.LogMessage(LogMessageType.AcceptClientSynclocked, ex.Message)
                 End Try
 
                 ' Accept the Tcp connection from a client
@@ -214,7 +214,7 @@ Module NetworkServerModule
                     Dim clientStream As New BinaryFormatter
                     clientStream.Serialize(serverSocket.GetStream, GlobalMatch)
                 Catch ex As Exception
-                    LogModule.LogMessage(ErrorMessage.ErrorRecordID.SerializeGlobalMatch, ex.Message)
+                    LogModule.LogMessage(LogMessageType.SerializeGlobalMatch, ex.Message)
                 End Try
 
                 ' Send the client's ID number
@@ -225,7 +225,7 @@ Module NetworkServerModule
                     clientStream.Write(sentBuffer, 0, sentBuffer.Length)
                     clientStream.Flush()
                 Catch ex As Exception
-                    LogModule.LogMessage(ErrorMessage.ErrorRecordID.SendClientID, ex.Message)
+                    LogModule.LogMessage(LogMessageType.SendClientID, ex.Message)
                 End Try
 
                 ' Start a thread to attend to the client
@@ -234,7 +234,7 @@ Module NetworkServerModule
                     _clientList.Add(newClient)
                     newClient.StartClient(serverSocket, _nextClientID, _clientTable)
                 Catch ex As Exception
-                    LogModule.LogMessage(ErrorMessage.ErrorRecordID.NewClientClass, ex.Message)
+                    LogModule.LogMessage(LogMessageType.NewClientClass, ex.Message)
                 End Try
 
                 ' Increase the client count
@@ -250,7 +250,7 @@ Module NetworkServerModule
                         End If
                 End Select
             Catch ex As Exception
-                LogModule.LogMessage(ErrorMessage.ErrorRecordID.AcceptClient, ex.Message)
+                LogModule.LogMessage(LogMessageType.AcceptClient, ex.Message)
             End Try
         End While
     End Sub
@@ -313,10 +313,10 @@ Module NetworkServerModule
                     ' The client is no longer connected to the server so disconnect it
                     DisconnectClient(CInt(currentClient.Key))
                     ' Log the error
-                    LogModule.LogMessage(ErrorMessage.ErrorRecordID.BroadcastMessageIOException, ex.Message)
+                    LogModule.LogMessage(LogMessageType.BroadcastMessageIOException, ex.Message)
                 Catch ex As Exception
                     ' Log the error
-                    LogModule.LogMessage(ErrorMessage.ErrorRecordID.BroadcastMessage, ex.Message)
+                    LogModule.LogMessage(LogMessageType.BroadcastMessage, ex.Message)
                 End Try
             End If
         End While
@@ -405,7 +405,7 @@ Module NetworkServerModule
                 _clientSocket.Close()
                 _endThread = True
             Catch ex As Exception
-                LogModule.LogMessage(ErrorMessage.ErrorRecordID.StopClient, ex.Message)
+                LogModule.LogMessage(LogMessageType.StopClient, ex.Message)
             End Try
         End Sub
 
@@ -421,7 +421,7 @@ Module NetworkServerModule
                 Dim newThread As New Thread(AddressOf HandleMessage)
                 newThread.Start()
             Catch ex As Exception
-                LogModule.LogMessage(ErrorMessage.ErrorRecordID.StartClient, ex.Message)
+                LogModule.LogMessage(LogMessageType.StartClient, ex.Message)
             End Try
         End Sub
 
@@ -474,7 +474,7 @@ Module NetworkServerModule
                             End If
                     End Select
                 Catch ex As Exception
-                    LogModule.LogMessage(ErrorMessage.ErrorRecordID.ClientHandleMessage, ex.Message)
+                    LogModule.LogMessage(LogMessageType.ClientHandleMessage, ex.Message)
                     If ex.Message.Contains("An established connection was aborted by the software in your host machine") Or ex.Message.Contains("The operation is not allowed on non-connected sockets") Or ex.Message.Contains("Unable to read data from the transport connection") Or ex.Message.Contains("Conversion from string") Then
                         ' Remove the client from the client table
                         _endThread = True
