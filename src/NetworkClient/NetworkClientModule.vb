@@ -63,7 +63,6 @@ Module NetworkClientModule
                     Exit Sub
                 End If
             End SyncLock
-            SetToNothing()
 
             Select Case MyNetworkType
                 Case NetworkType.Server
@@ -75,6 +74,8 @@ Module NetworkClientModule
                         InterchangeFormThread.UpdateNetworkControls(ControlMode.NetworkDisconnect)
                     End If
             End Select
+            ' Cleared after the controls are updated, which show Reconnect only while this is a client
+            SetToNothing()
 
             If GlobalSettings.AutoReconnect = True And manualDisconnect = False Then
                 ReconnectForm.ShowDialog()
@@ -160,9 +161,11 @@ Module NetworkClientModule
                 If FootyStatFormThread IsNot Nothing Then
                     FootyStatFormThread.Reconnect()
                     FootyStatFormThread.UpdateNetworkControls(ControlMode.NetworkConnect)
+                    SendNetworkMessage(NetworkMessage.InitialiseClient, NetworkType.FootyStatClient)
                 ElseIf InterchangeFormThread IsNot Nothing Then
                     InterchangeFormThread.Reconnect()
                     InterchangeFormThread.UpdateNetworkControls(ControlMode.NetworkConnect)
+                    SendNetworkMessage(NetworkMessage.InitialiseClient, NetworkType.InterchangeClient)
                 Else
                     Call ShowMatchForm(True)
                 End If
