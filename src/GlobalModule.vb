@@ -505,7 +505,7 @@ Module GlobalModule
 
             ' On-field status is read from the first timeline entry of the player's record for the
             ' adjusted quarter.
-            If GlobalMatch.Team(teamType).Players(matchTimeline.Player.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+            If GlobalMatch.Team(teamType).Players(matchTimeline.Player.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
 
                 matchTimeline.Player.QuarterTime += seconds
 
@@ -534,7 +534,7 @@ Module GlobalModule
 
                 ' On-field status is read from the adjusted quarter, not from currQtr, for every
                 ' quarter in the range.
-                If GlobalMatch.Team(teamType).Players(matchTimeline.Player.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+                If GlobalMatch.Team(teamType).Players(matchTimeline.Player.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
 
                     matchTimeline.Player.MatchTime += seconds
 
@@ -555,7 +555,7 @@ Module GlobalModule
 
                 matchInjury.QuarterTime += seconds
 
-                If GlobalMatch.Team(teamType).Players(matchInjury.Player.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+                If GlobalMatch.Team(teamType).Players(matchInjury.Player.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
 
                     matchInjury.Player.QuarterTime += seconds
 
@@ -574,7 +574,7 @@ Module GlobalModule
             ' match time includes the adjusted quarter.
             If (matchInjury.Quarter >= quarter) Then
 
-                If GlobalMatch.Team(teamType).Players(matchInjury.Player.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+                If GlobalMatch.Team(teamType).Players(matchInjury.Player.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
 
                     matchInjury.Player.MatchTime += seconds
 
@@ -594,7 +594,7 @@ Module GlobalModule
 
             For Each matchPlayer In matchGoal.Players
 
-                If GlobalMatch.Team(teamType).Players(matchPlayer.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+                If GlobalMatch.Team(teamType).Players(matchPlayer.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
 
                     matchPlayer.QuarterTime += seconds
 
@@ -614,7 +614,7 @@ Module GlobalModule
         For currQtr = quarter To GlobalMatch.CurrentQuarter
             For Each matchGoal In GlobalMatch.Team(teamType).Quarter(currQtr).GoalList
                 For Each matchPlayer In matchGoal.Players
-                    If GlobalMatch.Team(teamType).Players(matchPlayer.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+                    If GlobalMatch.Team(teamType).Players(matchPlayer.MatchID).Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
 
                         matchPlayer.MatchTime += seconds
 
@@ -635,7 +635,7 @@ Module GlobalModule
             matchPlayerTimeline = teamPlayer.Quarter(quarter).Timeline(0)
             matchPlayerTimeline.Length += seconds
 
-            If teamPlayer.Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+            If teamPlayer.Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
 
                 matchPlayerQuarter = teamPlayer.Quarter(quarter)
                 matchPlayerQuarter.Time += seconds
@@ -650,7 +650,7 @@ Module GlobalModule
                 ' Entries with zero QuarterTime are left at zero and do not shift.
                 If matchPlayerTimeline.QuarterTime > 0 Then
                     matchPlayerTimeline.QuarterTime += seconds
-                    If teamPlayer.Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+                    If teamPlayer.Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
                         matchPlayerTimeline.FieldTime += seconds
                     Else
                         matchPlayerTimeline.BenchTime += seconds
@@ -671,7 +671,7 @@ Module GlobalModule
                         ' when MatchTime is positive.
                         If currQtr <> quarter Or matchPlayerTimeline.QuarterTime > 0 Then
 
-                            If teamPlayer.Quarter(quarter).Timeline(0).Status = FTLibrary.Status.Onfield Then
+                            If teamPlayer.Quarter(quarter).Timeline(0).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
                                 matchPlayerTimeline.MatchFieldTime += seconds
                             Else
                                 matchPlayerTimeline.MatchBenchTime += seconds

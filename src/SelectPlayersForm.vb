@@ -377,10 +377,10 @@ NewTitle:
         ' become substitutes. Otherwise, with substitute rules on and 19 or more players, only the
         ' last one does.
         If GlobalMatch.NABCup And GlobalMatch.HomeTeam.Players.Count = 26 Then
-            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 1).Status = InterchangeStatus.Substitute1
-            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 2).Status = InterchangeStatus.Substitute1
+            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 1).Status = MatchPlayer.MatchPlayerStatus.Substitute
+            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 2).Status = MatchPlayer.MatchPlayerStatus.Substitute
         ElseIf GlobalMatch.SubstituteRules And GlobalMatch.HomeTeam.Players.Count >= 19 Then
-            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 1).Status = InterchangeStatus.Substitute1
+            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 1).Status = MatchPlayer.MatchPlayerStatus.Substitute
         End If
     End Sub
 
@@ -404,10 +404,10 @@ NewTitle:
             End If
         Next
         If GlobalMatch.NABCup And GlobalMatch.AwayTeam.Players.Count = 26 Then
-            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 1).Status = InterchangeStatus.Substitute1
-            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 2).Status = InterchangeStatus.Substitute1
+            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 1).Status = MatchPlayer.MatchPlayerStatus.Substitute
+            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 2).Status = MatchPlayer.MatchPlayerStatus.Substitute
         ElseIf GlobalMatch.SubstituteRules And GlobalMatch.AwayTeam.Players.Count >= 19 Then
-            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 1).Status = InterchangeStatus.Substitute1
+            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 1).Status = MatchPlayer.MatchPlayerStatus.Substitute
         End If
     End Sub
 
@@ -415,9 +415,9 @@ NewTitle:
         ' Positions 0 to 17 give 18 players who start on the field. Position 18 and beyond start
         ' on the bench.
         If matchID <= 17 Then
-            Return InterchangeStatus.OnField
+            Return MatchPlayer.MatchPlayerStatus.Field
         Else
-            Return InterchangeStatus.BenchStart
+            Return MatchPlayer.MatchPlayerStatus.Bench
         End If
     End Function
 

@@ -77,7 +77,7 @@ Public Class GoalReportForm
                     '=== For the current goal, seperate players who were ON COURT from those who were ON THE BENCH ===
                     For Each matchPlayerExtended In matchGoal.Players
 
-                        If matchPlayerExtended.Status = FTLibrary.RotationLibrary.MatchStatus.OnCourt Then
+                        If matchPlayerExtended.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
                             goalPlayers.Add(matchPlayerExtended)
                         Else
                             benchPlayers.Add(matchPlayerExtended)

@@ -156,7 +156,7 @@ Partial Public Class MatchForm
 
 
                     ' add player to the field panel
-                    If player.Status = Status.Field Then
+                    If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
 
                         ' add the player to the field panel
                         FieldFieldPanel.Controls.Add(homeFieldPlayerButton(player.MatchID))
@@ -179,7 +179,7 @@ Partial Public Class MatchForm
                     SetHomePlayerControlLocation(player)
 
                     ' add player into home field listview
-                    If player.Status = Status.Field Then
+                    If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
 
                         ' add player into home field listview
                         AddHomePlayerToFieldListView(player)
@@ -404,7 +404,7 @@ Partial Public Class MatchForm
                         ' Field rows restart at 00:00 quarter time, with no bench time and 100% of
                         ' the quarter played. FieldListID must still match the row position, which
                         ' the add and remove methods maintain.
-                        Case Status.Field
+                        Case MatchPlayer.MatchPlayerStatus.Field
                             HomeFieldListView.Items(player.FieldListID).SubItems(HomeFieldQuarterColumn.Index).Text = "00:00"
                             HomeFieldListView.Items(player.FieldListID).SubItems(HomeFieldBenchColumn.Index).Text = String.Empty
                             HomeFieldListView.Items(player.FieldListID).SubItems(HomeFieldQuarterPercentColumn.Index).Text = "100%"
@@ -412,7 +412,7 @@ Partial Public Class MatchForm
                             Exit Select
 
                             ' set the bench time values
-                        Case Status.Bench, Status.Reserve
+                        Case MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute
                             ' Bench and reserve rows restart with no quarter time, 00:00 on the
                             ' bench and 0%.
                             HomeBenchListView.Items(player.BenchListID).SubItems(HomeBenchQuarterColumn.Index).Text = String.Empty
@@ -470,7 +470,7 @@ Partial Public Class MatchForm
 
 
                     ' if the player is not on the field
-                    If player.Status > Status.Field Then
+                    If player.Status > MatchPlayer.MatchPlayerStatus.Field Then
                         ' Every status ordered after Field counts as off the field here, the same
                         ' test the bench list removal uses for bench rows.
                         GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).EndingBench.Add(GetMatchPlayerExtended(player))
@@ -611,7 +611,7 @@ Partial Public Class MatchForm
 
 
             For Each obj In GlobalMatch.HomeTeam.Players
-                If obj.Status = Status.Field And obj.FieldListID > player.FieldListID Then
+                If obj.Status = MatchPlayer.MatchPlayerStatus.Field And obj.FieldListID > player.FieldListID Then
                     obj.FieldListID -= 1
                 End If
             Next
@@ -664,7 +664,7 @@ Partial Public Class MatchForm
 
 
             For Each obj In GlobalMatch.HomeTeam.Players
-                If obj.Status > Status.Field And obj.BenchListID > player.BenchListID Then
+                If obj.Status > MatchPlayer.MatchPlayerStatus.Field And obj.BenchListID > player.BenchListID Then
                     obj.BenchListID -= 1
                 End If
             Next
@@ -748,7 +748,7 @@ Partial Public Class MatchForm
                 Dim rotationItem As ListViewItem
 
                 ' create new item
-                If player.Status = Status.Field Then
+                If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                     ' The name is built without the number because the number has its own first
                     ' column.
                     rotationItem = New ListViewItem(New String(2) {player.Number, player.FullName(GlobalSettings.PlayerNameDisplayMode, False),

@@ -38,12 +38,12 @@ Partial Class MatchForm
                     ' Only fit players get status and alert colours; a field player with no alert
                     ' keeps the AliceBlue default.
                     Select Case homePlayer.InjuryStatus
-                        Case InjuryStatusType.Fit
+                        Case MatchPlayerInjuryStatus.Unassigned
                             Select Case homePlayer.Status
-                                Case PlayerStatusType.Bench
+                                Case MatchPlayer.MatchPlayerStatus.Bench
                                     backColour = ColourModule.BenchColour
                                     foreColour = ColourModule.BenchForeColour
-                                Case PlayerStatusType.Substitute
+                                Case MatchPlayer.MatchPlayerStatus.Substitute
                                     If homePlayer.IsSubstituted Then
                                         backColour = ColourModule.SubstitutedColour
                                         foreColour = ColourModule.SubstitutedForeColour
@@ -64,26 +64,26 @@ Partial Class MatchForm
                                     'Manual alert
                                     backColour = ColourModule.AlertColour
                                     foreColour = ColourModule.AlertForeColour
-                                ElseIf homePlayer.Status = PlayerStatusType.Field And homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldAlert(homePlayer.CurrentTime) Then
+                                ElseIf homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field And homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldAlert(homePlayer.CurrentTime) Then
                                     backColour = ColourModule.AlertColour
                                     foreColour = ColourModule.AlertForeColour
-                                ElseIf homePlayer.Status = PlayerStatusType.Field And homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldWarning(homePlayer.CurrentTime) Then
+                                ElseIf homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field And homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldWarning(homePlayer.CurrentTime) Then
                                     backColour = ColourModule.WarningColour
                                     foreColour = ColourModule.WarningForeColour
-                                ElseIf homePlayer.Status = PlayerStatusType.Bench And homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsReadyToGo(homePlayer.CurrentTime) Then
+                                ElseIf homePlayer.Status = MatchPlayer.MatchPlayerStatus.Bench And homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsReadyToGo(homePlayer.CurrentTime) Then
                                     backColour = ColourModule.ReadyToGoColour
                                     foreColour = ColourModule.ReadyToGoForeColour
                                 End If
                             End If
-                        Case InjuryStatusType.Assessing
+                        Case MatchPlayerInjuryStatus.Assessing
                             backColour = ColourModule.AssessingColour
                             foreColour = ColourModule.AssessingForeColour
                             playerImage = My.Resources.InjuredIcon
-                        Case InjuryStatusType.Injured
+                        Case MatchPlayerInjuryStatus.Injured
                             backColour = ColourModule.InjuryColour
                             foreColour = ColourModule.InjuryForeColour
                             playerImage = My.Resources.InjuredIcon
-                        Case InjuryStatusType.PermanentlyIceOut
+                        Case MatchPlayerInjuryStatus.Iced
                             backColour = ColourModule.IcedColour
                             foreColour = ColourModule.IcedForeColour
                             playerImage = My.Resources.InjuredIcon
@@ -117,12 +117,12 @@ Partial Class MatchForm
                 ' must index existing rows, otherwise the exception is logged and the monitor row
                 ' and borders are left unchanged.
                 Select Case homePlayer.Status
-                    Case PlayerStatusType.Field
+                    Case MatchPlayer.MatchPlayerStatus.Field
                         HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldNumberColumn.Index).BackColor = backColour
                         HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldNumberColumn.Index).ForeColor = foreColour
                         HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldNameColumn.Index).BackColor = backColour
                         HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldNameColumn.Index).ForeColor = foreColour
-                    Case PlayerStatusType.Bench, PlayerStatusType.Substitute
+                    Case MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute
                         HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchNumberColumn.Index).BackColor = backColour
                         HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchNumberColumn.Index).ForeColor = foreColour
                         HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchNameColumn.Index).BackColor = backColour
@@ -187,7 +187,7 @@ Partial Class MatchForm
                 ' reserve row count will not match the buttons placed there. It relies on the
                 ' numeric order of the enums: every status from Bench upward with an InjuryStatus
                 ' of 2 or more counts as a reserve.
-                If player.Status = PlayerStatusType.Substitute Or (player.Status >= PlayerStatusType.Bench And player.InjuryStatus >= 2) Then
+                If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status >= MatchPlayer.MatchPlayerStatus.Bench And player.InjuryStatus >= 2) Then
                     reserves += 1
                     Continue For
                 End If
@@ -196,21 +196,21 @@ Partial Class MatchForm
                 ' button stays in its previous cell.
                 Select Case player.Settings.Position
                     Case "Midfield"
-                        If player.Status = PlayerStatusType.Field Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             vertMid += 1
-                        ElseIf player.Status = PlayerStatusType.Bench Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
                             vertMidSub += 1
                         End If
                     Case "Back"
-                        If player.Status = PlayerStatusType.Field Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             vertBack += 1
-                        ElseIf player.Status = PlayerStatusType.Bench Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
                             vertBackSub += 1
                         End If
                     Case "Forward"
-                        If player.Status = PlayerStatusType.Field Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             vertFor += 1
-                        ElseIf player.Status = PlayerStatusType.Bench Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
                             vertForSub += 1
                         End If
                 End Select
@@ -297,7 +297,7 @@ Partial Class MatchForm
             Dim reserveVertCount As Integer = vertMaxField + vertMaxSub + 1
             For Each player As MatchPlayer In playerList
                 ' Same reserve test as in the counting loop above; the two must change together.
-                If player.Status = PlayerStatusType.Substitute Or (player.Status >= PlayerStatusType.Bench And player.InjuryStatus >= 2) Then
+                If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status >= MatchPlayer.MatchPlayerStatus.Bench And player.InjuryStatus >= 2) Then
                     ' Reserves fill columns 0, 1 and 2 in turn, then wrap to the next row.
                     HomePositionLayoutPanel.SetCellPosition(homePositionPlayerButton(player.MatchID), New TableLayoutPanelCellPosition(reserveHorzCount, reserveVertCount))
                     If reserveHorzCount = 2 Then
@@ -310,28 +310,28 @@ Partial Class MatchForm
                 End If
                 Select Case player.Settings.Position
                     Case "Midfield"
-                        If player.Status = PlayerStatusType.Field Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             ' Column 0 holds Midfield, 1 Back and 2 Forward, for both field and
                             ' bench rows.
                             HomePositionLayoutPanel.SetCellPosition(homePositionPlayerButton(player.MatchID), New TableLayoutPanelCellPosition(0, vertMidCount))
                             vertMidCount += 1
-                        ElseIf player.Status = PlayerStatusType.Bench Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
                             HomePositionLayoutPanel.SetCellPosition(homePositionPlayerButton(player.MatchID), New TableLayoutPanelCellPosition(0, vertMidSubCount))
                             vertMidSubCount += 1
                         End If
                     Case "Back"
-                        If player.Status = PlayerStatusType.Field Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             HomePositionLayoutPanel.SetCellPosition(homePositionPlayerButton(player.MatchID), New TableLayoutPanelCellPosition(1, vertBackCount))
                             vertBackCount += 1
-                        ElseIf player.Status = PlayerStatusType.Bench Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
                             HomePositionLayoutPanel.SetCellPosition(homePositionPlayerButton(player.MatchID), New TableLayoutPanelCellPosition(1, vertBackSubCount))
                             vertBackSubCount += 1
                         End If
                     Case "Forward"
-                        If player.Status = PlayerStatusType.Field Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             HomePositionLayoutPanel.SetCellPosition(homePositionPlayerButton(player.MatchID), New TableLayoutPanelCellPosition(2, vertForCount))
                             vertForCount += 1
-                        ElseIf player.Status = PlayerStatusType.Bench Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
                             HomePositionLayoutPanel.SetCellPosition(homePositionPlayerButton(player.MatchID), New TableLayoutPanelCellPosition(2, vertForSubCount))
                             vertForSubCount += 1
                         End If
@@ -391,13 +391,13 @@ Partial Class MatchForm
             ' Rows are chosen by status as in SetHomePlayerColours; any other status leaves the
             ' lists unchanged.
             Select Case player.Status
-                Case PlayerStatusType.Field
+                Case MatchPlayer.MatchPlayerStatus.Field
                     HomeFieldListView.Items(player.FieldListID).SubItems(HomeFieldCurrentColumn.Index).BackColor = Color.Cornsilk
                     HomeFieldListView.Items(player.FieldListID).SubItems(HomeFieldQuarterColumn.Index).BackColor = Color.Transparent
                     HomeFieldListView.Items(player.FieldListID).SubItems(HomeFieldQuarterPercentColumn.Index).BackColor = Color.AntiqueWhite
                     HomeFieldListView.Items(player.FieldListID).SubItems(HomeFieldMatchColumn.Index).BackColor = Color.Transparent
                     HomeFieldListView.Items(player.FieldListID).SubItems(HomeFieldMatchPercentColumn.Index).BackColor = Color.LemonChiffon
-                Case PlayerStatusType.Bench, PlayerStatusType.Substitute
+                Case MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute
                     HomeBenchListView.Items(player.BenchListID).SubItems(HomeBenchCurrentColumn.Index).BackColor = Color.Cornsilk
                     HomeBenchListView.Items(player.BenchListID).SubItems(HomeBenchQuarterColumn.Index).BackColor = Color.Transparent
                     HomeBenchListView.Items(player.BenchListID).SubItems(HomeBenchQuarterPercentColumn.Index).BackColor = Color.AntiqueWhite
@@ -556,7 +556,7 @@ Partial Class MatchForm
 
                     ' BringToFront keeps a field button above other controls in FieldFieldPanel.
                     ' The button is added to its panel before SetAwayPlayerControlLocation runs.
-                    If player.Status = PlayerStatusType.Field Then
+                    If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                         FieldFieldPanel.Controls.Add(awayFieldPlayerButton(player.MatchID))
                         awayFieldPlayerButton(player.MatchID).BringToFront()
                     Else
@@ -565,7 +565,7 @@ Partial Class MatchForm
                     SetAwayPlayerControlLocation(player)
 
                     ' Every status other than Field goes to the bench list.
-                    If player.Status = PlayerStatusType.Field Then
+                    If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                         AddAwayPlayerToFieldListView(player)
                     Else
                         AddAwayPlayerToBenchListView(player)

@@ -49,7 +49,7 @@ Partial Public Class MatchForm
                     ' when the button has not moved since the drag began. A click that ends a real
                     ' drag is ignored here. Or does not short-circuit, so every operand is
                     ' evaluated.
-                    If GlobalMatch.HomeTeam.Players(CInt(DirectCast(sender, Button).Tag)).Status > FTLibrary.Player.PlayerStatus.Field Or _
+                    If GlobalMatch.HomeTeam.Players(CInt(DirectCast(sender, Button).Tag)).Status > FTLibrary.MatchPlayer.MatchPlayerStatus.Field Or _
                        GlobalSettings.Interchange.LockFieldDrag Or _
                        _playerFieldStart.X = GlobalMatch.HomeTeam.Players(CInt(DirectCast(sender, Button).Tag)).FieldLocation.X And _
                        _playerFieldStart.Y = GlobalMatch.HomeTeam.Players(CInt(DirectCast(sender, Button).Tag)).FieldLocation.Y Then
@@ -95,7 +95,7 @@ Partial Public Class MatchForm
 
                 ' The position labels apply only to field and bench players. The label for the
                 ' current position is disabled.
-                If playerItem.Status < FTLibrary.Player.PlayerStatus.Substitute Then
+                If playerItem.Status < FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute Then
                     'Enable Link Labels
                     HomePositionMidfieldLinkLabel.Enabled = Not playerItem.Settings.Position = "Midfield"
                     HomePositionBackLinkLabel.Enabled = Not playerItem.Settings.Position = "Back"
@@ -116,7 +116,7 @@ Partial Public Class MatchForm
                 'Remove the highlighting
                 SetHomePlayerColours(playerItem, True)
 
-            ElseIf playerItem.Status > FTLibrary.Player.PlayerStatus.Field And _
+            ElseIf playerItem.Status > FTLibrary.MatchPlayer.MatchPlayerStatus.Field And _
              playerItem.Status = GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.FieldSwitchID).Status Then 'Both players are on the bench Or substitute
 
                 ' Saved before the reset because it indexes the other selected player.
@@ -141,8 +141,8 @@ Partial Public Class MatchForm
 
                 'Check not received via network or window doesn't exist, player is substitute and quarter has been played and both players are substitutes - this is to prevent double upadtes during live-match system processing
                 If networkMessage And GlobalMatch.CurrentQuarter > 0 And _
-                    (playerItem.Status = FTLibrary.Player.PlayerStatus.Substitute Or _
-                     GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.FieldSwitchID).Status = FTLibrary.Player.PlayerStatus.Substitute) Then Exit Sub
+                    (playerItem.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute Or _
+                     GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.FieldSwitchID).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute) Then Exit Sub
 
                 ' False lets the prompt appear. Relayed substitutions during play have already
                 ' exited above, so only a local click prompts.
@@ -226,7 +226,7 @@ Partial Public Class MatchForm
             If ignoreSubstitutePrompt = False Then 'Only check for substitutions when requested
 
                 'MessageBox the user asking for confirmation to continue as playerItem will be substituted, then send network message to all other sub windows
-                If GlobalMatch.CurrentQuarter > 0 And player1.Status = FTLibrary.Player.PlayerStatus.Substitute Then
+                If GlobalMatch.CurrentQuarter > 0 And player1.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute Then
                     ' Button2 makes Cancel the default, so Enter does not substitute. The outgoing
                     ' player is named first, so the order flips in the branch below.
                     If Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted with [{1}]{2}Do you want to continue?", player2.ToString, player1.ToString, vbCrLf), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
@@ -238,7 +238,7 @@ Partial Public Class MatchForm
                         'Nothing, do nothing
                         Exit Sub
                     End If
-                ElseIf GlobalMatch.CurrentQuarter > 0 And player2.Status = FTLibrary.Player.PlayerStatus.Substitute Then
+                ElseIf GlobalMatch.CurrentQuarter > 0 And player2.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute Then
                     If Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted with [{1}]{2}Do you want to continue?", player1.ToString, player2.ToString, vbCrLf), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
                         SendNetworkMessage(MessageCode.HomeSwitch, 1 & Format(player1.MatchID, "00") & Format(player2.MatchID, "00")) 'Send substitute message and wait for confirmation
                     Else
@@ -258,22 +258,22 @@ Partial Public Class MatchForm
             AddUndoRotation("Home")
 
             'Check that injuryStatus -> To Bench or Substitute
-            If player2.Status = FTLibrary.Player.PlayerStatus.Field And _
-               player1.InjuryStatus >= FTLibrary.Player.PlayerInjuryStatus.Other Then 'If the substitute is an interchange player and is being injury status changed, then they are no longer injured
+            If player2.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field And _
+               player1.InjuryStatus >= FTLibrary.MatchPlayerInjuryStatus.Injured Then 'If the substitute is an interchange player and is being injury status changed, then they are no longer injured
 
                 'Set playerItem pevious status to normal
-                player1.InjuryStatus = FTLibrary.Player.PlayerInjuryStatus.Normal
+                player1.InjuryStatus = FTLibrary.MatchPlayerInjuryStatus.Unassigned
 
                 'Add event and line chart entry for injured status changing back to normal
                 If GlobalMatch.InProgress Or GlobalMatch.IsPaused = True Then
                     GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent)
                 End If
 
-            ElseIf player1.Status = FTLibrary.Player.PlayerStatus.Field And _
-                   player2.InjuryStatus >= FTLibrary.Player.PlayerInjuryStatus.Other Then 'If the substitute is an injured player and is being injury status changed, then the playerItem is no longer injured
+            ElseIf player1.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field And _
+                   player2.InjuryStatus >= FTLibrary.MatchPlayerInjuryStatus.Injured Then 'If the substitute is an injured player and is being injury status changed, then the playerItem is no longer injured
 
                 'Set playerItem pevious status to normal
-                player2.InjuryStatus = FTLibrary.Player.PlayerInjuryStatus.Normal
+                player2.InjuryStatus = FTLibrary.MatchPlayerInjuryStatus.Unassigned
 
                 'Add event and line chart entry for injured status changing back to normal
                 If GlobalMatch.InProgress Or GlobalMatch.IsPaused = True Then
@@ -288,15 +288,15 @@ Partial Public Class MatchForm
             Dim playerRotationColour As Color = player1.Settings.RotationColour
 
             Select Case player2.Status
-                Case FTLibrary.Player.PlayerStatus.Field : DoHomePlayerToField(player1)
-                Case FTLibrary.Player.PlayerStatus.Bench : DoHomePlayerToBench(player1)
-                Case FTLibrary.Player.PlayerStatus.Substitute : DoHomePlayerToSubstitute(player1)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Field : DoHomePlayerToField(player1)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Bench : DoHomePlayerToBench(player1)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute : DoHomePlayerToSubstitute(player1)
             End Select
 
             Select Case switchPos
-                Case FTLibrary.Player.PlayerStatus.Field : DoHomePlayerToField(player2)
-                Case FTLibrary.Player.PlayerStatus.Bench : DoHomePlayerToBench(player2)
-                Case FTLibrary.Player.PlayerStatus.Substitute : DoHomePlayerToSubstitute(player2)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Field : DoHomePlayerToField(player2)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Bench : DoHomePlayerToBench(player2)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute : DoHomePlayerToSubstitute(player2)
             End Select
 
             'Update the position
@@ -313,17 +313,17 @@ Partial Public Class MatchForm
             ' This uses the statuses after the switch, so the player now on the field is PlayerOn.
             ' It records only while the match is in progress, not when paused. A field-to-field
             ' swap records nothing.
-            If GlobalMatch.InProgress And (player1.Status > FTLibrary.Player.PlayerStatus.Field Or player2.Status > FTLibrary.Player.PlayerStatus.Field) Then
+            If GlobalMatch.InProgress And (player1.Status > FTLibrary.MatchPlayer.MatchPlayerStatus.Field Or player2.Status > FTLibrary.MatchPlayer.MatchPlayerStatus.Field) Then
                 Dim goalRotation As New MatchTeamGoalRotation
                 goalRotation.Time = GlobalMatch.CurrentTime
 
-                If player1.Status = FTLibrary.Player.PlayerStatus.Field Then
+                If player1.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
                     goalRotation.PlayerOn = player1.MatchID
                 Else
                     goalRotation.PlayerOff = player1.MatchID
                 End If
 
-                If player2.Status = FTLibrary.Player.PlayerStatus.Field Then
+                If player2.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
                     goalRotation.PlayerOn = player2.MatchID
                 Else
                     goalRotation.PlayerOff = player2.MatchID
@@ -394,8 +394,8 @@ Partial Public Class MatchForm
             For Each item In undoItem.Players
 
                 'Only process the event for players that have been switched, or these under the event that has been moved to bench or substitute
-                If item.Status = FTLibrary.Player.PlayerStatus.Field And GlobalMatch.HomeTeam.Players(item.MatchID).Status > FTLibrary.Player.PlayerStatus.Field Or _
-                   item.Status > FTLibrary.Player.PlayerStatus.Field And GlobalMatch.HomeTeam.Players(item.MatchID).Status = FTLibrary.Player.PlayerStatus.Field Then
+                If item.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field And GlobalMatch.HomeTeam.Players(item.MatchID).Status > FTLibrary.MatchPlayer.MatchPlayerStatus.Field Or _
+                   item.Status > FTLibrary.MatchPlayer.MatchPlayerStatus.Field And GlobalMatch.HomeTeam.Players(item.MatchID).Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
 
                     'Keep the event counter going
                     eventCounter += 1
@@ -407,7 +407,7 @@ Partial Public Class MatchForm
                     GlobalMatch.HomeTeam.Players(item.MatchID).Quarter(GlobalMatch.CurrentQuarter).Time = item.QuarterTime
 
                     'Undo the status time and modify the quarter statistics
-                    If item.Status = FTLibrary.Player.PlayerStatus.Field Then
+                    If item.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field Then
                         ' Players who were on the field before the switch keep accruing quarter
                         ' and position time for the elapsed span.
                         GlobalMatch.HomeTeam.Players(item.MatchID).Quarter(GlobalMatch.CurrentQuarter).Time = _
@@ -433,9 +433,9 @@ Partial Public Class MatchForm
                 'Undo player to quarter status
                 Select Case item.Status
                     ' The player returns to the status held before the switch.
-                    Case FTLibrary.Player.PlayerStatus.Field : UndoHomePlayerToField(GlobalMatch.HomeTeam.Players(item.MatchID))
-                    Case FTLibrary.Player.PlayerStatus.Bench : UndoHomePlayerToBench(GlobalMatch.HomeTeam.Players(item.MatchID))
-                    Case FTLibrary.Player.PlayerStatus.Substitute : UndoHomePlayerToSubstitute(GlobalMatch.HomeTeam.Players(item.MatchID))
+                    Case FTLibrary.MatchPlayer.MatchPlayerStatus.Field : UndoHomePlayerToField(GlobalMatch.HomeTeam.Players(item.MatchID))
+                    Case FTLibrary.MatchPlayer.MatchPlayerStatus.Bench : UndoHomePlayerToBench(GlobalMatch.HomeTeam.Players(item.MatchID))
+                    Case FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute : UndoHomePlayerToSubstitute(GlobalMatch.HomeTeam.Players(item.MatchID))
                 End Select
 
                 'Restore the position and rotation colour
@@ -491,13 +491,13 @@ Partial Public Class MatchForm
         Try
 
             Select Case player.Status
-                Case FTLibrary.Player.PlayerStatus.Bench : DoHomePlayerToFieldFromBench(player)
-                Case FTLibrary.Player.PlayerStatus.Substitute : DoHomePlayerToFieldFromSubstitute(player)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Bench : DoHomePlayerToFieldFromBench(player)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute : DoHomePlayerToFieldFromSubstitute(player)
             End Select
 
             ' Set after the helper because the Select above branches on the old status. A field
             ' player gets no move, only this assignment.
-            player.Status = FTLibrary.Player.PlayerStatus.Field
+            player.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field
 
         Catch ex As Exception
             LogMessage(131, ex.Message)
@@ -596,11 +596,11 @@ Partial Public Class MatchForm
         Try
 
             Select Case player.Status
-                Case FTLibrary.Player.PlayerStatus.Bench : UndoHomePlayerToFieldFromBench(player)
-                Case FTLibrary.Player.PlayerStatus.Substitute : UndoHomePlayerToFieldFromSubstitute(player)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Bench : UndoHomePlayerToFieldFromBench(player)
+                Case FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute : UndoHomePlayerToFieldFromSubstitute(player)
             End Select
 
-            player.Status = FTLibrary.Player.PlayerStatus.Field
+            player.Status = FTLibrary.MatchPlayer.MatchPlayerStatus.Field
 
         Catch ex As Exception
             LogMessage(135, ex.Message)

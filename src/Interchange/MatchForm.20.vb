@@ -67,11 +67,11 @@ Namespace Interchange
                         Case UndoType.InjuryLimitIced
                             ' The prompt appears only when the player is Iced or LimitReached. Any
                             ' other status is undone without asking. Network undos never prompt.
-                            If (GlobalMatch.Team(_undoList(_undoList.Count - 1).Team).Players(_undoList(_undoList.Count - 1).Players(0).MatchID).InjuryStatus = InjuryStatusType.Iced) And isNetworkMessage = False Then
+                            If (GlobalMatch.Team(_undoList(_undoList.Count - 1).Team).Players(_undoList(_undoList.Count - 1).Players(0).MatchID).InjuryStatus = MatchPlayerInjuryStatus.Injured) And isNetworkMessage = False Then
                                 If MessageBox.Show(String.Format("The injury flag will be removed from [{0}].{1}Do you want to continue?", GlobalMatch.Team(_undoList(_undoList.Count - 1).Team).Players(_undoList(_undoList.Count - 1).Players(0).MatchID).ToString, vbNewLine), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
                                     Exit Sub
                                 End If
-                            ElseIf (GlobalMatch.Team(_undoList(_undoList.Count - 1).Team).Players(_undoList(_undoList.Count - 1).Players(0).MatchID).InjuryStatus = InjuryStatusType.LimitReached) And isNetworkMessage = False Then
+                            ElseIf (GlobalMatch.Team(_undoList(_undoList.Count - 1).Team).Players(_undoList(_undoList.Count - 1).Players(0).MatchID).InjuryStatus = MatchPlayerInjuryStatus.Iced) And isNetworkMessage = False Then
                                 If MessageBox.Show(String.Format("The iced/limit reached flag will be removed from [{0}].{1}Do you want to continue?", GlobalMatch.Team(_undoList(_undoList.Count - 1).Team).Players(_undoList(_undoList.Count - 1).Players(0).MatchID).ToString, vbNewLine), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
                                     Exit Sub
                                 End If
@@ -136,10 +136,10 @@ Namespace Interchange
                 Select Case undoItem.Team
                     Case "Home"
                         ' This check must run before the status is overwritten below. Only
-                        ' statuses at or above Iced in InjuryStatusType's order drop the last
+                        ' statuses at or above Injured in MatchPlayerInjuryStatus's order drop the last
                         ' Injuries entry, so reordering that enum changes which undos touch the
                         ' list.
-                        If GlobalMatch.HomeTeam.Players(undoItem.Players(0).MatchID).InjuryStatus >= InjuryStatusType.Iced Then
+                        If GlobalMatch.HomeTeam.Players(undoItem.Players(0).MatchID).InjuryStatus >= MatchPlayerInjuryStatus.Injured Then
                             GlobalMatch.HomeTeam.Injuries.RemoveAt(GlobalMatch.HomeTeam.Injuries.Count - 1)
                         End If
 
@@ -162,7 +162,7 @@ Namespace Interchange
                         SetHomePlayerColours(GlobalMatch.HomeTeam.Players(undoItem.Players(0).MatchID), True)
                         SortHomeFieldBenchPlayers()
                     Case "Away"
-                        If GlobalMatch.AwayTeam.Players(undoItem.Players(0).MatchID).InjuryStatus >= InjuryStatusType.Iced Then
+                        If GlobalMatch.AwayTeam.Players(undoItem.Players(0).MatchID).InjuryStatus >= MatchPlayerInjuryStatus.Injured Then
                             GlobalMatch.AwayTeam.Injuries.RemoveAt(GlobalMatch.AwayTeam.Injuries.Count - 1)
                         End If
 
@@ -197,7 +197,7 @@ Namespace Interchange
                 ' Only players marked OnField in the goal's player snapshot lose a goal. They are
                 ' matched to team players by MatchID, and the search stops at the first match.
                 For Each exPlayer As MatchPlayerExtended In homeMatchGoal.Players
-                    If exPlayer.Status = MatchPlayerStatusType.OnField Then
+                    If exPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
                         For Each Player As MatchPlayer In GlobalMatch.HomeTeam.Players
                             If Player.MatchID = exPlayer.MatchID Then
                                 If homeMatchGoal.GoalFor Then
@@ -219,7 +219,7 @@ Namespace Interchange
                     Dim awayMatchGoal As MatchTeamGoal = GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last
 
                     For Each exPlayer As MatchPlayerExtended In awayMatchGoal.Players
-                        If exPlayer.Status = MatchPlayerStatusType.OnField Then
+                        If exPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             For Each Player As MatchPlayer In GlobalMatch.AwayTeam.Players
                                 If Player.MatchID = exPlayer.MatchID Then
                                     If awayMatchGoal.GoalFor Then
@@ -338,7 +338,7 @@ Namespace Interchange
                 _playerFieldDrag = False
 
                 ' Check player has moved
-                If Not _playerFieldStart.X = 0 And Not _playerFieldStart.Y = 0 And (Not _playerFieldStart.X = GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).FieldLocation.X Or Not _playerFieldStart.Y = GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).FieldLocation.Y) And GlobalMatch.HomeTeam.Players(CInt(CType(sender, Button).Tag)).Status = MatchPlayerStatusType.OnField Then
+                If Not _playerFieldStart.X = 0 And Not _playerFieldStart.Y = 0 And (Not _playerFieldStart.X = GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).FieldLocation.X Or Not _playerFieldStart.Y = GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).FieldLocation.Y) And GlobalMatch.HomeTeam.Players(CInt(CType(sender, Button).Tag)).Status = MatchPlayer.MatchPlayerStatus.Field Then
                     ' This is reached only when neither start coordinate is 0, the location
                     ' differs from the start, and the player is OnField. A start with X or Y of 0
                     ' counts as no drag.

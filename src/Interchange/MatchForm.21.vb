@@ -27,7 +27,7 @@ Namespace Interchange
 
 				' VB And/Or evaluate every operand, so the player lookup by Tag runs even when the
 				' start point fails the test. A start with either coordinate at zero counts as no
-				' drag. The move is handled only if the player has moved and its Status is None.
+				' drag. The move is handled only if the player has moved and its Status is Field.
 				If Not _playerFieldStart.X = 0 And Not _playerFieldStart.Y = 0 _
 					And _
 					(_playerFieldStart.X <> GlobalMatch.AwayTeam.Players(CType(CType(sender, Button).Tag, Integer)). _
@@ -37,7 +37,7 @@ Namespace Interchange
 						Y <> _
 					GlobalMatch.AwayTeam.Players(CType(CType(sender, Button).Tag, Integer)).FieldLocation.Y) _
 					And _
-					GlobalMatch.AwayTeam.Players(CType(CType(sender, Button).Tag, Integer)).Status = PlayerStatus.None Then
+					GlobalMatch.AwayTeam.Players(CType(CType(sender, Button).Tag, Integer)).Status = MatchPlayer.MatchPlayerStatus.Field Then
 
 					' Redraw the background line.
 
@@ -555,7 +555,7 @@ Namespace Interchange
 				If sel = sta Then
 					' Do nothing (triggered manually).
 					Exit Sub
-				ElseIf sel = PlayerStatus.Injured Then
+				ElseIf sel = MatchPlayerInjuryStatus.Injured Then
 					' Checks run in this order, so a move from Injured straight to Iced shows only
 					' the Iced question. Button2 makes Cancel the default, so pressing Enter keeps
 					' the old status.
@@ -565,21 +565,21 @@ Namespace Interchange
 						CType(sender, ComboBox).SelectedIndex = sta
 						Exit Sub
 					End If
-				ElseIf sel = PlayerStatus.Iced Then
+				ElseIf sel = MatchPlayerInjuryStatus.Iced Then
 					If MessageBox.Show("This will flag [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "] as iced/limit reached." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
 						CType(sender, ComboBox).SelectedIndex = sta
 						Exit Sub
 					End If
-				ElseIf sta = PlayerStatus.Injured Then
+				ElseIf sta = MatchPlayerInjuryStatus.Injured Then
 					If MessageBox.Show("The injury flag will be removed from [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "]." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
 						CType(sender, ComboBox).SelectedIndex = sta
 						Exit Sub
 					End If
-				ElseIf sta = PlayerStatus.Iced Then
+				ElseIf sta = MatchPlayerInjuryStatus.Iced Then
 					If MessageBox.Show("The iced/limit reached flag will be removed from [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "]." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
@@ -591,7 +591,7 @@ Namespace Interchange
 				' A new injury record is added on every change into Injured, Iced or any higher
 				' value, including Injured to Iced. It stores the quarter and clock at the moment
 				' of the change.
-				If sel >= PlayerStatus.Injured Then
+				If sel >= MatchPlayerInjuryStatus.Injured Then
 
 					GlobalMatch.HomeTeam.Injuries.Add(New MatchPlayerInjury())
 					GlobalMatch.HomeTeam.Injuries(GlobalMatch.HomeTeam.Injuries.Count - 1).Player = _
@@ -611,8 +611,8 @@ Namespace Interchange
 				' Register a change event for the injury status. This propagates updates to rosters and
 				' lineup reports, works with round robins and tracks changes in the eventlogs for in game substitutions.
 
-				If (((sel >= PlayerStatus.Injured And sta < PlayerStatus.Injured) Or _
-					(sel < PlayerStatus.Injured And sta >= PlayerStatus.Injured)) And _
+				If (((sel >= MatchPlayerInjuryStatus.Injured And sta < MatchPlayerInjuryStatus.Injured) Or _
+					(sel < MatchPlayerInjuryStatus.Injured And sta >= MatchPlayerInjuryStatus.Injured)) And _
 					(GlobalMatch.InProgress Or GlobalMatch.IsPaused)) Then _
 					GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent())
 

@@ -85,10 +85,10 @@ Partial Public Class MatchForm
                     ' Bench, C Field.
                     Dim newStatus As MatchPlayer.MatchPlayerStatus = If(switchIndex = _homeFieldSwitchList.Count - 1, playerOneStatus, GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex + 1)).Status)
                     ' Player is rotating onto the field and is injured
-                    If newStatus = MatchPlayer.MatchPlayerStatus.Field And GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex)).InjuryStatus >= MatchPlayer.MatchPlayerInjured.Report Then
+                    If newStatus = MatchPlayer.MatchPlayerStatus.Field And GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex)).InjuryStatus >= MatchPlayerInjuryStatus.Injured Then
                         ' Reaching Field clears an injury of Report or worse. The clearing event
                         ' is added only while the match is running or paused.
-                        GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex)).InjuryStatus = MatchPlayer.MatchPlayerInjured.No
+                        GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex)).InjuryStatus = MatchPlayerInjuryStatus.Unassigned
                         ' No need to set status to Field as it will be set below
 
                         ' If game in progress then add injury clear event
@@ -292,8 +292,8 @@ Partial Public Class MatchForm
                 For switchIndex As Integer = 0 To _awayFieldSwitchList.Count - 1
                     Dim newStatus As MatchPlayer.MatchPlayerStatus = If(switchIndex = _awayFieldSwitchList.Count - 1, playerOneStatus, GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex + 1)).Status)
                     ' Player is rotating onto the field and is injured
-                    If newStatus = MatchPlayer.MatchPlayerStatus.Field And GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).InjuryStatus >= MatchPlayer.MatchPlayerInjured.Report Then
-                        GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).InjuryStatus = MatchPlayer.MatchPlayerInjured.No
+                    If newStatus = MatchPlayer.MatchPlayerStatus.Field And GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).InjuryStatus >= MatchPlayerInjuryStatus.Injured Then
+                        GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).InjuryStatus = MatchPlayerInjuryStatus.Unassigned
                         ' No need to set status to Field as it will be set below
 
                         ' If game in progress then add injury clear event

@@ -47,7 +47,7 @@ Partial Public Class MatchForm
                 If GlobalMatch.RecordOppositionInterchange = False Then
                     Dim x As New List(Of MatchPlayer)
                     For Each p As MatchPlayer In GlobalMatch.HomeTeam.Players
-                        If p.Status = PlayerStatus.Rostered Then
+                        If p.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             ' apply weighting
                             Select Case p.Settings.RotationColour
                                 Case Color.Transparent

@@ -59,7 +59,7 @@ Partial Public Class MatchForm
             ' Buttons are looked up by MatchID. If one lookup fails, the catch ends the rest of
             ' that team's loop without notice.
             For Each p As MatchPlayer In GlobalMatch.HomeTeam.Players
-                If p.Status = EnumPlayerStatus.Field Then
+                If p.Status = MatchPlayer.MatchPlayerStatus.Field Then
                     ' Field buttons are 149/648 of the panel height wide and 11/250 of the panel
                     ' width tall, giving 149x44 at the base 1000x648.
                     homeFieldPlayerButton(p.MatchID).Size = New Size(FieldMainPanel.Height * (149 / 648), FieldMainPanel.Width * (11 / 250))
@@ -83,7 +83,7 @@ Partial Public Class MatchForm
         ' Same sizing as the home loop, for the away buttons.
         Try
             For Each p As MatchPlayer In GlobalMatch.AwayTeam.Players
-                If p.Status = EnumPlayerStatus.Field Then
+                If p.Status = MatchPlayer.MatchPlayerStatus.Field Then
                     awayFieldPlayerButton(p.MatchID).Size = New Size(FieldMainPanel.Height * (149 / 648), FieldMainPanel.Width * (11 / 250))
                     p.FieldLocation = New Point(FieldFieldPanel.Width * (awayFieldPlayerButton(p.MatchID).Left / GlobalMatch.FieldPanelSize.Width), FieldFieldPanel.Height * (awayFieldPlayerButton(p.MatchID).Top / GlobalMatch.FieldPanelSize.Height))
                 Else

@@ -23,7 +23,7 @@ Partial Public Class MatchForm
                     homePlayer.StatusTime += 1
 
                     ' Only the field path adds to quarter and position time.
-                    If homePlayer.Status = enuPlayerStatus.Field Then TickHomeFieldPlayer(homePlayer) Else TickHomeBenchPlayer(homePlayer)
+                    If homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then TickHomeFieldPlayer(homePlayer) Else TickHomeBenchPlayer(homePlayer)
 
                     ' The button arrays are indexed by MatchID, which must lie within their
                     ' bounds.
@@ -83,7 +83,7 @@ Partial Public Class MatchForm
 
                 ' Colours are applied only for an uninjured player with alerts enabled and the
                 ' alert system switched on. Otherwise the cells keep their last colour.
-                If homePlayer.InjuryStatus = enuInjuryStatus.Okay And homePlayer.Settings.DisableAlerts = False And GlobalSettings.Interchange.AlertSystem = True Then
+                If homePlayer.InjuryStatus = MatchPlayerInjuryStatus.Unassigned And homePlayer.Settings.DisableAlerts = False And GlobalSettings.Interchange.AlertSystem = True Then
                     ' Alert is tested before warning, so a value past both limits shows the alert
                     ' colour.
                     If homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldAlert(homePlayer.CurrentTime) Then
@@ -122,7 +122,7 @@ Partial Public Class MatchForm
 
                 If homePlayer.IsMonitored Then HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorBenchColumn.Index).Text = CalcMinutes(GlobalMatch.CurrentTime - homePlayer.Quarter(GlobalMatch.CurrentQuarter).Time, False)
 
-                If homePlayer.InjuryStatus = enuInjuryStatus.Okay And homePlayer.Settings.DisableAlerts = False And GlobalSettings.Interchange.AlertSystem = True Then
+                If homePlayer.InjuryStatus = MatchPlayerInjuryStatus.Unassigned And homePlayer.Settings.DisableAlerts = False And GlobalSettings.Interchange.AlertSystem = True Then
                     ' Ready-to-go also recolours the field button. The Else branch resets only the
                     ' list cells, not the button.
                     If homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsReadyToGo(homePlayer.CurrentTime) Then
@@ -154,10 +154,10 @@ Partial Public Class MatchForm
         Else
             Try
                 If homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsMinutesAlert(homePlayer.Quarter(GlobalMatch.CurrentQuarter).Time) Then
-                    If homePlayer.Status = enuPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldQuarterColumn.Index).BackColor = AlertColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchQuarterColumn.Index).BackColor = AlertColour
+                    If homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldQuarterColumn.Index).BackColor = AlertColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchQuarterColumn.Index).BackColor = AlertColour
                     If homePlayer.IsMonitored = True Then HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorQuarterColumn.Index).BackColor = AlertColour
                 ElseIf homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsMinutesWarning(homePlayer.Quarter(GlobalMatch.CurrentQuarter).Time) Then
-                    If homePlayer.Status = enuPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldQuarterColumn.Index).BackColor = WarningColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchQuarterColumn.Index).BackColor = WarningColour
+                    If homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldQuarterColumn.Index).BackColor = WarningColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchQuarterColumn.Index).BackColor = WarningColour
                     If homePlayer.IsMonitored = True Then HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorQuarterColumn.Index).BackColor = WarningColour
                 End If
 
@@ -171,14 +171,14 @@ Partial Public Class MatchForm
                 ElseIf homePlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsPercentWarning(CalcPercent(homePlayer.Quarter(GlobalMatch.CurrentQuarter).Time, GlobalMatch.CurrentTime, False)) Then
                     percentageColour = WarningColour
                 End If
-                If homePlayer.Status = enuPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldQuarterPercentColumn.Index).BackColor = percentageColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchQuarterPercentColumn.Index).BackColor = percentageColour
+                If homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldQuarterPercentColumn.Index).BackColor = percentageColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchQuarterPercentColumn.Index).BackColor = percentageColour
                 If homePlayer.IsMonitored = True Then HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorQuarterPercentColumn.Index).BackColor = percentageColour
 
                 If homePlayer.Settings.IsMinutesAlert(homePlayer.MatchTime) Then
-                    If homePlayer.Status = enuPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldMatchColumn.Index).BackColor = AlertColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchMatchColumn.Index).BackColor = AlertColour
+                    If homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldMatchColumn.Index).BackColor = AlertColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchMatchColumn.Index).BackColor = AlertColour
                     If homePlayer.IsMonitored = True Then HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorMatchColumn.Index).BackColor = AlertColour
                 ElseIf homePlayer.Settings.IsMinutesWarning(homePlayer.MatchTime) Then
-                    If homePlayer.Status = enuPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldMatchColumn.Index).BackColor = WarningColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchMatchColumn.Index).BackColor = WarningColour
+                    If homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldMatchColumn.Index).BackColor = WarningColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchMatchColumn.Index).BackColor = WarningColour
                     If homePlayer.IsMonitored = True Then HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorMatchColumn.Index).BackColor = WarningColour
                 End If
 
@@ -190,7 +190,7 @@ Partial Public Class MatchForm
                     percentageColour = WarningColour
                 End If
 
-                If homePlayer.Status = enuPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldMatchPercentColumn.Index).BackColor = percentageColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchMatchPercentColumn.Index).BackColor = percentageColour
+                If homePlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then HomeFieldListView.Items(homePlayer.FieldListID).SubItems(HomeFieldMatchPercentColumn.Index).BackColor = percentageColour Else HomeBenchListView.Items(homePlayer.BenchListID).SubItems(HomeBenchMatchPercentColumn.Index).BackColor = percentageColour
                 If homePlayer.IsMonitored Then HomeMonitorListView.Items(homePlayer.MonitorListID).SubItems(HomeMonitorMatchPercentColumn.Index).BackColor = percentageColour
             Catch ex As Exception
                 If _homeLogTimerError Then LogModule.LogMessage(enuLogMessage.TickHomePlayerAlertError, ex.Message)
@@ -279,7 +279,7 @@ Partial Public Class MatchForm
 
                     ' The status test runs after the counters are incremented, so both paths see
                     ' this tick's CurrentTime.
-                    If awayPlayer.Status = enuPlayerStatus.Field Then TickAwayFieldPlayer(awayPlayer) Else TickAwayBenchPlayer(awayPlayer)
+                    If awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then TickAwayFieldPlayer(awayPlayer) Else TickAwayBenchPlayer(awayPlayer)
 
                     awayFieldPlayerButton(awayPlayer.MatchID).Text = PlayerFieldButtonText(awayPlayer, DisplayNumberMenuItem.Checked)
 

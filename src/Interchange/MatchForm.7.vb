@@ -54,7 +54,7 @@ Partial Public Class MatchForm
                 ' Colouring and TickAwayPlayerAlert run only for a fit player with alerts enabled
                 ' both for the player and globally. Otherwise the cells keep whatever colour they
                 ' last had.
-                If awayPlayer.InjuryStatus = InjuryStatus.Fit And Not awayPlayer.Settings.DisableAlerts And GlobalSettings.Interchange.AlertSystem Then
+                If awayPlayer.InjuryStatus = MatchPlayerInjuryStatus.Unassigned And Not awayPlayer.Settings.DisableAlerts And GlobalSettings.Interchange.AlertSystem Then
 
                     ' The alert check comes before the warning check, so a player past both
                     ' thresholds shows the alert colour.
@@ -127,7 +127,7 @@ Partial Public Class MatchForm
                     AwayMonitorListView.Items(awayPlayer.MonitorListID).SubItems(AwayMonitorBenchColumn.Index).Text = CalcMinutes(GlobalMatch.CurrentTime - awayPlayer.Quarter(GlobalMatch.CurrentQuarter).Time, False)
                 End If
 
-                If awayPlayer.InjuryStatus = InjuryStatus.Fit And Not awayPlayer.Settings.DisableAlerts And GlobalSettings.Interchange.AlertSystem Then
+                If awayPlayer.InjuryStatus = MatchPlayerInjuryStatus.Unassigned And Not awayPlayer.Settings.DisableAlerts And GlobalSettings.Interchange.AlertSystem Then
 
                     ' Ready-to-go is judged on the player's CurrentTime against the current
                     ' quarter's settings.
@@ -179,7 +179,7 @@ Partial Public Class MatchForm
 
                 If awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsMinutesAlert(awayPlayer.Quarter(GlobalMatch.CurrentQuarter).Time) Then
 
-                    If awayPlayer.Status = LineupStatus.Starter Then
+                    If awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
                         AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldQuarterColumn.Index).BackColor = AlertColour
                     Else
                         AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchQuarterColumn.Index).BackColor = AlertColour
@@ -189,7 +189,7 @@ Partial Public Class MatchForm
 
                 ElseIf awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsMinutesWarning(awayPlayer.Quarter(GlobalMatch.CurrentQuarter).Time) Then
 
-                    If awayPlayer.Status = LineupStatus.Starter Then
+                    If awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
                         AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldQuarterColumn.Index).BackColor = WarningColour
                     Else
                         AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchQuarterColumn.Index).BackColor = WarningColour
@@ -211,7 +211,7 @@ Partial Public Class MatchForm
                     qperColor = WarningColour
                 End If
 
-                If awayPlayer.Status = LineupStatus.Starter Then
+                If awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
                     AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldQuarterPercentColumn.Index).BackColor = qperColor
                 Else
                     AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchQuarterPercentColumn.Index).BackColor = qperColor
@@ -223,7 +223,7 @@ Partial Public Class MatchForm
                 ' per-quarter settings.
                 If awayPlayer.Settings.IsMinutesAlert(awayPlayer.MatchTime) Then
 
-                    If awayPlayer.Status = LineupStatus.Starter Then
+                    If awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
                         AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldMatchColumn.Index).BackColor = AlertColour
                     Else
                         AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchMatchColumn.Index).BackColor = AlertColour
@@ -233,7 +233,7 @@ Partial Public Class MatchForm
 
                 ElseIf awayPlayer.Settings.IsMinutesWarning(awayPlayer.MatchTime) Then
 
-                    If awayPlayer.Status = LineupStatus.Starter Then
+                    If awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
                         AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldMatchColumn.Index).BackColor = WarningColour
                     Else
                         AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchMatchColumn.Index).BackColor = WarningColour
@@ -251,7 +251,7 @@ Partial Public Class MatchForm
                     matchperColor = WarningColour
                 End If
 
-                If awayPlayer.Status = LineupStatus.Starter Then
+                If awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
                     AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldMatchPercentColumn.Index).BackColor = matchperColor
                 Else
                     AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchMatchPercentColumn.Index).BackColor = matchperColor
@@ -298,7 +298,7 @@ Partial Public Class MatchForm
             ' CurrentQuarter is 0, and only under substitute rules.
             SubstituteContextItem.Visible = GlobalMatch.CurrentQuarter = 0 And GlobalMatch.SubstituteRules
 
-            SubstituteContextItem.Checked = contextPlayer.Status = LineupStatus.Substitute
+            SubstituteContextItem.Checked = contextPlayer.Status = MatchPlayer.MatchPlayerStatus.Substitute
 
             ' A manual alert needs a match in progress, plus either a trial certificate or an
             ' interchange level above NABL.
@@ -309,17 +309,17 @@ Partial Public Class MatchForm
             DisableAlertsContextItem.Checked = contextPlayer.Settings.DisableAlerts
 
             AssessingContextItem.Visible = GlobalMatch.Status <> "FULL TIME" And GlobalMatch.CurrentQuarter > 0
-            ' These tests depend on the LineupStatus ordering: Starter is below the other
-            ' statuses, so "> Starter" picks every non-starter. The same ordering is used by "<
+            ' These tests depend on the MatchPlayerStatus ordering: Field is below the other
+            ' statuses, so "> Field" picks every non-starter. The same ordering is used by "<
             ' Substitute" and ">= Bench" below.
-            InjuredContextItem.Visible = GlobalMatch.CurrentQuarter > 0 And contextPlayer.Status > LineupStatus.Starter
-            IcedUpContextItem.Visible = GlobalMatch.CurrentQuarter > 0 And contextPlayer.Status > LineupStatus.Starter
+            InjuredContextItem.Visible = GlobalMatch.CurrentQuarter > 0 And contextPlayer.Status > MatchPlayer.MatchPlayerStatus.Field
+            IcedUpContextItem.Visible = GlobalMatch.CurrentQuarter > 0 And contextPlayer.Status > MatchPlayer.MatchPlayerStatus.Field
 
-            AssessingContextItem.Checked = contextPlayer.InjuryStatus = InjuryStatus.Injured
-            InjuredContextItem.Checked = contextPlayer.InjuryStatus = InjuryStatus.Seriously
-            IcedUpContextItem.Checked = contextPlayer.InjuryStatus = InjuryStatus.IcedUp
+            AssessingContextItem.Checked = contextPlayer.InjuryStatus = MatchPlayerInjuryStatus.Assessing
+            InjuredContextItem.Checked = contextPlayer.InjuryStatus = MatchPlayerInjuryStatus.Injured
+            IcedUpContextItem.Checked = contextPlayer.InjuryStatus = MatchPlayerInjuryStatus.Iced
 
-            PositionContextItem.Visible = contextPlayer.Status < LineupStatus.Substitute And GlobalMatch.Status <> "FULL TIME"
+            PositionContextItem.Visible = contextPlayer.Status < MatchPlayer.MatchPlayerStatus.Substitute And GlobalMatch.Status <> "FULL TIME"
 
             PositionBackContextItem.Checked = contextPlayer.Settings.Position = "Back"
             PositionForwardContextItem.Checked = contextPlayer.Settings.Position = "Forward"
@@ -340,7 +340,7 @@ Partial Public Class MatchForm
 
             ContextMenuSeperator2.Visible = GlobalMatch.CurrentQuarter = 0 And GlobalMatch.SubstituteRules And GlobalMatch.Status <> "FULL TIME"
             ContextMenuSeperator3.Visible = GlobalMatch.Status <> "FULL TIME"
-            ContextMenuSeperator4.Visible = GlobalMatch.CurrentQuarter > 0 And (GlobalMatch.Status <> "FULL TIME" Or contextPlayer.Status >= LineupStatus.Bench)
+            ContextMenuSeperator4.Visible = GlobalMatch.CurrentQuarter > 0 And (GlobalMatch.Status <> "FULL TIME" Or contextPlayer.Status >= MatchPlayer.MatchPlayerStatus.Bench)
             ContextMenuSeperator5.Visible = GlobalMatch.Status <> "FULL TIME"
 
         Catch ex As Exception
@@ -363,7 +363,7 @@ Partial Public Class MatchForm
         ' Every non-starter is counted, including the clicked player if already on the bench. With
         ' 12 on the bench, moving one of them to the field is also refused.
         For Each benchPlayer As MatchPlayer In GlobalMatch.Team(_selectedContextType).Players
-            If benchPlayer.Status > LineupStatus.Starter Then benchSize += 1
+            If benchPlayer.Status > MatchPlayer.MatchPlayerStatus.Field Then benchSize += 1
         Next
 
         If benchSize >= 12 Then
@@ -373,7 +373,7 @@ Partial Public Class MatchForm
 
         Select Case _selectedContextType
             Case "Home"
-                If GlobalMatch.HomeTeam.Players(_selectedContextID).Status > LineupStatus.Starter Then
+                If GlobalMatch.HomeTeam.Players(_selectedContextID).Status > MatchPlayer.MatchPlayerStatus.Field Then
                     ' The button is resized before the move because the field location below uses
                     ' its new height. For a panel 800 high and 1000 wide, the button is 184 by 44.
                     homeFieldPlayerButton(_selectedContextID).Size = New Size(CInt(FieldMainPanel.Height * 0.23), CInt(FieldMainPanel.Width * 0.044))
@@ -397,7 +397,7 @@ Partial Public Class MatchForm
                 SortHomeRotationListView()
                 SortHomePositionPlayers()
             Case "Away"
-                If GlobalMatch.AwayTeam.Players(_selectedContextID).Status > LineupStatus.Starter Then
+                If GlobalMatch.AwayTeam.Players(_selectedContextID).Status > MatchPlayer.MatchPlayerStatus.Field Then
                     awayFieldPlayerButton(_selectedContextID).Size = New Size(CInt(FieldMainPanel.Height * 0.23), CInt(FieldMainPanel.Width * 0.044))
                     DoAwayPlayerToField(GlobalMatch.AwayTeam.Players(_selectedContextID))
                     ' Away players enter at the bottom-right corner, inset 4 pixels. This uses the

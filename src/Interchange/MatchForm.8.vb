@@ -144,9 +144,9 @@ Partial Public Class MatchForm
         'Only bench players can be put on the field as substitutes
         Select Case _selectedContextType
             Case "Home"
-                ' Relies on StatusTypes ordering: every value above StartingEighteen counts as
+                ' Relies on MatchPlayerStatus ordering: every value above Field counts as
                 ' benched. Reordering the enum changes who can become a substitute.
-                If GlobalMatch.HomeTeam.Players.Item(_selectedContextID).Status > StatusTypes.StartingEighteen Then
+                If GlobalMatch.HomeTeam.Players.Item(_selectedContextID).Status > MatchPlayer.MatchPlayerStatus.Field Then
                     SendNetworkMessage(NetworkModule.NetworkMessage.MatchPlayerFieldToBench, "1" & Format$(_selectedContextID, "00") & "1")
                     DoHomePlayerToSubstitute(GlobalMatch.HomeTeam.Players.Item(_selectedContextID))
 
@@ -158,7 +158,7 @@ Partial Public Class MatchForm
                     MessageBox.Show(String.Format("You can only switch benched players into substitutes.{0}Please put [{1}] on the bench and try again.", Chr(13) & Chr(10), GlobalMatch.HomeTeam.Players(_selectedContextID).ToString()), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 End If
             Case "Away"
-                If GlobalMatch.AwayTeam.Players.Item(_selectedContextID).Status > StatusTypes.StartingEighteen Then
+                If GlobalMatch.AwayTeam.Players.Item(_selectedContextID).Status > MatchPlayer.MatchPlayerStatus.Field Then
                     SendNetworkMessage(NetworkModule.NetworkMessage.MatchPlayerFieldToBench, "2" & Format$(_selectedContextID, "00") & "1")
                     DoAwayPlayerToSubstitute(GlobalMatch.AwayTeam.Players.Item(_selectedContextID))
 
@@ -248,10 +248,10 @@ Partial Public Class MatchForm
     Private Sub AssessingContextItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AssessingContextItem.Click
 
         ' Starts as Available, so unchecking the item clears any injury status.
-        Dim status As Integer = InjuryStatus.Available
+        Dim status As Integer = MatchPlayerInjuryStatus.Unassigned
         Dim oldInjuryStatus As Integer = GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID).InjuryStatus
 
-        If AssessingContextItem.Checked = True Then status = InjuryStatus.Assessing
+        If AssessingContextItem.Checked = True Then status = MatchPlayerInjuryStatus.Assessing
 
         ' Called before SetPlayerInjuryStatus, so the player passed in still holds the old injury
         ' status.
@@ -286,10 +286,10 @@ Partial Public Class MatchForm
             End If
         End If
 
-        Dim status As Integer = InjuryStatus.Available
+        Dim status As Integer = MatchPlayerInjuryStatus.Unassigned
         Dim oldInjuryStatus As Integer = GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID).InjuryStatus
         If InjuredContextItem.Checked = True Then
-            status = InjuryStatus.Injured
+            status = MatchPlayerInjuryStatus.Injured
 
             ' An injury record is created only when the flag is set. Clearing the flag adds no
             ' record.
@@ -333,11 +333,11 @@ Partial Public Class MatchForm
             End If
         End If
 
-        Dim status As Integer = InjuryStatus.Available
+        Dim status As Integer = MatchPlayerInjuryStatus.Unassigned
         Dim oldInjuryStatus As Integer = GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID).InjuryStatus
         ' Same sequence as the injured handler, with IcedUp as the status recorded.
         If IcedUpContextItem.Checked = True Then
-            status = InjuryStatus.IcedUp
+            status = MatchPlayerInjuryStatus.Iced
 
             Dim tmpMatchPlayerInjury As New MatchPlayerInjury
             tmpMatchPlayerInjury.Player = PlayerMatchModule.GetMatchPlayerExtended(GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID))

@@ -82,13 +82,13 @@ Partial Public Class MatchForm
                 ' Update player listviews and arraylists
                 For Each awayPlayer As MatchPlayer In GlobalMatch.AwayTeam.Players
                     Select Case awayPlayer.Status
-                        Case PlayerMatchStatus.Interchange
+                        Case MatchPlayer.MatchPlayerStatus.Field
                             ' Field players start the quarter at 00:00, with 100% of the quarter
                             ' played so far.
                             AwayFieldListView.Items.Item(awayPlayer.FieldListID).SubItems(AwayFieldQuarterColumn.Index).Text = "00:00"
                             AwayFieldListView.Items.Item(awayPlayer.FieldListID).SubItems(AwayFieldBenchColumn.Index).Text = String.Empty
                             AwayFieldListView.Items.Item(awayPlayer.FieldListID).SubItems(AwayFieldQuarterPercentColumn.Index).Text = "100%"
-                        Case PlayerMatchStatus.Bench, PlayerMatchStatus.Substitute
+                        Case MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute
                             ' Bench and substitute players start at 0%, and they are recorded as
                             ' this quarter's starting bench.
                             AwayBenchListView.Items.Item(awayPlayer.BenchListID).SubItems(AwayBenchQuarterColumn.Index).Text = String.Empty
@@ -218,7 +218,7 @@ Partial Public Class MatchForm
             AwayFieldListView.Items(player.FieldListID).Remove()
             _awayFieldCount -= 1
             For Each awayPlayer In GlobalMatch.AwayTeam.Players
-                If awayPlayer.Status = PlayerMatchStatus.Interchange And awayPlayer.FieldListID > player.FieldListID Then
+                If awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field And awayPlayer.FieldListID > player.FieldListID Then
                     awayPlayer.FieldListID -= 1
                 End If
             Next
@@ -251,7 +251,7 @@ Partial Public Class MatchForm
             For Each awayPlayer In GlobalMatch.AwayTeam.Players
                 ' Every status ordered above Interchange counts as a bench-list player here,
                 ' matching the Bench and Substitute cases used elsewhere.
-                If awayPlayer.Status > PlayerMatchStatus.Interchange And awayPlayer.BenchListID > player.BenchListID Then
+                If awayPlayer.Status > MatchPlayer.MatchPlayerStatus.Field And awayPlayer.BenchListID > player.BenchListID Then
                     awayPlayer.BenchListID -= 1
                 End If
             Next
@@ -326,17 +326,17 @@ Partial Public Class MatchForm
                     BackgroundColour = SwitchColour
                     ForegroundColour = SwitchForeColour
 
-                    If awayPlayer.InjuryStatus > PlayerInjuryStatus.None Then ImageResource = My.Resources.InjuredIcon
+                    If awayPlayer.InjuryStatus > MatchPlayerInjuryStatus.Unassigned Then ImageResource = My.Resources.InjuredIcon
                 Else
                     ' Colour code players
                     Select Case awayPlayer.InjuryStatus
-                        Case PlayerInjuryStatus.None
+                        Case MatchPlayerInjuryStatus.Unassigned
                             ' Field and bench players
                             Select Case awayPlayer.Status
-                                Case PlayerMatchStatus.Bench
+                                Case MatchPlayer.MatchPlayerStatus.Bench
                                     BackgroundColour = BenchColour
                                     ForegroundColour = BenchForeColour
-                                Case PlayerMatchStatus.Substitute
+                                Case MatchPlayer.MatchPlayerStatus.Substitute
                                     If awayPlayer.IsSubstituted Then
                                         BackgroundColour = SubstitutedColour
                                         ForegroundColour = SubstitutedForeColour
@@ -353,26 +353,26 @@ Partial Public Class MatchForm
                                 If awayPlayer.AlertStatus = PlayerAlertType.Injury Then
                                     BackgroundColour = AlertColour
                                     ForegroundColour = AlertForeColour
-                                ElseIf awayPlayer.Status = PlayerMatchStatus.Interchange And awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldAlert(awayPlayer.CurrentTime) Then
+                                ElseIf awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field And awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldAlert(awayPlayer.CurrentTime) Then
                                     BackgroundColour = AlertColour
                                     ForegroundColour = AlertForeColour
-                                ElseIf awayPlayer.Status = PlayerMatchStatus.Interchange And awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldWarning(awayPlayer.CurrentTime) Then
+                                ElseIf awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Field And awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsFieldWarning(awayPlayer.CurrentTime) Then
                                     BackgroundColour = WarningColour
                                     ForegroundColour = WarningForeColour
-                                ElseIf awayPlayer.Status = PlayerMatchStatus.Bench And awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsReadyToGo(awayPlayer.CurrentTime) Then
+                                ElseIf awayPlayer.Status = MatchPlayer.MatchPlayerStatus.Bench And awayPlayer.Settings.Quarter(GlobalMatch.CurrentQuarter).IsReadyToGo(awayPlayer.CurrentTime) Then
                                     BackgroundColour = ReadyToGoColour
                                     ForegroundColour = ReadyToGoForeColour
                                 End If
                             End If
-                        Case PlayerInjuryStatus.Assessing
+                        Case MatchPlayerInjuryStatus.Assessing
                             BackgroundColour = AssessingColour
                             ForegroundColour = AssessingForeColour
                             ImageResource = My.Resources.InjuredIcon
-                        Case PlayerInjuryStatus.Injured
+                        Case MatchPlayerInjuryStatus.Injured
                             BackgroundColour = InjuryColour
                             ForegroundColour = InjuryForeColour
                             ImageResource = My.Resources.InjuredIcon
-                        Case PlayerInjuryStatus.Substitute
+                        Case MatchPlayerInjuryStatus.Iced
                             BackgroundColour = IcedColour
                             ForegroundColour = IcedForeColour
                             ImageResource = My.Resources.InjuredIcon
@@ -400,12 +400,12 @@ Partial Public Class MatchForm
                 Select Case awayPlayer.Status
                     ' Only the number and name cells are recoloured. The time cells keep their own
                     ' shading, which RemoveAwayPlayerAlert restores.
-                    Case PlayerMatchStatus.Interchange
+                    Case MatchPlayer.MatchPlayerStatus.Field
                         AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldNumberColumn.Index).BackColor = BackgroundColour
                         AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldNumberColumn.Index).ForeColor = ForegroundColour
                         AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldNameColumn.Index).BackColor = BackgroundColour
                         AwayFieldListView.Items(awayPlayer.FieldListID).SubItems(AwayFieldNameColumn.Index).ForeColor = ForegroundColour
-                    Case PlayerMatchStatus.Bench, PlayerMatchStatus.Substitute
+                    Case MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute
                         AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchNumberColumn.Index).BackColor = BackgroundColour
                         AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchNumberColumn.Index).ForeColor = ForegroundColour
                         AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchNameColumn.Index).BackColor = BackgroundColour
@@ -459,13 +459,13 @@ Partial Public Class MatchForm
                 AwayMonitorListView.Items(player.MonitorListID).SubItems(AwayMonitorMatchPercentColumn.Index).BackColor = Color.LemonChiffon
             End If
             Select Case player.Status
-                Case PlayerMatchStatus.Interchange
+                Case MatchPlayer.MatchPlayerStatus.Field
                     AwayFieldListView.Items(player.FieldListID).SubItems(AwayFieldCurrentColumn.Index).BackColor = Color.Cornsilk
                     AwayFieldListView.Items(player.FieldListID).SubItems(AwayFieldQuarterColumn.Index).BackColor = Color.Transparent
                     AwayFieldListView.Items(player.FieldListID).SubItems(AwayFieldQuarterPercentColumn.Index).BackColor = Color.AntiqueWhite
                     AwayFieldListView.Items(player.FieldListID).SubItems(AwayFieldMatchColumn.Index).BackColor = Color.Transparent
                     AwayFieldListView.Items(player.FieldListID).SubItems(AwayFieldMatchPercentColumn.Index).BackColor = Color.LemonChiffon
-                Case PlayerMatchStatus.Bench, PlayerMatchStatus.Substitute
+                Case MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute
                     AwayBenchListView.Items(player.BenchListID).SubItems(AwayBenchCurrentColumn.Index).BackColor = Color.Cornsilk
                     AwayBenchListView.Items(player.BenchListID).SubItems(AwayBenchQuarterColumn.Index).BackColor = Color.Transparent
                     AwayBenchListView.Items(player.BenchListID).SubItems(AwayBenchQuarterPercentColumn.Index).BackColor = Color.AntiqueWhite

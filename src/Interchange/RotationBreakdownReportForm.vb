@@ -40,12 +40,12 @@ Public Class RotationBreakdownReportForm
 										' the bench, on the bench becomes in play, in the stands
 										' becomes on the bench.
 										Case Else
-											If _entry.Status = MatchPosition.Status.IN_PLAY Then
-												_curStatus = MatchPosition.Status.ON_BENCH
-											ElseIf _entry.Status = MatchPosition.Status.ON_BENCH Then
-												_curStatus = MatchPosition.Status.IN_PLAY
-											ElseIf _entry.Status = MatchPosition.Status.IN_STANDS Then
-												_curStatus = MatchPosition.Status.ON_BENCH
+											If _entry.Status = MatchPlayer.MatchPlayerStatus.Field Then
+												_curStatus = MatchPlayer.MatchPlayerStatus.Bench
+											ElseIf _entry.Status = MatchPlayer.MatchPlayerStatus.Bench Then
+												_curStatus = MatchPlayer.MatchPlayerStatus.Field
+											ElseIf _entry.Status = MatchPlayer.MatchPlayerStatus.Substitute Then
+												_curStatus = MatchPlayer.MatchPlayerStatus.Bench
 											End If
 									End Select
 								End With
