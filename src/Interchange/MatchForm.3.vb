@@ -43,7 +43,7 @@ Partial Public Class MatchForm
                         ' running.
                         NetworkModule.SendNetworkMessage(102, "")
                         NetworkServer.NetworkServerModule.StopServer()
-                        ' The controls go back to the Undefined state only after the server has
+                        ' The controls go back to the disconnected state only after the server has
                         ' stopped, so the menu offers starting again.
                         UpdateNetworkControls(ControlMode.NetworkDisconnect)
 
@@ -59,7 +59,7 @@ Partial Public Class MatchForm
 
                         LogMessage(56, "Disconnect")
                         NetworkModule.Disconnect(True)
-                        ' Undefined is the same state used after stopping the server, so
+                        ' NetworkDisconnect is the same state used after stopping the server, so
                         ' disconnecting also leaves no network mode selected.
                         UpdateNetworkControls(ControlMode.NetworkDisconnect)
 
