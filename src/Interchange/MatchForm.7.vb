@@ -302,10 +302,10 @@ Partial Public Class MatchForm
 
             ' A manual alert needs a match in progress, plus either a trial certificate or an
             ' interchange level above NABL.
-            ManualAlertContextItem.Visible = GlobalMatch.Status <> "FULL TIME" And GlobalMatch.CurrentQuarter > 0 And (GlobalCertificate.TrialFlag Or GlobalCertificate.InterchangeType > InterchangeLevel.NABL)
+            ManualAlertContextItem.Visible = GlobalMatch.Status <> "FULL TIME" And GlobalMatch.CurrentQuarter > 0 And (GlobalCertificate.TrialFlag Or GlobalCertificate.InterchangeType > 1)
             ManualAlertContextItem.Checked = contextPlayer.AlertStatus = 1
 
-            DisableAlertsContextItem.Visible = GlobalSettings.Interchange.AlertSystem And GlobalMatch.Status <> "FULL TIME" And (GlobalCertificate.TrialFlag Or GlobalCertificate.InterchangeType > InterchangeLevel.NABL)
+            DisableAlertsContextItem.Visible = GlobalSettings.Interchange.AlertSystem And GlobalMatch.Status <> "FULL TIME" And (GlobalCertificate.TrialFlag Or GlobalCertificate.InterchangeType > 1)
             DisableAlertsContextItem.Checked = contextPlayer.Settings.DisableAlerts
 
             AssessingContextItem.Visible = GlobalMatch.Status <> "FULL TIME" And GlobalMatch.CurrentQuarter > 0
