@@ -97,14 +97,14 @@ Module AwayMatchModule
       For Each file As System.IO.FileInfo In matchFiles.GetFiles("*" & My.Resources.MatchFileExtension)
         Try
           Dim matchFile As Match = LoadMatch(file.FullName)
-          If matchFile.Year = GlobalMatch.Year And matchFile.League = GlobalMatch.League And (matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name Or matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name) And matchFile.MatchDate <> GlobalMatch.MatchDate Then
+          If matchFile.Year = GlobalMatch.Year And matchFile.League = GlobalMatch.League And (matchFile.HomeTeam.Name = GlobalMatch.AwayTeam.Name Or matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name) And matchFile.MatchDate <> GlobalMatch.MatchDate Then
             If matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name And matchFile.AwayTeam.MatchRotations > 0 Then
               For count = 1 To 4
                 totalrotations(count - 1) += matchFile.AwayTeam.Quarter(count).Rotations
               Next
-            ElseIf matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name And matchFile.AwayTeam.MatchRotations > 0 Then
+            ElseIf matchFile.HomeTeam.Name = GlobalMatch.AwayTeam.Name And matchFile.HomeTeam.MatchRotations > 0 Then
               For count = 1 To 4
-                totalrotations(count - 1) += matchFile.AwayTeam.Quarter(count).Rotations
+                totalrotations(count - 1) += matchFile.HomeTeam.Quarter(count).Rotations
               Next
             Else
               Continue For

@@ -242,7 +242,7 @@ Module GlobalModule
 
         Try
 
-            Return My.Computer.Network.Ping("www.google.com.au")
+            Return My.Computer.Network.Ping(My.Settings.PingHost)
 
         Catch ex As Exception
 

@@ -64,7 +64,7 @@ Module MailModule
                 'Check for active internet
                 If CheckForActiveInternet() Then
                     'Internet is active, send the mail
-                    Dim smtp As New SmtpClient("smtpout.asia.secureserver.net", 80)
+                    Dim smtp As New SmtpClient(My.Settings.SmtpHost, My.Settings.SmtpPort)
                     smtp.Credentials = New System.Net.NetworkCredential("mailer@vendor.example", "YOUR_SMTP_PASSWORD")
                     smtp.Send(message)
 

@@ -49,10 +49,10 @@ Public Class MatchListForm
                 With season
                     .Year = yearDirectory.Name
 
-                    For Each matchFile In (New DirectoryInfo(yearDirectory.FullName)).GetFiles("*" & My.Resources.MatchFileExtension)
+                    For Each matchFile As FileInfo In (New DirectoryInfo(yearDirectory.FullName)).GetFiles("*" & My.Resources.MatchFileExtension)
                         Try
                             Dim newMatch As Match = LoadMatch(matchFile.FullName)
-                            MatchFile(newMatch, matchFile.FullName)
+                            Upgrade.UpgradeModule.MatchFile(newMatch, matchFile.FullName)
 
                             'Set matchfile path and add to season list
                             newMatch.Venue = matchFile.FullName
@@ -493,7 +493,7 @@ Public Class MatchListForm
 
     Private Sub InterchangeSeasonReportMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InterchangeSeasonReportMenuItem.Click
         Try
-            SeasonTeamReportForm.Show()
+            Interchange.SeasonTeamReportForm.Show()
         Catch ex As Exception
             MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}{0}{2}", ControlChars.NewLine, My.Resources.ReportViewerError, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
@@ -501,7 +501,7 @@ Public Class MatchListForm
 
     Private Sub InterchangePlayerReportMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InterchangePlayerReportMenuItem.Click
         Try
-            SeasonPlayerReportForm.Show()
+            Interchange.SeasonPlayerReportForm.Show()
         Catch ex As Exception
             MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}{0}{2}", ControlChars.NewLine, My.Resources.ReportViewerError, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
@@ -560,12 +560,12 @@ Public Class MatchListForm
     End Sub
 
     Private Sub FootyStatSettingsMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FootyStatSettingsMenuItem.Click
-        LanmeRel_FootyStat_SettingsForm.Show()
+        My.Forms.LanmeRel_FootyStat_SettingsForm.Show()
         Me.Close()
     End Sub
 
     Private Sub InterchangeSettingsMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InterchangeSettingsMenuItem.Click
-        LanmeRel_Interchange_SettingsForm.Show()
+        My.Forms.LanmeRel_Interchange_SettingsForm.Show()
         Me.Close()
     End Sub
 #End Region
@@ -723,7 +723,7 @@ Public Class MatchListForm
 
     Private Sub LicenseDeactivateMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LicenseDeactivateMenuItem.Click
         If MessageBox.Show("Are you sure you want to deactivate this computer?" & ControlChars.NewLine & "You will no longer be able to create new matches.", My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
-            Deactivate(GlobalCertificate.UniqueID)
+            License.LicenseModule.Deactivate(GlobalCertificate.UniqueID)
             LicenseActivateMenuItem.Visible = GlobalCertificate.ActivationRequiredFlag And Not GlobalCertificate.ActivatedFlag
             LicenseDeactivateMenuItem.Visible = GlobalCertificate.ActivationRequiredFlag And GlobalCertificate.ActivatedFlag
             Me.Text = String.Format("Match List{0}", GlobalCertificate.TitleExtension)

@@ -76,10 +76,10 @@ Public Class ScoreboardForm
                 If Not frm.ToString.Contains("ReportForm") Then Continue For
                 Select Case frm.Tag
                     Case "FootyStat"
-                        TeamReportForm.CreateReport()
+                        FootyStat.TeamReportForm.CreateReport()
                         Exit For
                     Case "Interchange"
-                        MatchReportForm.CreateReport()
+                        Interchange.MatchReportForm.CreateReport()
                         Exit For
                     Case Else
                         Exit For

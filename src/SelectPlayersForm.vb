@@ -19,7 +19,7 @@ Public Class SelectPlayersForm
     Private Sub SelectPlayersForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Nothing is shown on close while the match selector or list manager is open. Otherwise
         ' control returns to the new-match form if it is still open, or to the match list.
-        If Application.OpenForms.Item("MatchSelectorForm") Is Nothing And Application.OpenForms.Item("ManageListForm") Is Nothing Then
+        If Application.OpenForms.Item("MatchSelectorForm") Is Nothing And Application.OpenForms.Item("ListManagementForm") Is Nothing Then
             If Not Application.OpenForms.Item("NewMatchForm") Is Nothing Then
                 NewMatchForm.Show()
             Else

@@ -6,7 +6,7 @@ Imports System.Threading
 Module UpdateModule
 
     Private WithEvents _updateWorker As New BackgroundWorker
-    Private Const _serverPath As String = "http://files.example/LanmeRel/"
+    Private ReadOnly _serverPath As String = My.Settings.UpdateServerPath
 
 #Region "Properties"
 

@@ -121,14 +121,14 @@ Public Class EditStatForm
             Case Else
                 Dim teamID As Integer
                 If CStr(CType(TeamComboBox.SelectedItem, ComboBoxItem).Tag) = "Home" Then
-                    teamID = -1
+                    teamID = 99
                 ElseIf CStr(CType(TeamComboBox.SelectedItem, ComboBoxItem).Tag) = "Away" Then
-                    teamID = -2
+                    teamID = 99
                 Else
                     teamID = -3
                 End If
 
-                ' The team itself is the first player entry, tagged -1 for Home and -2 for Away.
+                ' The team itself is the first player entry, tagged 99 as the team buttons are.
                 ' Real players are tagged with their MatchID, and UpdateStat stores that tag as
                 ' stat.Player.
                 PlayerComboBox.Items.Add(New ComboBoxItem(teamID, TeamComboBox.Text))
@@ -246,7 +246,7 @@ Public Class EditStatForm
         If TypeComboBox.Text = "Score" Then
             ' A score's zone follows the scoring team and is locked. Any other type unlocks the
             ' zone.
-            ZoneComboBox.Text = If(CStr(CType(TeamComboBox.SelectedItem, ComboBoxItem).Tag) = "Home", "Home 50", "Away 50")
+            ZoneComboBox.Text = If(CStr(CType(TeamComboBox.SelectedItem, ComboBoxItem).Tag) = "Home", FootyStatFormThread.ZoneForwardButton.Text, FootyStatFormThread.ZoneBackButton.Text)
             ZoneComboBox.Enabled = False
         Else
             ZoneComboBox.Enabled = True

@@ -275,7 +275,7 @@ Partial Public Class MatchForm
 
 		' sender is late-bound, so every button wired here must carry its quarter index in Tag.
 		' Its Checked state decides whether that quarter's stats count.
-		GlobalMatch.Quarters(CInt(sender.Tag)).ShowStats = CBool(sender.Checked)
+		GlobalMatch.Quarter(CInt(sender.Tag)).ShowStats = CBool(sender.Checked)
 
 		' The grids are rebuilt from scratch so the totals reflect only the quarters still
 		' selected.

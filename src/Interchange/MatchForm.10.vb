@@ -334,7 +334,7 @@ Partial Public Class MatchForm
 		' Clearing here limits the next goal's check to rotations made after this goal.
 		_homeGoalRotationList.Clear()
 
-		If GlobalMatch.RecordOpposition Then
+		If GlobalMatch.RecordOppositionInterchange Then
 			thisGoal = New MatchTeamGoal
 			thisGoal.QuarterTime = GlobalMatch.CurrentTime
 			thisGoal.GoalFor = teamType = "Away"

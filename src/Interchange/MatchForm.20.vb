@@ -312,6 +312,20 @@ Namespace Interchange
 
 #Region " Home Field Players "
 
+        Private Sub homeFieldPlayerButton_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+
+            Try
+                ' A left press keeps where the button started and where inside it was grabbed. Only
+                ' a field player (Status 0) is dragged, and not while field drag is locked.
+                _playerFieldStart = GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).FieldLocation
+                _playerFieldPoint = e.Location
+                _playerFieldDrag = e.Button = MouseButtons.Left And Not GlobalSettings.Interchange.LockFieldDrag And GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).Status = 0
+            Catch ex As Exception
+                LogMessage(233, ex.Message)
+            End Try
+
+        End Sub
+
         Private Sub homeFieldPlayerButton_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
 
             Try
@@ -344,7 +358,7 @@ Namespace Interchange
                     ' counts as no drag.
                     FieldFieldPanel.Invalidate()
 
-                    Dim realFieldPoint As Point = GetFieldRealLocation(Of MatchPlayer)(GlobalMatch.HomeTeam.Players(CInt(CType(sender, Button).Tag)), FieldFieldPanel.Size)
+                    Dim realFieldPoint As Point = GetFieldRealLocation(GlobalMatch.HomeTeam.Players(CInt(CType(sender, Button).Tag)), FieldFieldPanel.Size)
                     ' The payload is the Tag as two digits, then X and Y padded to four digits
                     ' each. Example: Tag 7 at (85, 1234) gives "0700851234". PadLeft does not
                     ' truncate, so values above 9999 make the fields longer.
@@ -381,6 +395,19 @@ Namespace Interchange
 #End Region
 
 #Region " Away Field Players "
+
+        Private Sub awayFieldPlayerButton_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs)
+
+            Try
+                ' Same start as the home handler, applied to the away team.
+                _playerFieldStart = GlobalMatch.AwayTeam.Players.Item(CInt(CType(sender, Button).Tag)).FieldLocation
+                _playerFieldPoint = e.Location
+                _playerFieldDrag = e.Button = MouseButtons.Left And Not GlobalSettings.Interchange.LockFieldDrag And GlobalMatch.AwayTeam.Players.Item(CInt(CType(sender, Button).Tag)).Status = 0
+            Catch ex As Exception
+                LogMessage(236, ex.Message)
+            End Try
+
+        End Sub
 
         Private Sub awayFieldPlayerButton_MouseMove(ByVal sender As Object, ByVal e As MouseEventArgs)
 

@@ -94,7 +94,7 @@ Namespace Interchange
 			Catch ex As Exception
 				' Errors are logged and not rethrown, so a bad Tag or lookup ends the drop
 				' quietly.
-				LogMessage(My.Resources.LogMessages.ArrangePlayersError, ex.Message)
+				LogMessage(LogMessages.ArrangePlayersError, ex.Message)
 			End Try
 
 		End Sub
@@ -319,7 +319,7 @@ Namespace Interchange
 					HomePositionDetailsPanel.Visible = False
 
 					' The field panel is shown only when the opposition is not being recorded.
-					If Not GlobalMatch.RecordOpposition Then FieldPlayerPanel.Visible = True
+					If Not GlobalMatch.RecordOppositionInterchange Then FieldPlayerPanel.Visible = True
 
 				End If
 

@@ -94,7 +94,7 @@ Partial Public Class MatchForm
                         ' If game in progress then add injury clear event
                         If GlobalMatch.InProgress Or GlobalMatch.IsPaused Then
                             ' Clear injured
-                            GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent(IconIDInjuredPlayer, GlobalMatch.CurrentTime, GlobalMatch.HomeTeam.Players.Item(_homeFieldSwitchList(switchIndex)).ID))
+                            GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent)
                         End If
                     End If
 
@@ -299,7 +299,7 @@ Partial Public Class MatchForm
                         ' If game in progress then add injury clear event
                         If GlobalMatch.InProgress Or GlobalMatch.IsPaused Then
                             ' Clear injured
-                            GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent(IconIDInjuredPlayer, GlobalMatch.CurrentTime, GlobalMatch.AwayTeam.Players.Item(_awayFieldSwitchList(switchIndex)).ID))
+                            GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent)
                         End If
                     End If
 

@@ -326,6 +326,15 @@ Namespace My.Resources
         End Property
 
         '''<summary>
+        '''  Looks up a localized string similar to Do you want to continue?.
+        '''</summary>
+        Friend ReadOnly Property MessageBoxQuestionContinue() As String
+            Get
+                Return ResourceManager.GetString("MessageBoxQuestionContinue", resourceCulture)
+            End Get
+        End Property
+
+        '''<summary>
         '''  Looks up a localized resource of type System.Byte[].
         '''</summary>
         Friend ReadOnly Property NEAFL() As Byte()
