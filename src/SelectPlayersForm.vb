@@ -48,7 +48,7 @@ Public Class SelectPlayersForm
         End If
         HomeCountLabel.Text = String.Format("0 Players Selected [Max {0}]", _maxPlayers)
         AwayCountLabel.Text = String.Format("0 Players Selected [Max {0}]", _maxPlayers)
-        If Not GlobalMatch.RecordOpposition Then
+        If Not (GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange) Then
             AwayListView.Visible = False
             AwayPreviousButton.Visible = False
             AwayClearButton.Visible = False
@@ -83,7 +83,7 @@ Public Class SelectPlayersForm
         _homePlayers = (From team As Team In league.Teams Where team.Name = GlobalMatch.HomeTeam.Name Select team.Players).Single()
         _homePlayers.Sort(Player.NumberComparer)
         FillHomePlayers()
-        If GlobalMatch.RecordOpposition Then
+        If GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange Then
             _awayPlayers = (From team As Team In league.Teams Where team.Name = GlobalMatch.AwayTeam.Name Select team.Players).Single()
             _awayPlayers.Sort(Player.NumberComparer)
             FillAwayPlayers()
@@ -299,7 +299,7 @@ Public Class SelectPlayersForm
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         If MessageBox.Show(My.Resources.CorrectInformation, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
             SaveHomePlayers()
-            If GlobalMatch.RecordOpposition Then
+            If GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange Then
                 SaveAwayPlayers()
             End If
             GlobalMatch.FieldPanelSize = New Size(670, 649)
@@ -340,7 +340,7 @@ NewTitle:
             ' When the number is empty, it is left out together with its trailing space.
             message &= vbNewLine & If(matchPlayer.Number = "", "", matchPlayer.Number & " ") & matchPlayer.LastName & ", " & matchPlayer.FirstName
         Next
-        If GlobalMatch.RecordOpposition Then
+        If GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange Then
             message &= vbNewLine & vbNewLine & "- " & GlobalMatch.AwayTeam.Name & " Players"
             For Each matchPlayer As MatchPlayer In GlobalMatch.AwayTeam.Players
                 message &= vbNewLine & If(matchPlayer.Number = "", "", matchPlayer.Number & " ") & matchPlayer.LastName & ", " & matchPlayer.FirstName
