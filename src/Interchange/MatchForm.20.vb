@@ -316,10 +316,10 @@ Namespace Interchange
 
             Try
                 ' A left press keeps where the button started and where inside it was grabbed. Only
-                ' a field player (Status 0) is dragged, and not while field drag is locked.
+                ' a field player is dragged, and not while field drag is locked.
                 _playerFieldStart = GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).FieldLocation
                 _playerFieldPoint = e.Location
-                _playerFieldDrag = e.Button = MouseButtons.Left And Not GlobalSettings.Interchange.LockFieldDrag And GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).Status = 0
+                _playerFieldDrag = e.Button = MouseButtons.Left And Not GlobalSettings.Interchange.LockFieldDrag And GlobalMatch.HomeTeam.Players.Item(CInt(CType(sender, Button).Tag)).Status = MatchPlayer.MatchPlayerStatus.Field
             Catch ex As Exception
                 LogMessage(233, ex.Message)
             End Try
@@ -402,7 +402,7 @@ Namespace Interchange
                 ' Same start as the home handler, applied to the away team.
                 _playerFieldStart = GlobalMatch.AwayTeam.Players.Item(CInt(CType(sender, Button).Tag)).FieldLocation
                 _playerFieldPoint = e.Location
-                _playerFieldDrag = e.Button = MouseButtons.Left And Not GlobalSettings.Interchange.LockFieldDrag And GlobalMatch.AwayTeam.Players.Item(CInt(CType(sender, Button).Tag)).Status = 0
+                _playerFieldDrag = e.Button = MouseButtons.Left And Not GlobalSettings.Interchange.LockFieldDrag And GlobalMatch.AwayTeam.Players.Item(CInt(CType(sender, Button).Tag)).Status = MatchPlayer.MatchPlayerStatus.Field
             Catch ex As Exception
                 LogMessage(236, ex.Message)
             End Try
