@@ -76,7 +76,7 @@ Module HomeMatchModule
     For count = GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline.Count - 1 To 0 Step -1   'Start from the bottom of the timeline.  If a substitution occurs, the last event for that player is the important one.
       ' Only entries whose Type is below SubRecall take a length. If no entry matches, nothing
       ' changes.
-      If GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Player.MatchID = HomePlayer.MatchID And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Type < TimelineType.SubRecall Then
+      If GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Player.MatchID = HomePlayer.MatchID And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Type < MatchTeamTimeline.TimelineTypes.SubRecall Then
         GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Length = HomePlayer.StatusTime
         Exit For
       End If

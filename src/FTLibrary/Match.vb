@@ -18,7 +18,7 @@ Namespace FTLibrary
         Public Property League As String = ""
         Public Property Round As String = ""
         ''' <summary>The date as dd/MM/yyyy.</summary>
-        Public Property MatchDate As String = ""
+        Public Property MatchDate As String = Date.Today.ToString("dd/MM/yyyy", CultureInfo.InvariantCulture)
         Public Property Venue As String = ""
         Public Property PracticeMatch As Boolean
         Public Property NABCup As Boolean
@@ -27,13 +27,6 @@ Namespace FTLibrary
         Public Property RecordOppositionInterchange As Boolean
         Public Property SoftwareVersion As String
         Public Property UpgradeVersion As Integer
-
-        ''' <summary>Whether the away players are picked: their statistics or their interchange is recorded.</summary>
-        Public ReadOnly Property RecordOpposition As Boolean
-            Get
-                Return RecordOppositionStatistics Or RecordOppositionInterchange
-            End Get
-        End Property
 
         ''' <summary>The year of the match date, which names the folder the match is saved in.</summary>
         Public ReadOnly Property Year As String

@@ -11,19 +11,6 @@ Namespace FTLibrary
         Public Property Time As Integer
         Public Property Rotations As Integer
         Public Property Rate As Decimal
-        ''' <summary>What started the event, the quarter time it started and the player it concerns.</summary>
-        Public Property IconID As Integer
-        Public Property QuarterTime As Integer
-        Public Property PlayerID As Integer
-
-        Public Sub New()
-        End Sub
-
-        Public Sub New(ByVal iconID As Integer, ByVal quarterTime As Integer, ByVal playerID As Integer)
-            Me.IconID = iconID
-            Me.QuarterTime = quarterTime
-            Me.PlayerID = playerID
-        End Sub
 
     End Class
 
