@@ -29,7 +29,7 @@ Namespace FTLibrary
         End Property
 
         ''' <summary>Whether the quarter has been started for this team (it then has its first event).</summary>
-        Public ReadOnly Property IsPlayed As Boolean
+        Friend ReadOnly Property IsPlayed As Boolean
             Get
                 Return Events IsNot Nothing AndAlso Events.Count > 0
             End Get
