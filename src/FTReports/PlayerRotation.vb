@@ -2,7 +2,10 @@ Imports FTLibrary
 
 Namespace FTReports
 
-    ''' <summary>One entry of a player's quarter timeline: when it began, how long it lasted, where and in which colour.</summary>
+    ''' <summary>
+    ''' One entry of a player's quarter timeline: when it began, how long it lasted, where and in
+    ''' which colour, and the player's field and bench time in the quarter when it began.
+    ''' </summary>
     <Serializable>
     Public MustInherit Class PlayerRotation
 
@@ -11,6 +14,8 @@ Namespace FTReports
         Public Property Status As String
         Public Property Position As String
         Public Property Colour As String
+        Public Property FieldTime As String
+        Public Property BenchTime As String
 
         Protected Sub New(ByVal entry As MatchPlayerTimeline)
             Time = Minutes(entry.QuarterTime)
@@ -18,6 +23,8 @@ Namespace FTReports
             Status = StatusName(entry.Status)
             Position = entry.Position
             Colour = ColourName(entry.RotationColour)
+            FieldTime = Minutes(entry.FieldTime)
+            BenchTime = Minutes(entry.BenchTime)
         End Sub
 
     End Class

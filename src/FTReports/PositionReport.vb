@@ -4,7 +4,7 @@ Namespace FTReports
 
     ''' <summary>
     ''' One player's row of a position table: the time played in the position in each quarter and
-    ''' in the match, its share of the player's field time and of the match.
+    ''' in the match, its share of the player's field time and of the match, and the rotations in it.
     ''' </summary>
     <Serializable>
     Public MustInherit Class PositionReport
@@ -20,6 +20,8 @@ Namespace FTReports
         Public Property Percent As String
         ''' <summary>The position's share of the match time.</summary>
         Public Property MatchPercent As String
+        ''' <summary>The rotations the player made in the position.</summary>
+        Public Property Rotations As Integer
         Public Property BackColour As String
         Public Property ForeColour As String
         ''' <summary>The layout choice of the View menu, handed to the report.</summary>
@@ -36,6 +38,9 @@ Namespace FTReports
             Time = Minutes(positionTime)
             Percent = ReportFunctions.Percent(positionTime, player.MatchTime)
             MatchPercent = ReportFunctions.Percent(positionTime, match.MatchTime)
+            For quarter As Integer = 1 To 4
+                Rotations += player.Quarter(quarter).Position(position).Rotations
+            Next
             Dim colours As String() = StatusColours(player, showAlerts)
             BackColour = colours(0)
             ForeColour = colours(1)
