@@ -1,10 +1,13 @@
 Namespace FTLibrary
 
+    ''' <summary>
+    ''' A message waiting in the settings' mail queue; Body is HTML.
+    ''' </summary>
     <Serializable>
     Public Class MailItem
 
-        Public Body As Object
-        Public Subject As Object
+        Public Property Subject As String = ""
+        Public Property Body As String = ""
 
     End Class
 

@@ -1,20 +1,25 @@
 Namespace FTLibrary
 
+    ''' <summary>
+    ''' A statistic recorded in a match quarter. MatchID is the match-wide running number; ID is
+    ''' the stat's index in the stat collection; Type is "Statistic" or "Score" (Name "Goal" or
+    ''' "Behind"); times and buffers are in seconds; Team is "Home" or "Away".
+    ''' </summary>
     <Serializable>
     Public Class MatchStat
 
-        Public EndTime As Object
-        Public ID As Object
-        Public MatchID As Object
-        Public Name As Object
-        Public Player As Object
-        Public PostBuffer As Object
-        Public PreBuffer As Object
-        Public Region As Object
-        Public StartTime As Object
-        Public Team As Object
-        Public Type As Object
-        Public Zone As Object
+        Public Property MatchID As Integer
+        Public Property ID As Integer
+        Public Property Name As String = ""
+        Public Property Type As String = ""
+        Public Property StartTime As Integer
+        Public Property EndTime As Integer
+        Public Property Zone As String = ""
+        Public Property Region As String = ""
+        Public Property Team As String = ""
+        Public Property Player As Integer
+        Public Property PreBuffer As Integer
+        Public Property PostBuffer As Integer
 
     End Class
 

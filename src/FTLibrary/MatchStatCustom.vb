@@ -1,22 +1,14 @@
 Namespace FTLibrary
 
+    ''' <summary>
+    ''' A copy of a match statistic in FootyEdit's custom list, with its quarter and check state.
+    ''' </summary>
     <Serializable>
     Public Class MatchStatCustom
+        Inherits MatchStat
 
-        Public Checked As Object
-        Public EndTime As Object
-        Public ID As Object
-        Public MatchID As Object
-        Public Name As Object
-        Public Player As Object
-        Public PostBuffer As Object
-        Public PreBuffer As Object
-        Public Quarter As Object
-        Public Region As Object
-        Public StartTime As Object
-        Public Team As Object
-        Public Type As Object
-        Public Zone As Object
+        Public Property Quarter As Integer
+        Public Property Checked As Boolean
 
     End Class
 

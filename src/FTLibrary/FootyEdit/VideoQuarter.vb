@@ -1,12 +1,16 @@
 Namespace FTLibrary.FootyEdit
 
+    ''' <summary>
+    ''' One quarter of a video compile: its video file, where the quarter starts in it, the moments
+    ''' to cut and the AviSynth Trim list built from them.
+    ''' </summary>
     <Serializable>
     Public Class VideoQuarter
 
-        Public ActionString As Object
-        Public Moments As Object
-        Public StartTime As Object
-        Public VideoLocation As Object
+        Public Property VideoLocation As String = ""
+        Public Property StartTime As Integer
+        Public Property Moments As New List(Of VideoStat)
+        Public Property ActionString As String = ""
 
     End Class
 
