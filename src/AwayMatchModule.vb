@@ -76,7 +76,7 @@ Module AwayMatchModule
     For count = GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline.Count - 1 To 0 Step -1   'Start from the bottom of the timeline.  If a substitution occurs, the last event for that player is the important one.
       ' Only entries whose Type is below SubRecall take a length. If no entry matches, nothing
       ' changes.
-      If GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Player.MatchID = AwayPlayer.MatchID And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Type < TimelineType.SubRecall Then
+      If GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Player.MatchID = AwayPlayer.MatchID And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Type < MatchTeamTimeline.TimelineTypes.SubRecall Then
         GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Length = AwayPlayer.StatusTime
         Exit For
       End If
@@ -97,14 +97,14 @@ Module AwayMatchModule
       For Each file As System.IO.FileInfo In matchFiles.GetFiles("*" & My.Resources.MatchFileExtension)
         Try
           Dim matchFile As Match = LoadMatch(file.FullName)
-          If matchFile.Year = GlobalMatch.Year And matchFile.League = GlobalMatch.League And (matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name Or matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name) And matchFile.MatchDate <> GlobalMatch.MatchDate Then
+          If matchFile.Year = GlobalMatch.Year And matchFile.League = GlobalMatch.League And (matchFile.HomeTeam.Name = GlobalMatch.AwayTeam.Name Or matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name) And matchFile.MatchDate <> GlobalMatch.MatchDate Then
             If matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name And matchFile.AwayTeam.MatchRotations > 0 Then
               For count = 1 To 4
                 totalrotations(count - 1) += matchFile.AwayTeam.Quarter(count).Rotations
               Next
-            ElseIf matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name And matchFile.AwayTeam.MatchRotations > 0 Then
+            ElseIf matchFile.HomeTeam.Name = GlobalMatch.AwayTeam.Name And matchFile.HomeTeam.MatchRotations > 0 Then
               For count = 1 To 4
-                totalrotations(count - 1) += matchFile.AwayTeam.Quarter(count).Rotations
+                totalrotations(count - 1) += matchFile.HomeTeam.Quarter(count).Rotations
               Next
             Else
               Continue For

@@ -19,7 +19,7 @@ Public Class SelectPlayersForm
     Private Sub SelectPlayersForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' Nothing is shown on close while the match selector or list manager is open. Otherwise
         ' control returns to the new-match form if it is still open, or to the match list.
-        If Application.OpenForms.Item("MatchSelectorForm") Is Nothing And Application.OpenForms.Item("ManageListForm") Is Nothing Then
+        If Application.OpenForms.Item("MatchSelectorForm") Is Nothing And Application.OpenForms.Item("ListManagementForm") Is Nothing Then
             If Not Application.OpenForms.Item("NewMatchForm") Is Nothing Then
                 NewMatchForm.Show()
             Else
@@ -48,7 +48,7 @@ Public Class SelectPlayersForm
         End If
         HomeCountLabel.Text = String.Format("0 Players Selected [Max {0}]", _maxPlayers)
         AwayCountLabel.Text = String.Format("0 Players Selected [Max {0}]", _maxPlayers)
-        If Not GlobalMatch.RecordOpposition Then
+        If Not (GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange) Then
             AwayListView.Visible = False
             AwayPreviousButton.Visible = False
             AwayClearButton.Visible = False
@@ -83,7 +83,7 @@ Public Class SelectPlayersForm
         _homePlayers = (From team As Team In league.Teams Where team.Name = GlobalMatch.HomeTeam.Name Select team.Players).Single()
         _homePlayers.Sort(Player.NumberComparer)
         FillHomePlayers()
-        If GlobalMatch.RecordOpposition Then
+        If GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange Then
             _awayPlayers = (From team As Team In league.Teams Where team.Name = GlobalMatch.AwayTeam.Name Select team.Players).Single()
             _awayPlayers.Sort(Player.NumberComparer)
             FillAwayPlayers()
@@ -299,7 +299,7 @@ Public Class SelectPlayersForm
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         If MessageBox.Show(My.Resources.CorrectInformation, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
             SaveHomePlayers()
-            If GlobalMatch.RecordOpposition Then
+            If GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange Then
                 SaveAwayPlayers()
             End If
             GlobalMatch.FieldPanelSize = New Size(670, 649)
@@ -340,7 +340,7 @@ NewTitle:
             ' When the number is empty, it is left out together with its trailing space.
             message &= vbNewLine & If(matchPlayer.Number = "", "", matchPlayer.Number & " ") & matchPlayer.LastName & ", " & matchPlayer.FirstName
         Next
-        If GlobalMatch.RecordOpposition Then
+        If GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange Then
             message &= vbNewLine & vbNewLine & "- " & GlobalMatch.AwayTeam.Name & " Players"
             For Each matchPlayer As MatchPlayer In GlobalMatch.AwayTeam.Players
                 message &= vbNewLine & If(matchPlayer.Number = "", "", matchPlayer.Number & " ") & matchPlayer.LastName & ", " & matchPlayer.FirstName
@@ -377,10 +377,10 @@ NewTitle:
         ' become substitutes. Otherwise, with substitute rules on and 19 or more players, only the
         ' last one does.
         If GlobalMatch.NABCup And GlobalMatch.HomeTeam.Players.Count = 26 Then
-            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 1).Status = InterchangeStatus.Substitute1
-            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 2).Status = InterchangeStatus.Substitute1
+            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 1).Status = MatchPlayer.MatchPlayerStatus.Substitute
+            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 2).Status = MatchPlayer.MatchPlayerStatus.Substitute
         ElseIf GlobalMatch.SubstituteRules And GlobalMatch.HomeTeam.Players.Count >= 19 Then
-            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 1).Status = InterchangeStatus.Substitute1
+            GlobalMatch.HomeTeam.Players(GlobalMatch.HomeTeam.Players.Count - 1).Status = MatchPlayer.MatchPlayerStatus.Substitute
         End If
     End Sub
 
@@ -404,10 +404,10 @@ NewTitle:
             End If
         Next
         If GlobalMatch.NABCup And GlobalMatch.AwayTeam.Players.Count = 26 Then
-            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 1).Status = InterchangeStatus.Substitute1
-            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 2).Status = InterchangeStatus.Substitute1
+            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 1).Status = MatchPlayer.MatchPlayerStatus.Substitute
+            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 2).Status = MatchPlayer.MatchPlayerStatus.Substitute
         ElseIf GlobalMatch.SubstituteRules And GlobalMatch.AwayTeam.Players.Count >= 19 Then
-            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 1).Status = InterchangeStatus.Substitute1
+            GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.Players.Count - 1).Status = MatchPlayer.MatchPlayerStatus.Substitute
         End If
     End Sub
 
@@ -415,9 +415,9 @@ NewTitle:
         ' Positions 0 to 17 give 18 players who start on the field. Position 18 and beyond start
         ' on the bench.
         If matchID <= 17 Then
-            Return InterchangeStatus.OnField
+            Return MatchPlayer.MatchPlayerStatus.Field
         Else
-            Return InterchangeStatus.BenchStart
+            Return MatchPlayer.MatchPlayerStatus.Bench
         End If
     End Function
 

@@ -27,7 +27,7 @@ Namespace Interchange
 
 				' VB And/Or evaluate every operand, so the player lookup by Tag runs even when the
 				' start point fails the test. A start with either coordinate at zero counts as no
-				' drag. The move is handled only if the player has moved and its Status is None.
+				' drag. The move is handled only if the player has moved and its Status is Field.
 				If Not _playerFieldStart.X = 0 And Not _playerFieldStart.Y = 0 _
 					And _
 					(_playerFieldStart.X <> GlobalMatch.AwayTeam.Players(CType(CType(sender, Button).Tag, Integer)). _
@@ -37,7 +37,7 @@ Namespace Interchange
 						Y <> _
 					GlobalMatch.AwayTeam.Players(CType(CType(sender, Button).Tag, Integer)).FieldLocation.Y) _
 					And _
-					GlobalMatch.AwayTeam.Players(CType(CType(sender, Button).Tag, Integer)).Status = PlayerStatus.None Then
+					GlobalMatch.AwayTeam.Players(CType(CType(sender, Button).Tag, Integer)).Status = MatchPlayer.MatchPlayerStatus.Field Then
 
 					' Redraw the background line.
 
@@ -49,7 +49,7 @@ Namespace Interchange
 
 					' Send command only to opposition. Don't send to self (refreshed then removed).
 
-					SendNetworkMessage(MatchNetworkMessageType.AwayFieldPlayerMove, Format(CType(sender, Button).Tag, "00") _
+					SendNetworkMessage(NetworkMessage.AwayFieldPlayerMove, Format(CType(sender, Button).Tag, "00") _
 									   & location.X.ToString.PadLeft(4, "0"c) _
 									   & location.Y.ToString.PadLeft(4, "0"c))
 
@@ -94,7 +94,7 @@ Namespace Interchange
 			Catch ex As Exception
 				' Errors are logged and not rethrown, so a bad Tag or lookup ends the drop
 				' quietly.
-				LogMessage(My.Resources.LogMessages.ArrangePlayersError, ex.Message)
+				LogMessage(LogMessageType.ArrangePlayersError, ex.Message)
 			End Try
 
 		End Sub
@@ -319,7 +319,7 @@ Namespace Interchange
 					HomePositionDetailsPanel.Visible = False
 
 					' The field panel is shown only when the opposition is not being recorded.
-					If Not GlobalMatch.RecordOpposition Then FieldPlayerPanel.Visible = True
+					If Not GlobalMatch.RecordOppositionInterchange Then FieldPlayerPanel.Visible = True
 
 				End If
 
@@ -356,7 +356,7 @@ Namespace Interchange
 			Handles HomePlayerPanelCloseButton.Click, HomePositionPlayerPanelCloseButton.Click, FieldPlayerPanelCloseButton.Click
 
 			' Linked devices are told to clear the switch list before it is cleared here.
-			SendNetworkMessage(MatchNetworkMessageType.ClearHomeFieldPlayerSwitchList, "")
+			SendNetworkMessage(NetworkMessage.ClearHomeFieldPlayerSwitchList, "")
 			ClearHomeFieldRotations()
 
 		End Sub
@@ -555,7 +555,7 @@ Namespace Interchange
 				If sel = sta Then
 					' Do nothing (triggered manually).
 					Exit Sub
-				ElseIf sel = PlayerStatus.Injured Then
+				ElseIf sel = MatchPlayerInjuryStatus.Injured Then
 					' Checks run in this order, so a move from Injured straight to Iced shows only
 					' the Iced question. Button2 makes Cancel the default, so pressing Enter keeps
 					' the old status.
@@ -565,21 +565,21 @@ Namespace Interchange
 						CType(sender, ComboBox).SelectedIndex = sta
 						Exit Sub
 					End If
-				ElseIf sel = PlayerStatus.Iced Then
+				ElseIf sel = MatchPlayerInjuryStatus.Iced Then
 					If MessageBox.Show("This will flag [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "] as iced/limit reached." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
 						CType(sender, ComboBox).SelectedIndex = sta
 						Exit Sub
 					End If
-				ElseIf sta = PlayerStatus.Injured Then
+				ElseIf sta = MatchPlayerInjuryStatus.Injured Then
 					If MessageBox.Show("The injury flag will be removed from [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "]." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
 						CType(sender, ComboBox).SelectedIndex = sta
 						Exit Sub
 					End If
-				ElseIf sta = PlayerStatus.Iced Then
+				ElseIf sta = MatchPlayerInjuryStatus.Iced Then
 					If MessageBox.Show("The iced/limit reached flag will be removed from [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "]." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
@@ -591,7 +591,7 @@ Namespace Interchange
 				' A new injury record is added on every change into Injured, Iced or any higher
 				' value, including Injured to Iced. It stores the quarter and clock at the moment
 				' of the change.
-				If sel >= PlayerStatus.Injured Then
+				If sel >= MatchPlayerInjuryStatus.Injured Then
 
 					GlobalMatch.HomeTeam.Injuries.Add(New MatchPlayerInjury())
 					GlobalMatch.HomeTeam.Injuries(GlobalMatch.HomeTeam.Injuries.Count - 1).Player = _
@@ -611,15 +611,15 @@ Namespace Interchange
 				' Register a change event for the injury status. This propagates updates to rosters and
 				' lineup reports, works with round robins and tracks changes in the eventlogs for in game substitutions.
 
-				If (((sel >= PlayerStatus.Injured And sta < PlayerStatus.Injured) Or _
-					(sel < PlayerStatus.Injured And sta >= PlayerStatus.Injured)) And _
+				If (((sel >= MatchPlayerInjuryStatus.Injured And sta < MatchPlayerInjuryStatus.Injured) Or _
+					(sel < MatchPlayerInjuryStatus.Injured And sta >= MatchPlayerInjuryStatus.Injured)) And _
 					(GlobalMatch.InProgress Or GlobalMatch.IsPaused)) Then _
 					GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent())
 
 
 				' Inform opposition if any and update home players.
 
-				SendNetworkMessage(MatchNetworkMessageType.ChangeHomePlayerInjuryStatus, CType(1, Byte) _
+				SendNetworkMessage(NetworkMessage.MatchPlayerInjuryStatus, CType(1, Byte) _
 								   & Format(_homeFieldSwitchList(0), "00") _
 								   & CType(sel, Byte))
 

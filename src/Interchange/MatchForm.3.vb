@@ -43,9 +43,9 @@ Partial Public Class MatchForm
                         ' running.
                         NetworkModule.SendNetworkMessage(102, "")
                         NetworkServer.NetworkServerModule.StopServer()
-                        ' The controls go back to the Undefined state only after the server has
+                        ' The controls go back to the disconnected state only after the server has
                         ' stopped, so the menu offers starting again.
-                        UpdateNetworkControls(NetworkType.Undefined)
+                        UpdateNetworkControls(ControlMode.NetworkDisconnect)
 
                     End If
 
@@ -59,9 +59,9 @@ Partial Public Class MatchForm
 
                         LogMessage(56, "Disconnect")
                         NetworkModule.Disconnect(True)
-                        ' Undefined is the same state used after stopping the server, so
+                        ' NetworkDisconnect is the same state used after stopping the server, so
                         ' disconnecting also leaves no network mode selected.
-                        UpdateNetworkControls(NetworkType.Undefined)
+                        UpdateNetworkControls(ControlMode.NetworkDisconnect)
 
                     End If
 

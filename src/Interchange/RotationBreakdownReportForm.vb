@@ -32,20 +32,20 @@ Public Class RotationBreakdownReportForm
 								Dim _curStatus As Integer
 								With _entry
 									Select Case .Type
-										Case MatchPosition.InMatchPlayer.INTERCHANGE_ON, MatchPosition.InMatchPlayer.INTERCHANGE_OFF,
-										   MatchPosition.InMatchPlayer.INTERCHANGE_INJURY, MatchPosition.InMatchPlayer.SUBSTITUTE_ON, MatchPosition.InMatchPlayer.SUBSTITUTE_OFF,
-										   MatchPosition.InMatchPlayer.SUBSTITUTE_INJURY, MatchPosition.InMatchPlayer.STARTED_ON_BENCH
+										Case TimelineEventValue.StartOnBench, TimelineEventValue.StartAsSubstitute,
+										   TimelineEventValue.Assessing, TimelineEventValue.Injured,
+										   TimelineEventValue.Iced
 											_curStatus = .Status
 										' Other entry types swap the status: in play becomes on
 										' the bench, on the bench becomes in play, in the stands
 										' becomes on the bench.
 										Case Else
-											If _entry.Status = MatchPosition.Status.IN_PLAY Then
-												_curStatus = MatchPosition.Status.ON_BENCH
-											ElseIf _entry.Status = MatchPosition.Status.ON_BENCH Then
-												_curStatus = MatchPosition.Status.IN_PLAY
-											ElseIf _entry.Status = MatchPosition.Status.IN_STANDS Then
-												_curStatus = MatchPosition.Status.ON_BENCH
+											If _entry.Status = MatchPlayer.MatchPlayerStatus.Field Then
+												_curStatus = MatchPlayer.MatchPlayerStatus.Bench
+											ElseIf _entry.Status = MatchPlayer.MatchPlayerStatus.Bench Then
+												_curStatus = MatchPlayer.MatchPlayerStatus.Field
+											ElseIf _entry.Status = MatchPlayer.MatchPlayerStatus.Substitute Then
+												_curStatus = MatchPlayer.MatchPlayerStatus.Bench
 											End If
 									End Select
 								End With
@@ -73,7 +73,7 @@ Public Class RotationBreakdownReportForm
 			MainReport.LocalReport.DisplayName = "Rotation Breakdown - LanmeRel"
 			MainReport.Refresh()
 		Catch ex As Exception
-			LogMessage(LogEventID.REPORT_ERROR, ex.Message)
+			LogMessage(LogMessageType.REPORT_ERROR, ex.Message)
 		End Try
 	End Sub
 
