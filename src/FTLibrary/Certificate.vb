@@ -128,11 +128,4 @@ Namespace FTLibrary
 
     End Class
 
-    ''' <summary>
-    ''' Certificate product type codes, as compared with InterchangeType.
-    ''' </summary>
-    Public Enum InterchangeLevel
-        NABL = 1
-    End Enum
-
 End Namespace
