@@ -34,7 +34,10 @@ Namespace FTLibrary
         Public ReadOnly Property Remaining As Integer
             Get
                 Dim expiry As Date
-                If Not Date.TryParseExact(ExpiryDate, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, expiry) Then Return 0
+                ' The splash writes the date with the current culture's separator; licence files
+                ' carry "/".
+                If Not Date.TryParseExact(ExpiryDate, "dd/MM/yyyy", CultureInfo.CurrentCulture, DateTimeStyles.None, expiry) AndAlso
+                   Not Date.TryParseExact(ExpiryDate, "dd/MM/yyyy", CultureInfo.InvariantCulture, DateTimeStyles.None, expiry) Then Return 0
                 Return Math.Max(0, CInt((expiry.Date - Date.Today).TotalDays))
             End Get
         End Property
