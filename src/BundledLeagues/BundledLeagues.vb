@@ -31,7 +31,7 @@ Module BundledLeagues
     End Sub
 
     Private Sub Save(folder As String, resourceName As String, name As String, venues As String, clubs As String)
-        Dim league As New League With {.Name = name, .Version = 1}
+        Dim league As New League With {.Name = name, .Version = 20140101}
 
         For Each venue In venues.Split("|"c)
             league.Venues.Add(venue)
@@ -41,7 +41,7 @@ Module BundledLeagues
             Dim team As New Team With {.Name = club}
             For number = 1 To SquadSize
                 _lastPlayerID += 1
-                team.Players.Add(New Player With {.ID = _lastPlayerID, .FirstName = "Player", .LastName = CStr(number), .Number = number})
+                team.Players.Add(New Player With {.ID = _lastPlayerID, .FirstName = "Player", .LastName = CStr(number), .Number = CStr(number)})
             Next
             league.Teams.Add(team)
         Next
