@@ -137,6 +137,7 @@ Module NetworkServerModule
                 ' Clear client table
                 _clientTable.Clear()
                 _clientList.Clear()
+                _clientCount = 0
 
                 ' Set thread control variable
                 _endThread = True

@@ -110,6 +110,16 @@ Public Class NetworkJobTests
         Return Member(Of ToolStripItem)(form, "ConnectionLabel").Text
     End Function
 
+    ''' <summary>Presses a button of a form.</summary>
+    Private Shared Sub Press(form As Form, button As String)
+        Member(Of Object)(form, button).PerformClick()
+    End Sub
+
+    ''' <summary>Clicks a button of a form's button array (a player or a stat) with the mouse.</summary>
+    Private Shared Sub ClickButton(form As Form, buttons As String, index As Integer)
+        GetType(Control).GetMethod("OnMouseClick", Flags).Invoke(Member(Of Button())(form, buttons)(index), {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+    End Sub
+
     ''' <summary>New Match (AFL, first two teams, 22 players a side), opened in the product through the selector.</summary>
     Private Shared Sub OpenNewMatch(product As String)
         Dim newMatch = MyProject.Forms.NewMatchForm
@@ -175,6 +185,142 @@ Public Class NetworkJobTests
         Assert.Equal(GlobalMatch.Title, Other(Function() Join("FootyStat")))
         Assert.Equal($"Server Running - {LocalIPAddress()}, Port {_port} (1 Connected)", Connection(form))
         Assert.Equal($"Connected to 127.0.0.1, Port {_port}", Other(Function() Connection(FootyStatFormThread)))
+    End Sub
+
+    <Fact>
+    Public Sub ConnectionFormConnectsAndOpensTheMatchInInterchange()
+        OpenNewMatch("Interchange")
+        Dim form = InterchangeFormThread
+        ' Interchange's File > Start Server is open to a trial.
+        Dim server = MyProject.Forms.ServerForm
+        form.BeginInvoke(New MethodInvoker(Sub()
+                                               server.PortUpDown.Value = _port
+                                               server.OkButton.PerformClick()
+                                           End Sub))
+        Member(Of ToolStripMenuItem)(form, "RunServerMenuItem").PerformClick()
+        Assert.Equal($"Server Running - {LocalIPAddress()}, Port {_port} (0 Connected)", Connection(form))
+
+        Assert.False(CBool(Other(Function()
+                                     MyProject.Forms.MatchListForm.Show()
+                                     Return MyProject.Forms.MatchListForm.ConnectButton.Enabled
+                                 End Function)))
+        ' The Connect button is closed to a trial: its form is opened as the button would.
+        Dim boxes = Other(Function()
+                              Dim connect = MyProject.Forms.ConnectionForm
+                              connect.Show()
+                              Member(Of TextBox)(connect, "ConnectionNameTextBox").Text = "Coach box"
+                              connect.PortNumberUpDown.Value = CInt(AppDomain.CurrentDomain.GetData("port"))
+                              Press(connect, "AddConnectionButton")
+                              Member(Of ListView)(connect, "ConnectionListView").Items(0).Selected = True
+                              Press(connect, "PingButton")
+                              Press(connect, "ConnectButton")
+                              Return String.Join(vbLf, OtherCopy.Copy.Boxes)
+                          End Function)
+        Assert.Contains("Test connection successful.", CStr(boxes))
+        Assert.Equal($"Server Running - {LocalIPAddress()}, Port {_port} (1 Connected)", Connection(form))
+
+        Assert.Equal(String.Join(",", {"Coach box", "127.0.0.1", CStr(_port), GlobalMatch.Title, "1", "MatchSelectorForm"}),
+                     Other(Function()
+                               Dim saved = GlobalSettings.Connections.Single()
+                               Return String.Join(",", {saved.Name, saved.IPAddress, CStr(saved.PortNumber), GlobalMatch.Title, CStr(MyNetworkID),
+                                                        String.Join(" ", Application.OpenForms.Cast(Of Form).Select(Function(f) f.Name))})
+                           End Function))
+        Assert.Equal($"Connected to 127.0.0.1, Port {_port}", Other(Function()
+                                                                     Choose("Interchange")
+                                                                     Return Connection(InterchangeFormThread)
+                                                                 End Function))
+    End Sub
+
+    <Fact>
+    Public Sub FootyStatActionsOnEitherSideAreReplayedOnTheOther()
+        OpenNewMatch("FootyStat")
+        Dim form = FootyStatFormThread
+        StartServer(form)
+        Other(Function() Join("FootyStat"))
+
+        ' The client starts the quarter with a centre bounce (201, then the stoppage 302).
+        Other(Function()
+                  Press(FootyStatFormThread, "StartQuarterButton")
+                  Return Nothing
+              End Function)
+        Assert.True(GlobalMatch.InProgress)
+        Assert.Equal(1, GlobalMatch.CurrentQuarter)
+        Assert.Equal("Stoppage", GlobalMatch.Quarter(1).Stats.Single().Type)
+
+        ' The server records a stat for home player 3 (301).
+        ClickButton(form, "homePlayerButton", 3)
+        ClickButton(form, "statButton", 0)
+        PumpBoth(300)
+        Dim stat = GlobalMatch.Quarter(1).Stats.Last()
+        Assert.Equal(stat.Name & ",Home,3", Other(Function()
+                                                      Dim copied = GlobalMatch.Quarter(1).Stats.Last()
+                                                      Return copied.Name & "," & copied.Team & "," & copied.Player
+                                                  End Function))
+
+        ' The client kicks a goal for away player 5 (304), then the server pauses (203) and the
+        ' client ends the quarter (202).
+        Other(Function()
+                  ClickButton(FootyStatFormThread, "awayPlayerButton", 5)
+                  Press(FootyStatFormThread, "GoalButton")
+                  Return Nothing
+              End Function)
+        Assert.Equal(1, GlobalMatch.AwayTeam.Quarter(1).Goals)
+        Assert.Equal("Goal", GlobalMatch.Quarter(1).Stats.Last().Name)
+        Press(form, "PauseQuarterButton")
+        PumpBoth(300)
+        Assert.True(CBool(Other(Function() GlobalMatch.IsPaused)))
+        ' Both copies have the scoreboard's "show at interval" box cleared, so no dialog waits.
+        GlobalSettings.ScoreboardAtInterval = False
+        Other(Function()
+                  GlobalSettings.ScoreboardAtInterval = False
+                  Press(FootyStatFormThread, "StartQuarterButton")
+                  Return Nothing
+              End Function)
+        Assert.False(GlobalMatch.InProgress)
+        Assert.Equal(GlobalMatch.Status, Other(Function() GlobalMatch.Status))
+    End Sub
+
+    <Fact>
+    Public Sub InterchangeActionsOnEitherSideAreReplayedOnTheOther()
+        OpenNewMatch("Interchange")
+        Dim form = InterchangeFormThread
+        StartServer(form)
+        Other(Function() Join("Interchange"))
+
+        ' The client starts the quarter (201) and rotates a field player with a bench player (403 twice).
+        Dim onField = GlobalMatch.HomeTeam.Players.First(Function(p) p.Status = MatchPlayer.MatchPlayerStatus.Field).MatchID
+        Dim onBench = GlobalMatch.HomeTeam.Players.First(Function(p) p.Status = MatchPlayer.MatchPlayerStatus.Bench).MatchID
+        ' Each copy handles a message before the next arrives, as two machines would (messages
+        ' carry no separator, so two read at once are taken for one).
+        Other(Function()
+                  Press(InterchangeFormThread, "StartQuarterButton")
+                  Return Nothing
+              End Function)
+        For Each player In {onField, onBench}
+            _domain.SetData("player", player)
+            Other(Function()
+                      ClickButton(InterchangeFormThread, "homePlayerButton", CInt(AppDomain.CurrentDomain.GetData("player")))
+                      Return Nothing
+                  End Function)
+        Next
+        Assert.True(GlobalMatch.InProgress)
+        Assert.Equal(MatchPlayer.MatchPlayerStatus.Bench, GlobalMatch.HomeTeam.Players(onField).Status)
+        Assert.Equal(MatchPlayer.MatchPlayerStatus.Field, GlobalMatch.HomeTeam.Players(onBench).Status)
+
+        ' The server flags the player now on the bench as injured (414) and kicks a home goal (401).
+        _domain.SetData("player", onField)
+        ClickButton(form, "homePlayerButton", onField)
+        PumpBoth(100)
+        Member(Of ComboBox)(form, "HomePlayerPanelStatusComboBox").SelectedIndex = MatchPlayerInjuryStatus.Injured
+        PumpBoth(300)
+        Press(form, "HomeGoalButton")
+        PumpBoth(300)
+        Assert.Equal("2,1",
+                     Other(Function()
+                               Return $"{GlobalMatch.HomeTeam.Players(CInt(AppDomain.CurrentDomain.GetData("player"))).InjuryStatus},{GlobalMatch.HomeTeam.Quarter(1).GoalList.Count}"
+                           End Function))
+        Assert.Equal(MatchPlayerInjuryStatus.Injured, GlobalMatch.HomeTeam.Players(onField).InjuryStatus)
+        Assert.Equal(1, GlobalMatch.HomeTeam.Quarter(1).GoalList.Count)
     End Sub
 
 End Class
