@@ -1,6 +1,7 @@
 Imports System.Net
 Imports System.Net.Sockets
 Imports System.Reflection
+Imports System.Text
 Imports LanmeRel.My
 
 ''' <summary>
@@ -321,6 +322,91 @@ Public Class NetworkJobTests
                            End Function))
         Assert.Equal(MatchPlayerInjuryStatus.Injured, GlobalMatch.HomeTeam.Players(onField).InjuryStatus)
         Assert.Equal(1, GlobalMatch.HomeTeam.Quarter(1).GoalList.Count)
+    End Sub
+
+    <Fact>
+    Public Sub StopServerAndDisconnectTellTheOtherSideAndTheClientReconnects()
+        OpenNewMatch("Interchange")
+        Dim form = InterchangeFormThread
+        Dim runServer = Member(Of ToolStripMenuItem)(form, "RunServerMenuItem")
+        StartServer(form)
+        Other(Function() Join("Interchange"))
+
+        ' Stop Server tells the client (102); the server is started again at once, so the client's
+        ' reconnect window finds it on its first try after counting down from 10.
+        runServer.PerformClick()
+        Assert.Equal("Server Stopped", Connection(form))
+        Assert.Contains("Server stopped. All clients have been disconnected.", String.Join(vbLf, Answered))
+        StartServer(form)
+        Dim started As Date = Now
+        PumpBoth(500)
+        Assert.True(Now > started.AddSeconds(9))
+        Assert.Equal($"Connected to 127.0.0.1, Port {_port}", Other(Function() Connection(InterchangeFormThread)))
+        Assert.Equal($"Server Running - {LocalIPAddress()}, Port {_port} (1 Connected)", Connection(form))
+
+        ' Disconnect on the client tells the server (102), which drops the client.
+        Assert.Contains("You have been disconnected from the server.", CStr(Other(Function()
+                                                                                    Member(Of ToolStripMenuItem)(InterchangeFormThread, "RunServerMenuItem").PerformClick()
+                                                                                    Return String.Join(vbLf, OtherCopy.Copy.Boxes)
+                                                                                End Function)))
+        Assert.Equal($"Server Running - {LocalIPAddress()}, Port {_port} (0 Connected)", Connection(form))
+    End Sub
+
+    ''' <summary>A bare client: reads the match and its ID, registers its type (101), then sends as given.</summary>
+    Private Function Client(type As Integer) As NetworkStream
+        Dim stream = New TcpClient("127.0.0.1", _port).GetStream()
+        Assert.Equal(GlobalMatch.Title, CType(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(stream), Match).Title)
+        Dim buffer(9) As Byte
+        Dim id = CInt(Encoding.ASCII.GetString(buffer, 0, stream.Read(buffer, 0, buffer.Length)))
+        Send(stream, $"{100 + id}101{type}")
+        Return stream
+    End Function
+
+    Private Shared Sub Send(stream As NetworkStream, message As String)
+        stream.Write(Encoding.ASCII.GetBytes(message), 0, message.Length)
+        Pump(300)
+    End Sub
+
+    ''' <summary>What has arrived on the stream so far.</summary>
+    Private Shared Function Received(stream As NetworkStream) As String
+        Dim arrived As String = ""
+        Dim buffer(99) As Byte
+        While stream.DataAvailable
+            arrived &= Encoding.ASCII.GetString(buffer, 0, stream.Read(buffer, 0, buffer.Length))
+        End While
+        Return arrived
+    End Function
+
+    <Fact>
+    Public Sub ServerRelaysMessagesToClientsOfTheirTypeFromItself()
+        OpenNewMatch("FootyStat")
+        Dim form = FootyStatFormThread
+        StartServer(form)
+        ' Clients 1 and 3 are FootyStat (3), client 2 Interchange (4).
+        Dim footyStat = Client(3), interchange = Client(4), other = Client(3)
+
+        ' [100 + sender][type][data]; 2xx goes to every client but its sender: the Interchange
+        ' client (sender 2) starts the quarter, and the others get it as sent by the server (0).
+        Send(interchange, "102201")
+        Assert.Equal({"100201", "", "100201"}, {Received(footyStat), Received(interchange), Received(other)})
+        Assert.Equal(1, GlobalMatch.CurrentQuarter)
+
+        ' 3xx goes to FootyStat clients only: the server selects the forward zone (303).
+        Press(form, "ZoneForwardButton")
+        Pump(300)
+        Assert.Equal({"1003033", "", "1003033"}, {Received(footyStat), Received(interchange), Received(other)})
+
+        ' A client's stat (301: Home, player 03, stat 00) reaches the other FootyStat client, not its
+        ' sender, and the server's form records it.
+        Send(footyStat, "10130110300")
+        Assert.Equal({"", "", "10030110300"}, {Received(footyStat), Received(interchange), Received(other)})
+        Dim stat = GlobalMatch.Quarter(1).Stats.Single()
+        Assert.Equal($"{GlobalMatch.StatCollection(0).Name},Home,3", $"{stat.Name},{stat.Team},{stat.Player}")
+
+        ' A message carrying another client's ID is dropped.
+        Send(footyStat, "10330110300")
+        Assert.Equal({"", "", ""}, {Received(footyStat), Received(interchange), Received(other)})
+        Assert.Single(GlobalMatch.Quarter(1).Stats)
     End Sub
 
 End Class
