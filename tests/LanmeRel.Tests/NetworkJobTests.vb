@@ -352,12 +352,16 @@ Public Class NetworkJobTests
         Assert.Equal($"Server Running - {LocalIPAddress()}, Port {_port} (0 Connected)", Connection(form))
     End Sub
 
+    ''' <summary>The bare clients' senders: their ID plus 100.</summary>
+    Private ReadOnly _senders As New Dictionary(Of NetworkStream, Integer)
+
     ''' <summary>A bare client: reads the match and its ID, registers its type (101), then sends as given.</summary>
     Private Function Client(type As Integer) As NetworkStream
         Dim stream = New TcpClient("127.0.0.1", _port).GetStream()
         Assert.Equal(GlobalMatch.Title, CType(New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(stream), Match).Title)
         Dim buffer(9) As Byte
         Dim id = CInt(Encoding.ASCII.GetString(buffer, 0, stream.Read(buffer, 0, buffer.Length)))
+        _senders(stream) = 100 + id
         Send(stream, $"{100 + id}101{type}")
         Return stream
     End Function
@@ -382,12 +386,12 @@ Public Class NetworkJobTests
         OpenNewMatch("FootyStat")
         Dim form = FootyStatFormThread
         StartServer(form)
-        ' Clients 1 and 3 are FootyStat (3), client 2 Interchange (4).
+        ' Two FootyStat clients (type 3) and an Interchange client (4).
         Dim footyStat = Client(3), interchange = Client(4), other = Client(3)
 
         ' [100 + sender][type][data]; 2xx goes to every client but its sender: the Interchange
-        ' client (sender 2) starts the quarter, and the others get it as sent by the server (0).
-        Send(interchange, "102201")
+        ' client starts the quarter, and the others get it as sent by the server (0).
+        Send(interchange, $"{_senders(interchange)}201")
         Assert.Equal({"100201", "", "100201"}, {Received(footyStat), Received(interchange), Received(other)})
         Assert.Equal(1, GlobalMatch.CurrentQuarter)
 
@@ -398,13 +402,13 @@ Public Class NetworkJobTests
 
         ' A client's stat (301: Home, player 03, stat 00) reaches the other FootyStat client, not its
         ' sender, and the server's form records it.
-        Send(footyStat, "10130110300")
+        Send(footyStat, $"{_senders(footyStat)}30110300")
         Assert.Equal({"", "", "10030110300"}, {Received(footyStat), Received(interchange), Received(other)})
         Dim stat = GlobalMatch.Quarter(1).Stats.Single()
         Assert.Equal($"{GlobalMatch.StatCollection(0).Name},Home,3", $"{stat.Name},{stat.Team},{stat.Player}")
 
         ' A message carrying another client's ID is dropped.
-        Send(footyStat, "10330110300")
+        Send(footyStat, $"{_senders(other)}30110300")
         Assert.Equal({"", "", ""}, {Received(footyStat), Received(interchange), Received(other)})
         Assert.Single(GlobalMatch.Quarter(1).Stats)
     End Sub
