@@ -4,54 +4,55 @@ Module AwayMatchModule
 
   ''' <summary>
   ''' Maps a match slot to its screen position. Slots 0 to 18 have fixed points, and any higher slot
-  ''' is placed relative to an earlier player.
+  ''' is placed relative to an earlier player. Slots 0 to 17 mirror the home ones end to end, so the
+  ''' away backs start at the bottom (the away back zone) and no away button covers a home one.
   ''' </summary>
   Public Function GetAwayStartingFieldLocation(ByVal matchID As Integer) As Point
     Select Case matchID
       'Bench
       Case 0
-        Return New Point(107, 100)
+        Return New Point(414, 512)
       Case 1
-        Return New Point(262, 100)
+        Return New Point(259, 512)
       Case 2
-        Return New Point(417, 100)
+        Return New Point(104, 512)
 
       Case 3
-        Return New Point(107, 188)
+        Return New Point(414, 424)
       Case 4
-        Return New Point(262, 188)
+        Return New Point(259, 424)
       Case 5
-        Return New Point(417, 188)
+        Return New Point(104, 424)
 
       Case 6
-        Return New Point(19, 328)
+        Return New Point(502, 284)
       Case 7
-        Return New Point(509, 328)
+        Return New Point(12, 284)
 
       'Interchange
       Case 8
-        Return New Point(341, 242)
+        Return New Point(180, 370)
       Case 9
-        Return New Point(341, 284)
+        Return New Point(180, 328)
       Case 10
-        Return New Point(341, 328)
+        Return New Point(180, 284)
       Case 11
-        Return New Point(341, 370)
+        Return New Point(180, 242)
 
       'Field - Backs
       Case 12
-        Return New Point(107, 468)
+        Return New Point(414, 144)
       Case 13
-        Return New Point(262, 468)
+        Return New Point(259, 144)
       Case 14
-        Return New Point(417, 468)
+        Return New Point(104, 144)
         'Field - Mids
       Case 15
-        Return New Point(107, 556)
+        Return New Point(414, 56)
       Case 16
-        Return New Point(262, 556)
+        Return New Point(259, 56)
       Case 17
-        Return New Point(417, 556)
+        Return New Point(104, 56)
 
       Case 18 'Coach
         Return New Point(4, 3)

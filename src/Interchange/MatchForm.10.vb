@@ -33,10 +33,11 @@ Partial Public Class MatchForm
 		' Undo entries do not survive a quarter boundary.
 		_undoList.Clear()
 
-		' The replay flag is cleared here so it applies to a single quarter.
+		' The replay flag is cleared here so it applies to a single quarter, and the match goes
+		' back to full time, where the replay started.
 		If GlobalMatch.ReplayQuarter = True Then
 			GlobalMatch.ReplayQuarter = False
-			GlobalMatch.CurrentQuarter = 3
+			GlobalMatch.CurrentQuarter = 4
 		End If
 
 		' The steps sit in separate Try blocks so a failure in one does not stop the match being

@@ -93,7 +93,7 @@ Partial Class MatchForm
         Me.HomeTableLayoutPanel3.ColumnCount = 2
         Me.HomeTableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 65.0!))
         Me.HomeTableLayoutPanel3.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 35.0!))
-        Me.HomeTableLayoutPanel3.Controls.Add(Me.HomePlayerPanel, 0, 0)
+        Me.HomeTableLayoutPanel3.Controls.Add(Me.HomePlayerPanel, 1, 0)
         Me.HomeTableLayoutPanel3.Controls.Add(Me.HomeSplitContainer1, 0, 0)
         Me.HomeTableLayoutPanel3.Dock = System.Windows.Forms.DockStyle.Fill
         Me.HomeTableLayoutPanel3.Location = New System.Drawing.Point(437, 0)

@@ -316,9 +316,8 @@ Partial Public Class MatchForm
         End If
     End Sub
     Private Sub PauseQuarterButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseQuarterButton.Click
-        If MessageBox.Show("This will " & If(GlobalMatch.InProgress, "pause", "resume") & " the current quarter." & ControlChars.NewLine & "Do you want to continue?", My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
-            ' Code 203 is sent for both pause and resume. The prompt wording depends only on
-            ' InProgress.
+        If MessageBox.Show("This will " & If(GlobalMatch.IsPaused, "resume", "pause") & " the current quarter." & ControlChars.NewLine & "Do you want to continue?", My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
+            ' Code 203 is sent for both pause and resume.
             SendNetworkMessage(203, "")
 
             PauseQuarter()
@@ -437,7 +436,7 @@ Partial Public Class MatchForm
 #Region "Position View"
     Private Sub ResizePositionView()
         If Me.InvokeRequired = True Then
-            Me.Invoke(New MethodInvoker(AddressOf ResizeFieldView))
+            Me.Invoke(New MethodInvoker(AddressOf ResizePositionView))
         Else
             ' The font is 0.8% of the tab width, so a 1000-wide tab gives 8 pt. A zero-width tab
             ' gives size 0, which Font rejects.

@@ -204,9 +204,9 @@ Partial Public Class MatchForm
 
             TickHomeTeam()
             TickHomePlayers()
-            ' These panels show the first entry of _homeFieldSwitchList. An empty list throws
-            ' here, and the catch then skips the away tick for this second.
-            If HomePlayerPanel.Visible = True Or HomePositionPlayerPanel.Visible = True Or FieldPlayerPanel.Visible = True Then
+            ' These panels show the first entry of _homeFieldSwitchList, so they are updated only
+            ' while a player is selected (the home panel stays Visible, hidden by its column).
+            If (HomePlayerPanel.Visible = True Or HomePositionPlayerPanel.Visible = True Or FieldPlayerPanel.Visible = True) And _homeFieldSwitchList.Count >= 1 Then
                 HomePlayerPanelCurrentLabel.Text = CalcMinutes(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).CurrentTime, False)
                 HomePositionPlayerPanelCurrentLabel.Text = CalcMinutes(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).CurrentTime, False)
                 FieldPlayerPanelCurrentLabel.Text = CalcMinutes(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).CurrentTime, False)
