@@ -436,7 +436,7 @@ Partial Public Class MatchForm
 #Region "Position View"
     Private Sub ResizePositionView()
         If Me.InvokeRequired = True Then
-            Me.Invoke(New MethodInvoker(AddressOf ResizePositionView))
+            Me.Invoke(New MethodInvoker(AddressOf ResizeFieldView))
         Else
             ' The font is 0.8% of the tab width, so a 1000-wide tab gives 8 pt. A zero-width tab
             ' gives size 0, which Font rejects.
