@@ -33,12 +33,12 @@ Namespace FTLibrary
         End Property
 
         ''' <summary>
-        ''' The bench less one for each player carrying an injury status, as the rotations are shared
-        ''' by fewer players; at least 1.
+        ''' The bench less one for each injured or iced player (Injured and up, the change that starts
+        ''' a new team event), as the rotations are shared by fewer players; at least 1.
         ''' </summary>
         Public ReadOnly Property ActiveBenchCount As Integer
             Get
-                Return Math.Max(1, TotalBenchCount - Players.Where(Function(p) p.InjuryStatus <> MatchPlayerInjuryStatus.Unassigned).Count)
+                Return Math.Max(1, TotalBenchCount - Players.Where(Function(p) p.InjuryStatus >= MatchPlayerInjuryStatus.Injured).Count)
             End Get
         End Property
 

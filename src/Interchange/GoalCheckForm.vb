@@ -3,7 +3,7 @@ Public Class GoalCheckForm
 
     Private Sub GoalCheckForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.LanmeRelIcon
-        Me.Text = "Rotation Speed" & GlobalModule.GlobalCertificate.TitleExtension()
+        Me.Text = "Goal Check" & GlobalModule.GlobalCertificate.TitleExtension()
 
         ' Throws if the stored length lies outside the box's default 0 to 100 range.
         LengthUpDown.Value = GlobalModule.GlobalSettings.Interchange.GoalCheckLength

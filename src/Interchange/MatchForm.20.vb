@@ -143,6 +143,8 @@ Namespace Interchange
                             GlobalMatch.HomeTeam.Injuries.RemoveAt(GlobalMatch.HomeTeam.Injuries.Count - 1)
                         End If
 
+                        ' Only a change across Injured (to or from injured/iced) added an event.
+                        Dim eventAdded As Boolean = (GlobalMatch.HomeTeam.Players(undoItem.Players(0).MatchID).InjuryStatus >= MatchPlayerInjuryStatus.Injured) <> (undoItem.Players(0).InjuryStatus >= MatchPlayerInjuryStatus.Injured)
                         GlobalMatch.HomeTeam.Players(undoItem.Players(0).MatchID).InjuryStatus = undoItem.Players(0).InjuryStatus
                         ' Restores the saved StatusTime and adds the match time elapsed since the
                         ' entry was recorded. Example: saved 120, recorded at 600, now 650, giving
@@ -153,11 +155,11 @@ Namespace Interchange
                         GlobalMatch.HomeTeam.Players(undoItem.Players(0).MatchID).Quarter(GlobalMatch.CurrentQuarter).Timeline.RemoveAt(GlobalMatch.HomeTeam.Players(undoItem.Players(0).MatchID).Quarter(GlobalMatch.CurrentQuarter).Timeline.Count - 1)
                         ' Folds the last event into the one before it. Its Time and Rotations are
                         ' added to the previous event, then the last event is removed. Example:
-                        ' times 300 and 45 become one event of 345. This needs at least two events
-                        ' in the quarter.
-                        GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Item(GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 2).Time += GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Last.Time
-                        GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Item(GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 2).Rotations += GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rotations
-                        GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.RemoveAt(GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 1)
+                        ' times 300 and 45 become one event of 345. Only done when the change added
+                        ' that event, so there are at least two events in the quarter.
+                        If eventAdded Then GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Item(GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 2).Time += GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Last.Time
+                        If eventAdded Then GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Item(GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 2).Rotations += GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rotations
+                        If eventAdded Then GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.RemoveAt(GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 1)
 
                         SetHomePlayerColours(GlobalMatch.HomeTeam.Players(undoItem.Players(0).MatchID), True)
                         SortHomeFieldBenchPlayers()
@@ -166,12 +168,14 @@ Namespace Interchange
                             GlobalMatch.AwayTeam.Injuries.RemoveAt(GlobalMatch.AwayTeam.Injuries.Count - 1)
                         End If
 
+                        ' Only a change across Injured (to or from injured/iced) added an event.
+                        Dim eventAdded As Boolean = (GlobalMatch.AwayTeam.Players(undoItem.Players(0).MatchID).InjuryStatus >= MatchPlayerInjuryStatus.Injured) <> (undoItem.Players(0).InjuryStatus >= MatchPlayerInjuryStatus.Injured)
                         GlobalMatch.AwayTeam.Players(undoItem.Players(0).MatchID).InjuryStatus = undoItem.Players(0).InjuryStatus
                         GlobalMatch.AwayTeam.Players(undoItem.Players(0).MatchID).StatusTime = undoItem.Players(0).StatusTime + (GlobalMatch.CurrentTime - undoItem.CurrentTime)
                         GlobalMatch.AwayTeam.Players(undoItem.Players(0).MatchID).Quarter(GlobalMatch.CurrentQuarter).Timeline.RemoveAt(GlobalMatch.AwayTeam.Players(undoItem.Players(0).MatchID).Quarter(GlobalMatch.CurrentQuarter).Timeline.Count - 1)
-                        GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Item(GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 2).Time += GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Last.Time
-                        GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Item(GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 2).Rotations += GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rotations
-                        GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.RemoveAt(GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 1)
+                        If eventAdded Then GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Item(GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 2).Time += GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Last.Time
+                        If eventAdded Then GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Item(GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 2).Rotations += GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rotations
+                        If eventAdded Then GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.RemoveAt(GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Count - 1)
 
                         SetAwayPlayerColours(GlobalMatch.AwayTeam.Players(undoItem.Players(0).MatchID), True)
                         SortAwayFieldBenchPlayers()

@@ -258,8 +258,8 @@ Partial Public Class MatchForm
         AddUndoInjury(_selectedContextType, GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID))
 
         'Game time timeline calculations
-        'If a player goes from available to injury/iced or from injury/iced to available
-        If ((status >= 1 And oldInjuryStatus = 0) Or (status = 0 And oldInjuryStatus >= 1)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
+        If ((status >= 2 And oldInjuryStatus <= 1) Or (status <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 
@@ -309,8 +309,8 @@ Partial Public Class MatchForm
         AddUndoInjury(_selectedContextType, GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID))
 
         'Game time timeline calculations
-        'If a player goes from available to injury/iced or from injury/iced to available
-        If ((status >= 1 And oldInjuryStatus = 0) Or (status = 0 And oldInjuryStatus >= 1)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
+        If ((status >= 2 And oldInjuryStatus <= 1) Or (status <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 
@@ -351,8 +351,8 @@ Partial Public Class MatchForm
         AddUndoInjury(_selectedContextType, GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID))
 
         'Game time timeline calculations
-        'If a player goes from available to injury/iced or from injury/iced to available
-        If ((status >= 1 And oldInjuryStatus = 0) Or (status = 0 And oldInjuryStatus >= 1)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
+        If ((status >= 2 And oldInjuryStatus <= 1) Or (status <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 
