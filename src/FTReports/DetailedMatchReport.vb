@@ -37,7 +37,7 @@ Namespace FTReports
         Private Shared Function TimelineText(ByVal timeline As IEnumerable(Of MatchPlayerTimeline), ByVal rightToLeft As Boolean) As String
             Dim spells As New List(Of String)
             For Each entry As MatchPlayerTimeline In timeline
-                spells.Add(Left(StatusName(entry.Status), 1) & " " & Minutes(entry.Length))
+                spells.Add(Left(StatusName(SpellStatus(entry)), 1) & " " & Minutes(entry.Length))
             Next
             If rightToLeft Then spells.Reverse()
             Return String.Join(", ", spells)

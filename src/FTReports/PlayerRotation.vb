@@ -20,7 +20,7 @@ Namespace FTReports
         Protected Sub New(ByVal entry As MatchPlayerTimeline)
             Time = Minutes(entry.QuarterTime)
             Length = Minutes(entry.Length)
-            Status = StatusName(entry.Status)
+            Status = StatusName(SpellStatus(entry))
             Position = entry.Position
             Colour = ColourName(entry.RotationColour)
             FieldTime = Minutes(entry.FieldTime)

@@ -102,7 +102,7 @@ Namespace FTReports
         Friend Function TimelineTotals(ByVal timeline As IEnumerable(Of MatchPlayerTimeline)) As Integer()
             Dim totals(2) As Integer
             For Each entry As MatchPlayerTimeline In timeline
-                If entry.Status = FieldStatus Then
+                If SpellStatus(entry) = FieldStatus Then
                     totals(0) += entry.Length
                     totals(2) += 1
                 Else
@@ -110,6 +110,15 @@ Namespace FTReports
                 End If
             Next
             Return totals
+        End Function
+
+        ''' <summary>
+        ''' Where the player was for the entry's spell. A move (OnField, OnBench, OnSubstitute) is
+        ''' written before the status changes, so its Status is the old place and its Type the new one.
+        ''' </summary>
+        Friend Function SpellStatus(ByVal entry As MatchPlayerTimeline) As Integer
+            If entry.Type >= TimelineEventValue.OnField And entry.Type <= TimelineEventValue.OnSubstitute Then Return entry.Type - TimelineEventValue.OnField
+            Return entry.Status
         End Function
 
         ''' <summary>"Field", "Bench" or "Substitute" for a timeline status; any other gives an empty string.</summary>

@@ -111,8 +111,9 @@ Namespace Interchange
                     End If
 
                     ' Removal comes after the undo succeeds. If an earlier step throws, the catch
-                    ' skips this line and the entry stays available.
-                    _undoList.RemoveAt(_undoList.Count - 1)
+                    ' skips this line and the entry stays available. Undoing a quarter start has
+                    ' already emptied the list.
+                    If _undoList.Count > 0 Then _undoList.RemoveAt(_undoList.Count - 1)
 
                     ' Both goal rotation lists are emptied after every completed undo, whatever
                     ' its type.
