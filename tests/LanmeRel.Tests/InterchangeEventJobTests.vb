@@ -1,0 +1,294 @@
+''' <summary>
+''' Interchange jobs from the program's start, on a match made from a bundled league: injuries,
+''' substitutes, alerts and player settings, goals and undo, the menus and settings, and the report
+''' screens; then the rules they rest on.
+''' </summary>
+Public Class InterchangeEventJobTests
+    Inherits ProgramTest
+
+    Private Const Members = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
+
+    ''' <summary>A control, menu item or field of a form, by its name in the designer.</summary>
+    Private Shared Function Part(Of T)(owner As Object, name As String) As T
+        Dim member = owner.GetType().GetProperty(name, Members)
+        Return If(member IsNot Nothing, member.GetValue(owner), owner.GetType().GetField(name, Members).GetValue(owner))
+    End Function
+
+    ''' <summary>Calls a handler of a form as the UI does.</summary>
+    Private Shared Sub Run(owner As Object, name As String, ParamArray args() As Object)
+        owner.GetType().GetMethod(name, Members).Invoke(owner, args)
+    End Sub
+
+    Private Shared Sub Press(owner As Object, name As String)
+        Dim item As Object = Part(Of Object)(owner, name)
+        item.PerformClick()
+    End Sub
+
+    ''' <summary>Acts on a dialog of type T once ShowDialog has opened it.</summary>
+    Private Shared Sub OnDialog(Of T As Form)(action As Action(Of T))
+        Dim timer As New Timer With {.Interval = 100}
+        AddHandler timer.Tick, Sub()
+                                   Dim dialog = Application.OpenForms.OfType(Of T).FirstOrDefault()
+                                   If dialog IsNot Nothing AndAlso dialog.Visible Then
+                                       timer.Stop()
+                                       action(dialog)
+                                   End If
+                               End Sub
+        timer.Start()
+    End Sub
+
+    ''' <summary>New match (AFL, first two clubs) with the first players picked, Interchange chosen.</summary>
+    Private Function OpenInterchange(Optional opposition As Boolean = False, Optional matchRule As String = Nothing) As Interchange.MatchForm
+        Dim forms = Global.LanmeRel.My.MyProject.Forms
+        forms.MatchListForm.Hide()
+        Dim newMatch = forms.NewMatchForm
+        newMatch.Show()
+        Part(Of ComboBox)(newMatch, "LeagueComboBox").SelectedItem = "AFL"
+        Part(Of ComboBox)(newMatch, "HomeComboBox").SelectedIndex = 0
+        Part(Of ComboBox)(newMatch, "AwayComboBox").SelectedIndex = 1
+        Part(Of ComboBox)(newMatch, "VenueComboBox").SelectedIndex = 0
+        Part(Of TextBox)(newMatch, "RoundTextBox").Text = "1"
+        Part(Of CheckBox)(newMatch, "RecordOppositionInterchangeCheckBox").Checked = opposition
+        If matchRule IsNot Nothing Then Part(Of CheckBox)(newMatch, matchRule).Checked = True
+        Press(newMatch, "OkButton")
+        Dim selectPlayers = forms.SelectPlayersForm
+        For i As Integer = 0 To 21
+            Part(Of ListView)(selectPlayers, "HomeListView").Items(i).Checked = True
+            If opposition Then Part(Of ListView)(selectPlayers, "AwayListView").Items(i).Checked = True
+        Next
+        Press(selectPlayers, "OkButton")
+        Dim selector = Application.OpenForms.OfType(Of MatchSelectorForm).Single()
+        Run(selector, "InterchangePictureBox_Click", Nothing, EventArgs.Empty)
+        Press(selector, "OkButton")
+        Return InterchangeFormThread
+    End Function
+
+    Private Shared Sub StartQuarter(form As Interchange.MatchForm)
+        Press(form, "StartQuarterButton")
+        Pump(100)
+    End Sub
+
+    ''' <summary>A left click on a player's button in the team list.</summary>
+    Private Shared Sub ClickPlayer(form As Interchange.MatchForm, player As Integer, Optional team As String = "home")
+        Run(form, team & "PlayerButton_MouseClick", PlayerButton(form, player, team), New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+    End Sub
+
+    Private Shared Function PlayerButton(form As Interchange.MatchForm, player As Integer, Optional team As String = "home") As Button
+        Return Part(Of Button())(form, team & "PlayerButton")(player)
+    End Function
+
+    ''' <summary>Right-clicks a player's button (WM_CONTEXTMENU, as Windows sends it) and picks an item the menu offers.</summary>
+    Private Shared Sub ChooseFromMenu(form As Interchange.MatchForm, player As Integer, item As String, Optional team As String = "home")
+        Dim button = PlayerButton(form, player, team)
+        Dim rightClick = Message.Create(button.Handle, &H7B, button.Handle, New IntPtr(-1))
+        button.GetType().GetMethod("WndProc", Members).Invoke(button, New Object() {rightClick})
+        Dim menuItem = Part(Of ToolStripMenuItem)(form, item)
+        Dim offered As ToolStripItem = menuItem
+        Do While offered IsNot Nothing
+            Assert.True(offered.Available, offered.Name)
+            offered = offered.OwnerItem
+        Loop
+        menuItem.PerformClick()
+        Part(Of ContextMenuStrip)(form, "PlayerContextMenu").Close()
+    End Sub
+
+    Private Shared Function MenuOffers(form As Interchange.MatchForm, player As Integer, item As String) As Boolean
+        Dim button = PlayerButton(form, player)
+        Dim rightClick = Message.Create(button.Handle, &H7B, button.Handle, New IntPtr(-1))
+        button.GetType().GetMethod("WndProc", Members).Invoke(button, New Object() {rightClick})
+        MenuOffers = Part(Of ToolStripMenuItem)(form, item).Available
+        Part(Of ContextMenuStrip)(form, "PlayerContextMenu").Close()
+    End Function
+
+    ''' <summary>The tables the report-viewer stand-in of the open report form shows, by data source name.</summary>
+    Private Shared Function ReportRows(Of T As Form)() As Dictionary(Of String, DataGridView)
+        Dim report = Application.OpenForms.OfType(Of T).Single()
+        Pump(50)
+        Return Part(Of Microsoft.Reporting.WinForms.ReportViewer)(report, "MainReport").Tables.ToDictionary(Function(table) table.Name)
+    End Function
+
+    Private Shared Function Cell(table As DataGridView, row As Integer, column As String) As String
+        Return CStr(table.Rows(row).Cells(column).FormattedValue)
+    End Function
+
+    <Fact>
+    Public Sub PlayerMenuAndPanelFlagInjuriesAlertsPositionsAndRotationGroups()
+        Dim form = OpenInterchange()
+        StartQuarter(form)
+        Dim players = GlobalMatch.HomeTeam.Players
+
+        ChooseFromMenu(form, 20, "InjuredContextItem")
+        ChooseFromMenu(form, 19, "IcedUpContextItem")
+        ChooseFromMenu(form, 3, "ManualAlertContextItem")
+        ChooseFromMenu(form, 3, "PositionForwardContextItem")
+        ChooseFromMenu(form, 3, "RotationOrangeContextItem")
+        ChooseFromMenu(form, 4, "AssessingContextItem")
+        ChooseFromMenu(form, 5, "DisableAlertsContextItem")
+        Assert.Equal({MatchPlayerInjuryStatus.Injured, MatchPlayerInjuryStatus.Iced}, {players(20).InjuryStatus, players(19).InjuryStatus})
+        Assert.Equal({20, 19}, GlobalMatch.HomeTeam.Injuries.Select(Function(injury) injury.Player.MatchID))
+        Assert.Equal({ColourModule.InjuryColour, ColourModule.IcedColour, ColourModule.AlertColour, ColourModule.AssessingColour},
+                     {PlayerButton(form, 20).BackColor, PlayerButton(form, 19).BackColor, PlayerButton(form, 3).BackColor, PlayerButton(form, 4).BackColor})
+        Assert.Equal({"Forward", "Orange"}, {players(3).Settings.Position, players(3).Settings.RotationColour.Name})
+        Assert.Equal(Drawing.Color.Orange, PlayerButton(form, 3).FlatAppearance.BorderColor)
+        Assert.True(players(5).Settings.DisableAlerts)
+
+        ' The player panel of a field player: warning, alert and ready-to-go times for this quarter,
+        ' all quarters and all players; its status and rotation group boxes.
+        ClickPlayer(form, 6)
+        Assert.Equal({"Normal", "Assessing"}, Part(Of ComboBox)(form, "HomePlayerPanelStatusComboBox").Items.Cast(Of String))
+        Part(Of MaskedTextBox)(form, "HomePlayerPanelWarningTextBox").Text = "05:00"
+        Press(form, "HomePlayerPanelAlertUpButton")
+        Press(form, "HomePlayerPanelApplyButton")
+        Assert.Equal({300, 30, 0}, {players(6).Settings.Quarter(1).FieldWarning, players(6).Settings.Quarter(1).FieldAlert, players(6).Settings.Quarter(2).FieldWarning})
+        ClickPlayer(form, 6)
+        Press(form, "HomePlayerPanelApplyQuarterButton")
+        Assert.Equal(300, players(6).Settings.Quarter(4).FieldWarning)
+        ClickPlayer(form, 6)
+        Part(Of MaskedTextBox)(form, "HomePlayerPanelBenchTextBox").Text = "02:00"
+        Press(form, "HomePlayerPanelApplyPlayerButton")
+        Assert.All(players, Sub(player) Assert.Equal(120, player.Settings.Quarter(3).ReadyToGo))
+        ClickPlayer(form, 6)
+        Part(Of ComboBox)(form, "HomePlayerPanelStatusComboBox").SelectedIndex = MatchPlayerInjuryStatus.Assessing
+        Part(Of ComboBox)(form, "HomePlayerPanelRotationGroupComboBox").SelectedItem = "Red"
+        Assert.Equal(MatchPlayerInjuryStatus.Assessing, players(6).InjuryStatus)
+        Assert.Equal(Drawing.Color.Red, players(6).Settings.RotationColour)
+    End Sub
+
+    <Fact>
+    Public Sub GoalsWithTheGoalCheckAndUndoOfGoalsRotationInjuryAndQuarterStart()
+        Dim form = OpenInterchange()
+        Press(form, "GoalCheckSystemMenuItem")
+        StartQuarter(form)
+        Dim players = GlobalMatch.HomeTeam.Players
+        ChooseFromMenu(form, 20, "InjuredContextItem")
+        ClickPlayer(form, 4)
+        ClickPlayer(form, 19)
+        Assert.Equal({MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Field}, {players(4).Status, players(19).Status})
+
+        ' Player 4 was on the field in the lead up, so the goal is credited to him, not to 19.
+        Answer(DialogResult.OK, DialogResult.Yes)
+        Press(form, "HomeGoalButton")
+        Assert.Contains("LanmeRel: Was [Player 5] on the field during the lead up to the goal?", Answered)
+        Press(form, "AwayGoalButton")
+        Assert.Equal({1, 0, 1}, {players(4).Quarter(1).GoalsFor, players(19).Quarter(1).GoalsFor, players(0).Quarter(1).GoalsFor})
+        Assert.Equal({0, 1, 1}, {players(4).Quarter(1).GoalsAgainst, players(19).Quarter(1).GoalsAgainst, players(0).Quarter(1).GoalsAgainst})
+        Assert.Equal("Adelaide Goal [1]", Part(Of ToolStripButton)(form, "HomeGoalButton").Text)
+        Assert.Equal("Brisbane Lions Goal [1]", Part(Of ToolStripButton)(form, "AwayGoalButton").Text)
+
+        Press(form, "UndoButton")
+        Press(form, "UndoButton")
+        Assert.Empty(GlobalMatch.HomeTeam.Quarter(1).GoalList)
+        Assert.Equal({0, 0}, {players(4).Quarter(1).GoalsFor, players(19).Quarter(1).GoalsAgainst})
+        Assert.Equal("Adelaide Goal [0]", Part(Of ToolStripButton)(form, "HomeGoalButton").Text)
+        Press(form, "UndoButton")
+        Assert.Equal({MatchPlayer.MatchPlayerStatus.Field, MatchPlayer.MatchPlayerStatus.Bench}, {players(4).Status, players(19).Status})
+        Assert.Equal(0, GlobalMatch.HomeTeam.Quarter(1).Rotations)
+        Press(form, "UndoButton")
+        Assert.Equal(MatchPlayerInjuryStatus.Unassigned, players(20).InjuryStatus)
+        Assert.Empty(GlobalMatch.HomeTeam.Injuries)
+        Press(form, "UndoButton")
+        Assert.Equal(0, GlobalMatch.CurrentQuarter)
+        Assert.False(GlobalMatch.InProgress)
+        Assert.False(Part(Of ToolStripButton)(form, "UndoButton").Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub MenuChoicesHelpScreensAndInterchangeSettingsAreKept()
+        Dim form = OpenInterchange()
+        For Each item In {"DisplayNumberMenuItem", "DisplayFirstNameMenuItem", "ShowPlayerPanelsMenuItem", "ShowFieldPositionsMenuItem", "InverseFieldColoursMenuItem",
+                          "FieldDragMenuItem", "WarningAlertSystemMenuItem", "GoalCheckSystemMenuItem", "RotationSwitchSystemMenuItem"}
+            Press(form, item)
+        Next
+        Assert.Equal("1 Player 1", PlayerButton(form, 0).Text)
+        OnDialog(Of Interchange.RotationsSpeedForm)(Sub(dialog)
+                                                        Part(Of NumericUpDown)(dialog, "QuarterLengthUpDown").Value = 25
+                                                        Press(dialog, "OkButton")
+                                                    End Sub)
+        Press(form, "RotationSpeedMenuItem")
+        OnDialog(Of Interchange.GoalCheckForm)(Sub(dialog)
+                                                   Assert.StartsWith("Goal Check", dialog.Text)
+                                                   Part(Of NumericUpDown)(dialog, "LengthUpDown").Value = 45
+                                                   Press(dialog, "OkButton")
+                                               End Sub)
+        Press(form, "GoalCheckHelpMenuItem")
+        OnDialog(Of Interchange.SettingsForm)(Sub(dialog)
+                                                  Part(Of NumericUpDown)(dialog, "SpeedAlertUpDown").Value = 9.5D
+                                                  Part(Of ListBox)(dialog, "ColourListBox").SelectedIndex = 2
+                                                  Press(dialog, "ColourUpButton")
+                                                  Press(dialog, "OkButton")
+                                              End Sub)
+        Press(form, "SettingsMenuItem")
+        form.Close()
+
+        ' Match List > Edit > Interchange Settings, back to the Match List on OK.
+        Press(Global.LanmeRel.My.MyProject.Forms.MatchListForm, "InterchangeSettingsMenuItem")
+        Dim settings = Application.OpenForms.OfType(Of Interchange.SettingsForm).Single()
+        Part(Of NumericUpDown)(settings, "QuarterWarningUpDown").Value = 12
+        Part(Of CheckBox)(settings, "MatchReportCheckBox").Checked = True
+        Press(settings, "OkButton")
+        Assert.True(Application.OpenForms.OfType(Of MatchListForm).Single().Visible)
+
+        GlobalSettings = Nothing
+        LoadSettings()
+        Dim saved = GlobalSettings.Interchange
+        Assert.Equal(5, GlobalSettings.PlayerNameDisplayMode)
+        Assert.Equal({True, True, True, True, False, True, True}, {saved.HidePlayerPanel, saved.HidePositionLabels, saved.InvertFieldColours, saved.LockFieldDrag, saved.AlertSystem, saved.GoalCheckSystem, saved.RotationSwitchSystem})
+        Assert.Equal({25, 45, 12}, {GlobalSettings.QuarterLength, saved.GoalCheckLength, saved.QuarterWarning})
+        Assert.Equal(9.5D, saved.SpeedAlert)
+        Assert.Equal({"Blue", "Orange", "Green"}, saved.RotationColourPriority.Take(3))
+        Assert.True(GlobalSettings.MatchReportAtInterval)
+    End Sub
+
+    <Fact>
+    Public Sub ReportScreensShowRowsComputedFromTheMatch()
+        Dim form = OpenInterchange()
+        StartQuarter(form)
+        Pump(2100)
+        ClickPlayer(form, 4)
+        ClickPlayer(form, 19)
+        Press(form, "HomeGoalButton")
+        Pump(1100)
+
+        Press(form, "MatchReportMenuItem")
+        Assert.Equal(22, ReportRows(Of Interchange.MatchReportForm)()("MatchReport").Rows.Count)
+        Press(form, "DetailedMatchReportMenuItem")
+        Assert.Equal(22, ReportRows(Of Interchange.DetailedMatchReportForm)()("DetailedMatchReport").Rows.Count)
+        Press(form, "GoalReportMenuItem")
+        ' A line for each player on the field at the goal, beside the bench (player 5 just went off).
+        Dim goals = ReportRows(Of Interchange.GoalReportForm)()("GoalList")
+        Assert.Equal({"18", "Adelaide", "5 5"}, {CStr(goals.Rows.Count), Cell(goals, 0, "Team"), Cell(goals, 0, "BenchName")})
+        Press(form, "PositionMatchReportMenuItem")
+        Assert.Equal(7, ReportRows(Of Interchange.PositionReportForm)()("PositionBackReport").Rows.Count)
+        Press(form, "ProjectsReportMenuItem")
+        Assert.Equal(22, ReportRows(Of Interchange.ProjectionsReportForm)()("Projections").Rows.Count)
+        Press(form, "RotationsReportMenuItem")
+        Dim rotations = ReportRows(Of Interchange.RotationsReportForm)()("Q1Rotations")
+        Assert.Equal({"1", "Player 5", "Player 20"}, {CStr(rotations.Rows.Count), Cell(rotations, 0, "OffName"), Cell(rotations, 0, "OnName")})
+        Press(form, "RotationBreakdownReportMenuItem")
+        Assert.Equal(24, ReportRows(Of Interchange.RotationBreakdownReportForm)()("RotationBreakdown").Rows.Count)
+        ' Player 4's spells: on the field, then on the bench after the rotation.
+        ChooseFromMenu(form, 4, "PlayerReportContextItem")
+        Dim spells = ReportRows(Of Interchange.PlayerMatchReportForm)()("Q1Rotation")
+        Assert.Equal({"Field", "Bench"}, {Cell(spells, 0, "Status"), Cell(spells, 1, "Status")})
+
+        ' The season reports read the year's saved matches from the Match List.
+        form.Close()
+        Dim matchList = Global.LanmeRel.My.MyProject.Forms.MatchListForm
+        Press(matchList, "InterchangeSeasonReportMenuItem")
+        Dim season = Application.OpenForms.OfType(Of Interchange.SeasonTeamReportForm).Single()
+        season.YearComboBox.SelectedItem = Now.Year.ToString
+        season.LeagueComboBox.SelectedItem = "AFL"
+        season.TeamComboBox.SelectedItem = "Adelaide"
+        season.GenerateButton.PerformClick()
+        Dim teamRows = ReportRows(Of Interchange.SeasonTeamReportForm)()
+        Assert.Equal("1", Cell(teamRows("Q1Report"), 0, "Rotations"))
+        Assert.Equal(22 * 3, teamRows("PlayerMatrix").Rows.Count)
+        Press(matchList, "InterchangePlayerReportMenuItem")
+        Dim seasonPlayer = Application.OpenForms.OfType(Of Interchange.SeasonPlayerReportForm).Single()
+        For Each choice In {({"YearComboBox", Now.Year.ToString}), ({"LeagueComboBox", "AFL"}), ({"TeamComboBox", "Adelaide"}), ({"PlayerComboBox", "4, Player"})}
+            Part(Of ToolStripComboBox)(seasonPlayer, choice(0)).SelectedItem = choice(1)
+        Next
+        Press(seasonPlayer, "GenerateButton")
+        Assert.Equal(1, ReportRows(Of Interchange.SeasonPlayerReportForm)()("PlayerSeasonMatchReport").Rows.Count)
+    End Sub
+End Class
