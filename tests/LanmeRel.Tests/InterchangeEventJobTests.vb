@@ -68,6 +68,14 @@ Public Class InterchangeEventJobTests
         Pump(100)
     End Sub
 
+    ''' <summary>Lets the match clock run until the quarter reaches the given second.</summary>
+    Private Shared Sub WaitForClock(seconds As Integer)
+        Dim until As Date = Now.AddSeconds(seconds + 5)
+        Do While GlobalMatch.CurrentTime < seconds And Now < until
+            Pump(20)
+        Loop
+    End Sub
+
     ''' <summary>A left click on a player's button in the team list.</summary>
     Private Shared Sub ClickPlayer(form As Interchange.MatchForm, player As Integer, Optional team As String = "home")
         Run(form, team & "PlayerButton_MouseClick", PlayerButton(form, player, team), New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
@@ -290,5 +298,116 @@ Public Class InterchangeEventJobTests
         Next
         Press(seasonPlayer, "GenerateButton")
         Assert.Equal(1, ReportRows(Of Interchange.SeasonPlayerReportForm)()("PlayerSeasonMatchReport").Rows.Count)
+    End Sub
+    <Fact>
+    Public Sub InjuryFlagsStartATeamEventOnlyAcrossInjuredAndUndoFoldsOnlyThose()
+        Dim form = OpenInterchange()
+        StartQuarter(form)
+        Dim team = GlobalMatch.HomeTeam
+        Dim events = Function() team.Quarter(1).Events.Count
+
+        ' Assessing leaves the bench as it is; injured or iced takes the player out of it.
+        ChooseFromMenu(form, 20, "AssessingContextItem")
+        Assert.Equal({1, 4}, {events(), team.ActiveBenchCount})
+        ChooseFromMenu(form, 20, "InjuredContextItem")
+        Assert.Equal({2, 3}, {events(), team.ActiveBenchCount})
+        ChooseFromMenu(form, 20, "IcedUpContextItem")
+        Assert.Equal({2, 3}, {events(), team.ActiveBenchCount})
+        Assert.Equal(2, team.Injuries.Count)
+
+        Press(form, "UndoButton")
+        Assert.Equal({MatchPlayerInjuryStatus.Injured, 2, 1}, {team.Players(20).InjuryStatus, events(), team.Injuries.Count})
+        Press(form, "UndoButton")
+        Assert.Equal({MatchPlayerInjuryStatus.Assessing, 1, 0}, {team.Players(20).InjuryStatus, events(), team.Injuries.Count})
+        Press(form, "UndoButton")
+        Assert.Equal({MatchPlayerInjuryStatus.Unassigned, 1}, {team.Players(20).InjuryStatus, events()})
+        ' Each flag wrote a timeline entry after the quarter's first; undo took them back.
+        Assert.Single(team.Players(20).Quarter(1).Timeline)
+    End Sub
+
+    <Fact>
+    Public Sub SubstitutesFollowTheMatchRules()
+        Dim form = OpenInterchange(matchRule:="SubstituteCheckBox")
+        Dim players = GlobalMatch.HomeTeam.Players
+        Assert.Equal(MatchPlayer.MatchPlayerStatus.Substitute, players(21).Status)
+        Assert.False(MenuOffers(form, 20, "InterchangeContextItem"))
+        ChooseFromMenu(form, 20, "SubstituteContextItem")
+        Assert.Equal(MatchPlayer.MatchPlayerStatus.Substitute, players(20).Status)
+        ChooseFromMenu(form, 20, "SubstituteContextItem")
+        Assert.Equal(MatchPlayer.MatchPlayerStatus.Bench, players(20).Status)
+
+        ' Once play starts, a substitute comes on only after the question, and the player he
+        ' replaces is substituted.
+        StartQuarter(form)
+        Assert.False(MenuOffers(form, 20, "SubstituteContextItem"))
+        Answer(DialogResult.Cancel)
+        ClickPlayer(form, 21)
+        ClickPlayer(form, 5)
+        Assert.Equal({MatchPlayer.MatchPlayerStatus.Substitute, MatchPlayer.MatchPlayerStatus.Field}, {players(21).Status, players(5).Status})
+        ClickPlayer(form, 21)
+        ClickPlayer(form, 5)
+        Assert.Equal({MatchPlayer.MatchPlayerStatus.Field, MatchPlayer.MatchPlayerStatus.Substitute}, {players(21).Status, players(5).Status})
+        Assert.True(players(5).IsSubstituted)
+        Assert.Equal(ColourModule.SubstitutedColour, PlayerButton(form, 5).BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub PracticeMatchesMovePlayersFromTheMenu()
+        Dim form = OpenInterchange(matchRule:="PracticeCheckBox")
+        ChooseFromMenu(form, 20, "InterchangeContextItem")
+        ChooseFromMenu(form, 2, "InterchangeContextItem")
+        Assert.Equal({MatchPlayer.MatchPlayerStatus.Field, MatchPlayer.MatchPlayerStatus.Bench}, {GlobalMatch.HomeTeam.Players(20).Status, GlobalMatch.HomeTeam.Players(2).Status})
+        Assert.Equal(18, GlobalMatch.HomeTeam.Players.Where(Function(player) player.Status = MatchPlayer.MatchPlayerStatus.Field).Count)
+    End Sub
+
+    <Fact>
+    Public Sub GoalCheckAsksOnlyAboutRotationsWithinItsLength()
+        Dim form = OpenInterchange()
+        OnDialog(Of Interchange.GoalCheckForm)(Sub(dialog)
+                                                   Part(Of NumericUpDown)(dialog, "LengthUpDown").Value = 1
+                                                   Press(dialog, "OkButton")
+                                               End Sub)
+        Press(form, "GoalCheckHelpMenuItem")
+        Press(form, "GoalCheckSystemMenuItem")
+        StartQuarter(form)
+        Dim players = GlobalMatch.HomeTeam.Players
+        ClickPlayer(form, 4)
+        ClickPlayer(form, 19)
+        WaitForClock(2)
+        Press(form, "HomeGoalButton")
+        Assert.DoesNotContain(Answered, Function(text) text.Contains("lead up"))
+        Assert.Equal({0, 1}, {players(4).Quarter(1).GoalsFor, players(19).Quarter(1).GoalsFor})
+
+        ' Answering No keeps the goal with the players on the field now.
+        ClickPlayer(form, 19)
+        ClickPlayer(form, 4)
+        Answer(DialogResult.OK, DialogResult.No)
+        Press(form, "HomeGoalButton")
+        Assert.Contains(Answered, Function(text) text.Contains("lead up"))
+        Assert.Equal({1, 1}, {players(4).Quarter(1).GoalsFor, players(19).Quarter(1).GoalsFor})
+    End Sub
+
+    <Fact>
+    Public Sub AlertsColourPlayersByTheirTimesUnlessDisabledOrSwitchedOff()
+        Dim form = OpenInterchange()
+        StartQuarter(form)
+        ClickPlayer(form, 2)
+        Part(Of MaskedTextBox)(form, "HomePlayerPanelWarningTextBox").Text = "00:01"
+        Part(Of MaskedTextBox)(form, "HomePlayerPanelAlertTextBox").Text = "00:03"
+        Part(Of MaskedTextBox)(form, "HomePlayerPanelBenchTextBox").Text = "00:01"
+        Press(form, "HomePlayerPanelApplyPlayerButton")
+        ChooseFromMenu(form, 3, "DisableAlertsContextItem")
+        ChooseFromMenu(form, 20, "ManualAlertContextItem")
+
+        WaitForClock(1)
+        Assert.Equal({ColourModule.WarningColour, ColourModule.FieldColour, ColourModule.ReadyToGoColour, ColourModule.AlertColour},
+                     {PlayerButton(form, 2).BackColor, PlayerButton(form, 3).BackColor, PlayerButton(form, 19).BackColor, PlayerButton(form, 20).BackColor})
+        WaitForClock(3)
+        Assert.Equal(ColourModule.AlertColour, PlayerButton(form, 2).BackColor)
+
+        Press(form, "WarningAlertSystemMenuItem")
+        WaitForClock(4)
+        Assert.Equal({ColourModule.FieldColour, ColourModule.BenchColour, ColourModule.BenchColour},
+                     {PlayerButton(form, 2).BackColor, PlayerButton(form, 19).BackColor, PlayerButton(form, 20).BackColor})
     End Sub
 End Class
