@@ -272,7 +272,7 @@ Public Class MatchListForm
                     If MessageBox.Show(deleteText, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Cancel Then Exit Sub
                     For i As Integer = 0 To .SelectedItems.Count - 1
                         _seasonList(MatchTabControl.SelectedIndex).Matches.RemoveAt(.SelectedItems(0).Index)
-                        If File.Exists(.SelectedItems(0).Tag) Then My.Computer.FileSystem.DeleteFile(.SelectedItems(0).Tag, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        If File.Exists(.SelectedItems(0).Tag) Then FileIO.FileSystem.DeleteFile(.SelectedItems(0).Tag, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         .SelectedItems(0).Remove()
                     Next
                     UpdateMatchCountLabel()

@@ -62,7 +62,7 @@ Public Class NewMatchForm
             MessageBox.Show("Error 1043: Unable to load league files." & vbCrLf & ex.Message, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try ' LeagueFiles
         Try
-            DateComboBox.Text = Now
+            DateComboBox.Value = Now
             ' Placeholders until a league is picked; OkCheck treats them as empty.
             HomeComboBox.Items.Add("Select league")
             AwayComboBox.Items.Add("Select league")

@@ -6,7 +6,11 @@ Imports System.Threading
 Module UpdateModule
 
     Private WithEvents _updateWorker As New BackgroundWorker
-    Private ReadOnly _serverPath As String = My.Settings.UpdateServerPath
+    Private ReadOnly Property _serverPath As String
+        Get
+            Return My.Settings.UpdateServerPath
+        End Get
+    End Property
 
 #Region "Properties"
 

@@ -11,6 +11,17 @@ Public MustInherit Class ProgramTest
     Private ReadOnly _answers As New Queue(Of DialogResult)
     Private WithEvents _timer As New Timer With {.Interval = 50}
 
+    ''' <summary>
+    ''' Mono reads My.Settings from the entry program's .config, which a test run has not, so the
+    ''' settings of this project's app.config (hosts on this machine) are handed to it here.
+    ''' </summary>
+    Shared Sub New()
+        Dim section = CType(Configuration.ConfigurationManager.GetSection("applicationSettings/LanmeRel.My.MySettings"), Configuration.ClientSettingsSection)
+        For Each setting As Configuration.SettingElement In section.Settings
+            LanmeRel.My.MySettings.Default(setting.Name) = Convert.ChangeType(setting.Value.ValueXml.InnerText, LanmeRel.My.MySettings.Default.Properties(setting.Name).PropertyType)
+        Next
+    End Sub
+
     Protected Sub New()
         Environment.SetEnvironmentVariable("XDG_DATA_HOME", LocalAppData)
         Using splash As New SplashScreenForm
