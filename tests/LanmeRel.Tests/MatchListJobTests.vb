@@ -29,6 +29,7 @@ Public Class MatchListJobTests
         Next
         LanmeRel.My.MySettings.Default("SmtpPort") = _smtpPort
         LanmeRel.My.MySettings.Default("UpdateServerPath") = _updatePath
+        SuperAdminMode = False
         MyBase.Dispose()
     End Sub
 
@@ -50,7 +51,7 @@ Public Class MatchListJobTests
         owner.GetType().GetMethod(handler, Flags).Invoke(owner, {Nothing, e})
     End Sub
 
-    ''' <summary>The next file dialogs get these paths typed in and confirmed.</summary>
+    ''' <summary>The next file and folder dialogs get these paths typed in and confirmed.</summary>
     Private Sub AnswerFile(ParamArray paths() As String)
         For Each file In paths
             _files.Enqueue(file)
@@ -59,10 +60,13 @@ Public Class MatchListJobTests
 
     Private Sub FileTick(sender As Object, e As EventArgs) Handles _fileTimer.Tick
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
-            Dim dialog = TryCast(form.GetType().GetField("owner", Flags)?.GetValue(form), FileDialog)
-            If dialog IsNot Nothing AndAlso _files.Count > 0 AndAlso form.Visible Then
+            Dim dialog = TryCast(form.GetType().GetField("owner", Flags)?.GetValue(form), CommonDialog)
+            If TypeOf dialog Is FileDialog AndAlso _files.Count > 0 AndAlso form.Visible Then
                 GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dialog).Text = _files.Dequeue()
                 GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(dialog).PerformClick()
+            ElseIf TypeOf dialog Is FolderBrowserDialog AndAlso _files.Count > 0 AndAlso form.Visible Then
+                CType(dialog, FolderBrowserDialog).SelectedPath = _files.Dequeue()
+                GetType(FolderBrowserDialog).GetField("okButton", Flags).GetValue(dialog).PerformClick()
             End If
         Next
     End Sub
@@ -250,6 +254,290 @@ Public Class MatchListJobTests
         Assert.Equal(descending, reopened)
         Assert.Equal({"P1", "2", "10", "SF"}, Rows().Select(Function(row) row.Split(" "c)(0)))
         Assert.Equal(2, GlobalSettings.MatchListSortProperty)
+    End Sub
+
+#End Region
+
+#Region "Leagues, list management, player settings"
+
+    <Fact>
+    Public Sub CreatedLeagueFileIsImportedUnderItsNameAfterAskingToOverwrite()
+        Dim file As String = Path.Combine(_folder, "hills.dat")
+        Dim form As Form = Forms.CreateLeagueForm
+        form.Show()
+        Find(form, "NameTextBox").Text = "Hills FL"
+        Find(form, "TeamsTextBox").Text = "North" & vbNewLine & "South" & vbNewLine
+        Find(form, "VenuesTextBox").Text = "Oval"
+        AnswerFile(file)
+        Find(form, "CreateButton").PerformClick()
+        form.Close()
+
+        AnswerFile(file, file)
+        Find(Forms.MatchListForm, "ImportLeagueMenuItem").PerformClick()
+        Answer(DialogResult.Cancel)
+        Find(Forms.MatchListForm, "ImportLeagueMenuItem").PerformClick()
+
+        Dim league As League = LoadLeague("Hills FL")
+        Assert.Equal({"North", "South"}, league.Teams.Select(Function(team) team.Name))
+        Assert.Equal({"Oval"}, league.Venues)
+        Assert.Equal(1, Answered.Where(Function(a) a.Contains("The Hills FL league file was imported successfully.")).Count())
+        Assert.Contains(Answered, Function(a) a.Contains("This will overwrite the Hills FL league file."))
+    End Sub
+
+    <Fact>
+    Public Sub ListManagementChangesAreSavedAndReplayedOnNewerBundledLeague()
+        Forms.MatchListForm.Show()
+        Find(Forms.MatchListForm, "ListManagementMenuItem").PerformClick()
+        Dim form As Form = Forms.ListManagementForm
+        Find(form, "SelectTeamLeagueComboBox").SelectedItem = "AFL"
+        Find(form, "SelectTeamTeamComboBox").SelectedItem = "Adelaide"
+        Find(form, "SelectTeamOkButton").PerformClick()
+        Find(form, "ManageTypeCreateNewButton").PerformClick()
+        Find(form, "CreateNewFirstNameTextBox").Text = "New"
+        Find(form, "CreateNewLastNameTextBox").Text = "Player"
+        Raise(form, "CreateNewLastNameTextBox_KeyUp", New KeyEventArgs(Keys.R))
+        Find(form, "CreateNewOkButton").PerformClick()
+        Find(form, "ManageTypeEditExistingButton").PerformClick()
+        Find(form, "EditExistingPlayerComboBox").SelectedItem = "Player, New"
+        Find(form, "EditExistingFirstNameTextBox").Text = "Renamed"
+        Find(form, "EditExistingOkButton").PerformClick()
+        Find(form, "ManageTypeEditExistingButton").PerformClick()
+        Find(form, "EditExistingPlayerComboBox").SelectedItem = "1, Player"
+        Find(form, "EditExistingDeleteButton").PerformClick()
+        Find(form, "OkButton").PerformClick()
+
+        Dim names = Function() LoadLeague("AFL").Teams.Single(Function(team) team.Name = "Adelaide").Players.Select(Function(player) player.ToString())
+        Assert.Equal({"Addition", "Update", "Removal"}, LoadLeague("AFL").Updates.Select(Function(update) update.Type.ToString()))
+        Assert.Contains("Renamed Player", names())
+        Assert.DoesNotContain("Player 1", names())
+        Assert.NotNull(Application.OpenForms("MatchListForm"))
+
+        ' The same file as an older version: the next start installs the bundled league again and
+        ' replays the changes on it.
+        Dim league As League = LoadLeague("AFL")
+        league.Version = 1
+        SaveLeague(league)
+        Using splash As New SplashScreenForm
+            splash.Show()
+        End Using
+
+        Assert.True(LoadLeague("AFL").Version > 1)
+        Assert.Contains("Renamed Player", names())
+        Assert.DoesNotContain("New Player", names())
+        Assert.DoesNotContain("Player 1", names())
+    End Sub
+
+    <Fact>
+    Public Sub PlayerSettingsAreSavedAndImported()
+        Dim copy As String = Path.Combine(_folder, "players.dat")
+        Dim manage = Sub(colour As String)
+                         Find(Forms.MatchListForm, "PlayerSettingsMenuItem").PerformClick()
+                         Dim form As Form = Forms.PlayerSettingsForm
+                         Find(form, "SelectPlayerLeagueComboBox").SelectedItem = "AFL"
+                         Find(form, "SelectPlayerTeamComboBox").SelectedItem = "Adelaide"
+                         Find(form, "SelectPlayerPlayerComboBox").SelectedItem = "1, Player"
+                         Find(form, "SelectPlayerOkButton").PerformClick()
+                         Find(form, "ManageTypeMatchSettingsButton").PerformClick()
+                         Find(form, "MatchSettingsRotationComboBox").Text = colour
+                         Find(form, "MatchSettingsAlertsNoRadioButton").Checked = True
+                         Find(form, "MatchSettingOkButton").PerformClick()
+                         Assert.False(Find(form, "ExportMenuItem").Enabled)
+                     End Sub
+        Forms.MatchListForm.Show()
+        manage("Green")
+        Find(Forms.PlayerSettingsForm, "OkButton").PerformClick()
+        IO.File.Copy(Path.Combine(DataFileDirectory, "Players.dat"), copy)
+        manage("Pink")
+        AnswerFile(copy)
+        Find(Forms.PlayerSettingsForm, "ImportMenuItem").PerformClick()
+        Find(Forms.PlayerSettingsForm, "OkButton").PerformClick()
+
+        PlayerSettings = Nothing
+        LoadPlayerSettings()
+        Dim id As Integer = LoadLeague("AFL").Teams.Single(Function(team) team.Name = "Adelaide").Players.Single(Function(player) player.LastName = "1").ID
+        Assert.Equal(id, PlayerSettings.Single().ID)
+        Assert.Equal(Drawing.Color.LawnGreen, PlayerSettings.Single().RotationColour)
+        Assert.True(PlayerSettings.Single().DisableAlerts)
+        Assert.Contains(Answered, Function(a) a.EndsWith("Player settings successfully imported."))
+    End Sub
+
+#End Region
+
+#Region "Licence, admin, logs, update, scoreboard"
+
+    <Fact>
+    Public Sub LicenceMenuShowsTrialAndRefusesExportAndActivation()
+        Forms.MatchListForm.Show()
+        Find(Forms.MatchListForm, "LicenseDetailsMenuItem").PerformClick()
+        Find(Forms.MatchListForm, "LicenseExportMenuItem").PerformClick()
+
+        Assert.Contains(Answered, Function(a) a.EndsWith(String.Format("Trial will be expire on {0} [14 days].", GlobalCertificate.ExpiryDate)))
+        Assert.Contains(Answered, Function(a) a.Contains("LanmeRel is currently not licensed."))
+        For Each item In {"LicenseExportMenuItem", "LicenseActivateMenuItem", "LicenseDeactivateMenuItem"}
+            Assert.False(Find(Forms.MatchListForm, item).Available, item)
+        Next
+
+        ' A licence that needs activation is refused by the licence server, so no file is written.
+        Find(Forms.MatchListForm, "AdminCreateLicenseMenuItem").PerformClick()
+        Find(Forms.CreateLicenseForm, "LicenseClubNameTextBox").Text = "Hills"
+        Find(Forms.CreateLicenseForm, "LicenseTrialCheckBox").Checked = True
+        Find(Forms.CreateLicenseForm, "ActivationCheckBox").Checked = True
+        AnswerFile(Path.Combine(_folder, "licence.dat"))
+        Find(Forms.CreateLicenseForm, "OkButton").PerformClick()
+
+        Assert.False(IO.File.Exists(Path.Combine(_folder, "licence.dat")))
+        Assert.Contains(Answered, Function(a) a.Contains("The license server is not available."))
+    End Sub
+
+    <Fact>
+    Public Sub CreatedTrialLicenceIsMailedAndImported()
+        Dim mailbox As String = StartSmtpSink()
+        Dim file As String = Path.Combine(_folder, "licence.dat")
+        Forms.MatchListForm.Show()
+        Find(Forms.MatchListForm, "AdminCreateLicenseMenuItem").PerformClick()
+        Find(Forms.CreateLicenseForm, "LicenseClubNameTextBox").Text = "Hills"
+        Find(Forms.CreateLicenseForm, "LicenseTrialCheckBox").Checked = True
+        AnswerFile(file)
+        Find(Forms.CreateLicenseForm, "OkButton").PerformClick()
+        Assert.True(WaitForMail(mailbox, "LanmeRel - License Created"))
+
+        AnswerFile(file)
+        Find(Forms.MatchListForm, "LicenseImportMenuItem").PerformClick()
+
+        Assert.Equal("Hills", GlobalCertificate.ClubName)
+        Assert.True(GlobalCertificate.TrialFlag)
+        GlobalCertificate = Nothing
+        LoadCertificate()
+        Assert.Equal("Hills", GlobalCertificate.ClubName)
+        Assert.Contains(Answered, Function(a) a.Contains("The license file was imported successfully."))
+        Assert.True(WaitForMail(mailbox, "LanmeRel - License Updated"))
+    End Sub
+
+    ''' <summary>Types a word and Enter in the About box, as Help > About does.</summary>
+    Private Shared Sub TypeAdminWord(word As String)
+        Forms.AboutForm.Show()
+        Find(Forms.AboutForm, "AdminTextBox").Text = word
+        Raise(Forms.AboutForm, "AdminTextBox_KeyDown", New KeyEventArgs(Keys.Enter))
+    End Sub
+
+    <Fact>
+    Public Sub AdminWordTogglesAdminModeAndItsMenu()
+        Forms.MatchListForm.Show()
+        TypeAdminWord("admin")
+        Assert.Equal("", Find(Forms.AboutForm, "AdminTextBox").Text)
+        Assert.False(Find(Forms.MatchListForm, "AdminMenuItem").Available)
+
+        TypeAdminWord("DXADMIN")
+        Dim shown As Boolean = Find(Forms.MatchListForm, "AdminMenuItem").Available And Find(Forms.MatchListForm, "AdminSettingsMenuItem").Available
+        TypeAdminWord("dxadmin")
+
+        Assert.True(shown)
+        Assert.False(SuperAdminMode)
+        Assert.False(Find(Forms.MatchListForm, "AdminMenuItem").Available)
+        Assert.Equal({"LanmeRel: Administration Mode: True", "LanmeRel: Administration Mode: False"}, Answered)
+    End Sub
+
+    <Fact>
+    Public Sub AdminSettingsShowTheSystemCreateLeagueAndTeamFilesAndViewTheLog()
+        CreateMatchAndReturn("9")
+        Dim expiry As String = GlobalCertificate.ExpiryDate
+        Dim source As String = Directory.CreateDirectory(Path.Combine(_folder, "League")).FullName
+        IO.File.WriteAllLines(Path.Combine(source, "League.dat"), {"Hills FL", "20260101", "False", "False", "True"})
+        IO.File.WriteAllLines(Path.Combine(source, "Venues.dat"), {"Oval"})
+        IO.File.WriteAllLines(Path.Combine(source, "North.txt"), {"False", "ID,Number,Surname,First", "1001,5,Smith,John", "1002,6,Brown,Bob"})
+        IO.File.WriteAllLines(Path.Combine(_folder, "new.txt"), {"7,SMITH,JOHN", "8,jones,tom"})
+        TypeAdminWord("dxadmin")
+        Find(Forms.MatchListForm, "AdminSettingsMenuItem").PerformClick()
+        Dim form As Form = Forms.AdminForm
+
+        Assert.True(Find(form, "LicenseTrialCheckBox").Checked)
+        Assert.Equal(DataFileDirectory, Find(form, "DataFileDirectoryTextBox").Text)
+        Assert.NotEmpty(Find(form, "SystemVersionTextBox").Text)
+
+        Find(form, "MainTabControl").SelectedTab = Find(form, "CreateLeagueTabPage")
+        AnswerFile(source)
+        Find(form, "CreateLeagueDirectoryButton").PerformClick()
+        Find(form, "CreateLeagueButton").PerformClick()
+        AnswerFile(Path.Combine(source, "North.txt"), Path.Combine(_folder, "new.txt"), Path.Combine(_folder, "team.txt"))
+        Find(form, "CreateTeamOldFileButton").PerformClick()
+        Find(form, "CreateTeamNewFileButton").PerformClick()
+        Find(form, "CreateTeamIDTextBox").Text = "2000"
+        Find(form, "CreateTeamButton").PerformClick()
+        Find(form, "MainTabControl").SelectedTab = Find(form, "LogViewerTabPage")
+        AnswerFile(Path.Combine(DataFileDirectory, "Logs", Format(Now, "yyyyMMdd") & "_" & Environment.MachineName & ".dat"))
+        Find(form, "LogFileButton").PerformClick()
+        Find(form, "LogListView").Items(0).Selected = True
+        Dim logMessage As String = Find(form, "LogMessageTextBox").Text
+        Find(form, "OkButton").PerformClick()
+
+        Dim league As League
+        Using stream As New FileStream(Path.Combine(source, "Hills FL.dat"), FileMode.Open)
+            league = New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(stream)
+        End Using
+        Assert.Equal({"John Smith", "Bob Brown"}, league.Teams.Single(Function(team) team.Name = "North").Players.Select(Function(player) player.ToString()))
+        Assert.Equal({"False", "", "1001,7,Smith,John", "2000,8,Jones,Tom"}, IO.File.ReadAllLines(Path.Combine(_folder, "team.txt")))
+        Assert.StartsWith("Match Created", logMessage)
+        Assert.Equal(expiry, GlobalCertificate.ExpiryDate)
+        Assert.True(GlobalCertificate.TrialFlag)
+        Assert.NotNull(Application.OpenForms("MatchListForm"))
+    End Sub
+
+    <Fact>
+    Public Sub ExportLogFilesCopiesTheChosenDaysLog()
+        Dim file As String = Path.Combine(_folder, "log.dat")
+        Dim form As Form = Forms.ExportLogsForm
+        form.Show()
+        AnswerFile(file)
+        Find(form, "OkButton").PerformClick()
+        Find(form, "DateComboBox").Value = Now.AddDays(-3)
+        Find(form, "OkButton").PerformClick()
+
+        Assert.Equal(IO.File.ReadAllBytes(Path.Combine(DataFileDirectory, "Logs", Format(Now, "yyyyMMdd") & "_" & Environment.MachineName & ".dat")), IO.File.ReadAllBytes(file))
+        Assert.Contains(Answered, Function(a) a.EndsWith("Log file exported successfully."))
+        Assert.Contains(Answered, Function(a) a.Contains("Log file not found for " & Format(Now.AddDays(-3), "dd/MM/yyyy")))
+    End Sub
+
+    <Fact>
+    Public Sub CheckForUpdateReadsTheLocalUpdateFile()
+        Dim update = Sub(version As String) IO.File.WriteAllLines(Path.Combine(_folder, "Update.txt"), {"FileName: LanmeRelSetup.exe", "Version: " & version, "CustomMessage:"})
+        update("1.0.0.0")
+        LanmeRel.My.MySettings.Default("UpdateServerPath") = String.Format("http://127.0.0.1:{0}/", StartServer("-m http.server --bind 127.0.0.1 {0}"))
+        Forms.MatchListForm.Show()
+        Find(Forms.MatchListForm, "UpdateMenuItem").PerformClick()
+        update("1.0.1.0")
+        Answer(DialogResult.No)
+        Find(Forms.MatchListForm, "UpdateMenuItem").PerformClick()
+
+        Assert.Contains(Answered, Function(a) a.Contains("LanmeRel is up-to-date."))
+        Assert.Contains(Answered, Function(a) a.Contains("An update for LanmeRel has been found.") And a.Contains("New Version: 1.0.1.0"))
+    End Sub
+
+    <Fact>
+    Public Sub ScoreboardCountsNineSixOneAndSavesQuarterTallies()
+        CreateMatch("11")
+        GlobalMatch.CurrentQuarter = 2
+        Dim form As Form = Forms.ScoreboardForm
+        form.Show()
+        Dim score = Sub(team As String, quarter As Integer, superGoals As Integer, goals As Integer, behinds As Integer)
+                        Find(form, String.Format("{0}SuperGoalsQ{1}UpDown", team, quarter)).Value = superGoals
+                        Find(form, String.Format("{0}GoalsQ{1}UpDown", team, quarter)).Value = goals
+                        Find(form, String.Format("{0}BehindsQ{1}UpDown", team, quarter)).Value = behinds
+                    End Sub
+        score("Home", 1, 1, 10, 8)
+        score("Home", 2, 1, 12, 9)
+        score("Away", 1, 0, 3, 1)
+        score("Away", 2, 0, 2, 4)
+        Find(form, "OkButton").PerformClick()
+        Dim refused As Integer = GlobalMatch.AwayTeam.Quarter(2).Goals
+        score("Away", 2, 0, 5, 4)
+        Find(form, "OkButton").PerformClick()
+
+        Assert.Equal({"77", "90", "19", "34"}, {Find(form, "HomeScoreQ1TextBox").Text, Find(form, "HomeScoreQ2TextBox").Text, Find(form, "AwayScoreQ1TextBox").Text, Find(form, "AwayScoreQ2TextBox").Text})
+        Assert.Contains(Answered, Function(a) a.EndsWith("Goals for Carlton at Half Time cannot be less than at Quarter Time"))
+        Assert.Equal(0, refused)
+        Assert.Equal({10, 2}, {GlobalMatch.HomeTeam.Quarter(1).Goals, GlobalMatch.HomeTeam.Quarter(2).Goals})
+        Assert.Equal({1, 0, 1}, {GlobalMatch.HomeTeam.Quarter(2).Behinds, GlobalMatch.HomeTeam.Quarter(2).SuperGoals, GlobalMatch.HomeTeam.Quarter(1).SuperGoals})
+        Assert.Equal({3, 2}, {GlobalMatch.AwayTeam.Quarter(1).Goals, GlobalMatch.AwayTeam.Quarter(2).Goals})
     End Sub
 
 #End Region
