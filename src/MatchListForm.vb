@@ -424,6 +424,7 @@ Public Class MatchListForm
 
             Next file
             LoadMatches()
+            CreateTabs()
             FillMatches()
             UpdateMatchCountLabel()
         End If

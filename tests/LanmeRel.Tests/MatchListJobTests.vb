@@ -124,30 +124,38 @@ Public Class MatchListJobTests
         Return MatchList().Items.Cast(Of ListViewItem).Select(Function(row) row.SubItems(2).Text & " " & row.SubItems(3).Text).ToArray()
     End Function
 
-    ''' <summary>Creates a match through New, NewMatchForm and SelectPlayersForm, as a user does.</summary>
-    Private Function CreateMatch(round As String, Optional home As String = "Adelaide", Optional away As String = "Carlton") As String
+    ''' <summary>
+    ''' Creates a match through New, NewMatchForm and SelectPlayersForm, as a user does: the first 22
+    ''' players of the home squad unless another pick is given. Returns the match file.
+    ''' </summary>
+    Private Function CreateMatch(round As String, Optional home As String = "Adelaide", Optional day As Date = Nothing, Optional pick As Action(Of Form) = Nothing) As String
         Forms.MatchListForm.Show()
         Find(Forms.MatchListForm, "NewButton").PerformClick()
         Dim form As Form = Forms.NewMatchForm
         Find(form, "LeagueComboBox").SelectedItem = "AFL"
         Find(form, "HomeComboBox").SelectedItem = home
-        Find(form, "AwayComboBox").SelectedItem = away
+        Find(form, "AwayComboBox").SelectedItem = "Carlton"
         Find(form, "VenueComboBox").SelectedIndex = 0
+        If day <> Nothing Then Find(form, "DateComboBox").Value = day
         Assert.False(Find(form, "OkButton").Enabled)
         Find(form, "RoundTextBox").Text = round
         Find(form, "OkButton").PerformClick()
         form = Forms.SelectPlayersForm
-        For i As Integer = 0 To 21
-            Find(form, "HomeListView").Items(i).Checked = True
-        Next
+        If pick Is Nothing Then
+            For i As Integer = 0 To 21
+                Find(form, "HomeListView").Items(i).Checked = True
+            Next
+        Else
+            pick(form)
+        End If
         Find(form, "OkButton").PerformClick()
         Pump(50)
-        Return Path.Combine(GlobalSettings.MatchFileDirectory, Now.Year.ToString, GlobalMatch.Title & ".lrm")
+        Return Path.Combine(GlobalSettings.MatchFileDirectory, GlobalMatch.Year, GlobalMatch.Title & ".lrm")
     End Function
 
     ''' <summary>Creates a match and goes back to the Match List by closing the product selector.</summary>
-    Private Function CreateMatchAndReturn(round As String, Optional home As String = "Adelaide", Optional away As String = "Carlton") As String
-        Dim file As String = CreateMatch(round, home, away)
+    Private Function CreateMatchAndReturn(round As String, Optional home As String = "Adelaide", Optional day As Date = Nothing, Optional pick As Action(Of Form) = Nothing) As String
+        Dim file As String = CreateMatch(round, home, day, pick)
         MatchSelectorFormThread.Close()
         Pump(50)
         Return file
@@ -183,6 +191,24 @@ Public Class MatchListJobTests
     End Sub
 
     <Fact>
+    Public Sub NewMatchTakesItsSideFromAnEarlierMatch()
+        CreateMatchAndReturn("1", pick:=Sub(form)
+                                           For i As Integer = 8 To 29
+                                               Find(form, "HomeListView").Items(i).Checked = True
+                                           Next
+                                       End Sub)
+        Dim earlier As Integer() = GlobalMatch.HomeTeam.Players.Select(Function(player) player.ID).ToArray()
+
+        CreateMatch("2", pick:=Sub(form)
+                                   Find(form, "HomePreviousButton").PerformClick()
+                                   Find(form, "HomePreviousListView").Items(0).Selected = True
+                                   Find(form, "HomePreviousOkButton").PerformClick()
+                               End Sub)
+
+        Assert.Equal(earlier, GlobalMatch.HomeTeam.Players.Select(Function(player) player.ID))
+    End Sub
+
+    <Fact>
     Public Sub OpenShowsProductSelectorForSelectedMatch()
         CreateMatchAndReturn("4")
         GlobalMatch = Nothing
@@ -211,7 +237,7 @@ Public Class MatchListJobTests
     Public Sub ImportByButtonMenuAndDropAddsEachMatchOnce()
         Dim first As String = Path.Combine(_folder, "first.lrm"), second As String = Path.Combine(_folder, "second.lrm")
         IO.File.Move(CreateMatchAndReturn("6"), first)
-        IO.File.Move(CreateMatchAndReturn("7", "Geelong"), second)
+        IO.File.Move(CreateMatchAndReturn("7", "Geelong", Now.AddYears(-1)), second)
         Forms.MatchListForm.Close()
         Forms.MatchListForm.Show()
         Assert.Empty(Rows())
@@ -222,9 +248,13 @@ Public Class MatchListJobTests
         AnswerFile(first)
         Find(Forms.MatchListForm, "ImportMatchMenuItem").PerformClick()
 
-        Assert.Equal({"6 Adelaide vs. Carlton", "7 Geelong vs. Carlton"}, Rows())
-        Assert.Equal(2, Directory.GetFiles(Path.Combine(GlobalSettings.MatchFileDirectory, Now.Year.ToString)).Length)
+        Assert.Equal({"6 Adelaide vs. Carlton"}, Rows())
+        Assert.Equal(1, Directory.GetFiles(Path.Combine(GlobalSettings.MatchFileDirectory, Now.Year.ToString)).Length)
+        Find(Forms.MatchListForm, "MatchTabControl").SelectedIndex = 1
+        Assert.Equal((Now.Year - 1).ToString, Find(Forms.MatchListForm, "MatchTabControl").SelectedTab.Text)
+        Assert.Equal({"7 Geelong vs. Carlton"}, Rows())
         Assert.Contains(Answered, Function(a) a.EndsWith("Match already exists in the list."))
+        Assert.DoesNotContain(Answered, Function(a) a.Contains("Error"))
     End Sub
 
     <Fact>
