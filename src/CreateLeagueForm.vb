@@ -70,10 +70,10 @@ Public Class CreateLeagueForm
 
                     If VenuesTextBox.Text <> "" Then
 
-                        ' Each line of a multiline TextBox ends in CR+LF, which matches vbNewLine.
+                        ' Lines splits at each line break, CR+LF or the LF that Mono's TextBox types.
                         ' Empty lines are skipped below, but lines holding only spaces are kept as
                         ' names.
-                        Dim VenueNames() As String = Split(VenuesTextBox.Text, vbNewLine)
+                        Dim VenueNames() As String = VenuesTextBox.Lines
                         Dim VenueCount As Integer
 
                         For VenueCount = 0 To VenueNames.Count - 1
@@ -86,7 +86,7 @@ Public Class CreateLeagueForm
 
                     End If
 
-                    Dim TeamNames() As String = Split(TeamsTextBox.Text, vbNewLine)
+                    Dim TeamNames() As String = TeamsTextBox.Lines
                     Dim TeamCount As Integer
 
                     For TeamCount = 0 To TeamNames.Count - 1

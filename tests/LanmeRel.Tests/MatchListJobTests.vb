@@ -296,7 +296,7 @@ Public Class MatchListJobTests
         Dim form As Form = Forms.CreateLeagueForm
         form.Show()
         Find(form, "NameTextBox").Text = "Hills FL"
-        Find(form, "TeamsTextBox").Text = "North" & vbNewLine & "South" & vbNewLine
+        Find(form, "TeamsTextBox").Text = "North" & vbLf & "South" & vbLf ' as typed under Mono
         Find(form, "VenuesTextBox").Text = "Oval"
         AnswerFile(file)
         Find(form, "CreateButton").PerformClick()
