@@ -128,7 +128,7 @@ Public Class MatchListJobTests
     ''' Creates a match through New, NewMatchForm and SelectPlayersForm, as a user does: the first 22
     ''' players of the home squad unless another pick is given. Returns the match file.
     ''' </summary>
-    Private Function CreateMatch(round As String, Optional home As String = "Adelaide", Optional day As Date = Nothing, Optional pick As Action(Of Form) = Nothing) As String
+    Private Function CreateMatch(round As String, Optional home As String = "Adelaide", Optional day As Date = Nothing, Optional pick As Action(Of Form) = Nothing, Optional details As Action(Of Form) = Nothing) As String
         Forms.MatchListForm.Show()
         Find(Forms.MatchListForm, "NewButton").PerformClick()
         Dim form As Form = Forms.NewMatchForm
@@ -137,6 +137,7 @@ Public Class MatchListJobTests
         Find(form, "AwayComboBox").SelectedItem = "Carlton"
         Find(form, "VenueComboBox").SelectedIndex = 0
         If day <> Nothing Then Find(form, "DateComboBox").Value = day
+        details?.Invoke(form)
         Assert.False(Find(form, "OkButton").Enabled)
         Find(form, "RoundTextBox").Text = round
         Find(form, "OkButton").PerformClick()
@@ -181,10 +182,22 @@ Public Class MatchListJobTests
 
     <Fact>
     Public Sub NewMatchIsSavedUnderItsYearAndOpensProductSelector()
-        Dim file As String = CreateMatch("3")
+        Dim file As String = CreateMatch("3", details:=Sub(form)
+                                                           Find(form, "SubstituteCheckBox").Checked = True
+                                                           Find(form, "RecordOppositionInterchangeCheckBox").Checked = True
+                                                       End Sub,
+                                              pick:=Sub(form)
+                                                        For i As Integer = 0 To 21
+                                                            Find(form, "HomeListView").Items(i).Checked = True
+                                                            Find(form, "AwayListView").Items(i + 1).Checked = True
+                                                        Next
+                                                    End Sub)
 
         Assert.True(IO.File.Exists(file), file)
-        Assert.Equal(22, LoadMatch(file).HomeTeam.Players.Count)
+        Dim match As Match = LoadMatch(file)
+        Assert.Equal({"1", "22"}, {match.HomeTeam.Players.First().Number, match.HomeTeam.Players.Last().Number})
+        Assert.Equal({"2", "23"}, {match.AwayTeam.Players.First().Number, match.AwayTeam.Players.Last().Number})
+        Assert.Equal({MatchPlayer.MatchPlayerStatus.Field, MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute}, {match.HomeTeam.Players(17).Status, match.HomeTeam.Players(18).Status, match.HomeTeam.Players(21).Status})
         Assert.NotNull(Application.OpenForms("MatchSelectorForm"))
         Assert.Contains(Answered, Function(a) a.Contains("trial will expire in 14 days"))
         Assert.DoesNotContain(Answered, Function(a) a.Contains("Error"))
@@ -371,6 +384,9 @@ Public Class MatchListJobTests
                          Find(form, "MatchSettingsRotationComboBox").Text = colour
                          Find(form, "MatchSettingsAlertsNoRadioButton").Checked = True
                          Find(form, "MatchSettingOkButton").PerformClick()
+                         Find(form, "ManageTypeMatchAlertButton").PerformClick()
+                         Find(form, "MatchAlertMinutesWarningTextBox").Text = "20:30"
+                         Find(form, "MatchAlertOkButton").PerformClick()
                          Assert.False(Find(form, "ExportMenuItem").Enabled)
                      End Sub
         Forms.MatchListForm.Show()
@@ -388,6 +404,7 @@ Public Class MatchListJobTests
         Assert.Equal(id, PlayerSettings.Single().ID)
         Assert.Equal(Drawing.Color.LawnGreen, PlayerSettings.Single().RotationColour)
         Assert.True(PlayerSettings.Single().DisableAlerts)
+        Assert.Equal(1230, PlayerSettings.Single().MinutesWarning)
         Assert.Contains(Answered, Function(a) a.EndsWith("Player settings successfully imported."))
     End Sub
 
