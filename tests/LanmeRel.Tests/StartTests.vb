@@ -2,24 +2,12 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' The start job: the splash screen's load, with %LocalAppData% in a new temporary folder (Mono
-''' reads it from XDG_DATA_HOME).
+''' The start job: the splash screen's load (ProgramTest starts it in a new, empty data folder).
 ''' </summary>
 Public Class StartTests
-    Implements IDisposable
+    Inherits ProgramTest
 
-    Private ReadOnly _localAppData As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
-
-    Public Sub New()
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", _localAppData)
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Environment.SetEnvironmentVariable("XDG_DATA_HOME", Nothing)
-        If Directory.Exists(_localAppData) Then Directory.Delete(_localAppData, True)
-    End Sub
-
-    Private Shared Sub Start()
+    Private Shared Sub StartAgain()
         Using splash As New SplashScreenForm
             splash.Show()
         End Using
@@ -27,10 +15,8 @@ Public Class StartTests
 
     <Fact>
     Public Sub FirstStartCreatesTrialCertificateAndInstallsBundledLeagues()
-        Start()
-
         Dim expiry As String = Format(Now.AddDays(14), "dd/MM/yyyy")
-        Assert.StartsWith(_localAppData, DataFileDirectory)
+        Assert.StartsWith(LocalAppData, DataFileDirectory)
         Assert.True(GlobalCertificate.TrialFlag)
         Assert.Equal(expiry, GlobalCertificate.ExpiryDate)
         Assert.False(GlobalCertificate.IsExpired())
@@ -49,9 +35,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub NewerBundledLeagueKeepsListChangesAndNewerLeagueFileStays()
-        Start()
-
+    Public Sub NewerBundledLeagueKeepsListChangesAndSameVersionFileStays()
         ' An older VFL file holding a player added in List Management.
         Dim vfl As League = LoadLeague("VFL")
         Dim added As New Player With {.ID = 99999, .FirstName = "New", .LastName = "Player", .Number = "45"}
@@ -60,13 +44,12 @@ Public Class StartTests
         vfl.Updates.Add(New LeagueUpdate With {.Type = LeagueUpdate.Types.Addition, .Team = "Coburg", .Player = added})
         SaveLeague(vfl)
 
-        ' A WAFL file newer than the bundled one.
+        ' A WAFL file of the bundled version, with a club removed.
         Dim wafl As League = LoadLeague("WAFL")
-        wafl.Version = 29991231
         wafl.Teams.RemoveAt(0)
         SaveLeague(wafl)
 
-        Start()
+        StartAgain()
 
         vfl = LoadLeague("VFL")
         Assert.True(vfl.Version > 1)
