@@ -74,7 +74,7 @@ Public Class CompareReportForm
                     For counter As Integer = 2 To FootyStatFormThread.AwayCompareListView.Columns.Count - 1
                         Dim player As Player
                         For counter2 As Integer = 0 To FootyStatFormThread.AwayCompareListView.Items.Count - 3
-                            player = GlobalMatch.HomeTeam.Players(CInt(FootyStatFormThread.AwayCompareListView.Items(counter2).Tag))
+                            player = GlobalMatch.AwayTeam.Players(CInt(FootyStatFormThread.AwayCompareListView.Items(counter2).Tag))
                             awayFront.Add(New AwayMatchReport(player, FootyStatFormThread.AwayCompareListView.Columns(counter).Text, _
                                 FootyStatFormThread.AwayCompareListView.Items(counter2).SubItems(counter).Text, _
                                 FootyStatFormThread.AwayCompareListView.Items(counter2).SubItems(counter).BackColor.ToString, _
@@ -110,7 +110,7 @@ Public Class CompareReportForm
                     For counter As Integer = 2 To FootyStatFormThread.AwayPercenterListView.Columns.Count - 1
                         Dim player As Player
                         For counter2 As Integer = 0 To FootyStatFormThread.AwayPercenterListView.Items.Count - 3
-                            player = GlobalMatch.HomeTeam.Players(CInt(FootyStatFormThread.AwayPercenterListView.Items(counter2).Tag))
+                            player = GlobalMatch.AwayTeam.Players(CInt(FootyStatFormThread.AwayPercenterListView.Items(counter2).Tag))
                             awayFront.Add(New AwayMatchReport(player, FootyStatFormThread.AwayPercenterListView.Columns(counter).Text, _
                                 FootyStatFormThread.AwayPercenterListView.Items(counter2).SubItems(counter).Text, _
                                 FootyStatFormThread.AwayPercenterListView.Items(counter2).SubItems(counter).BackColor.ToString, _

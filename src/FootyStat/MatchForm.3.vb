@@ -202,7 +202,8 @@ Partial Public Class MatchForm
                 Case "Score"
                     AddStatGridScore(statItem.Name, statItem.Team, statItem.Player)
                 Case "Statistic"
-                    AddStatGridStatistic(statItem.ID, statItem.Team, statItem.Player)
+                    ' A Miscellaneous stat (ID -1, chosen in EditStatForm) counts in no column.
+                    If statItem.ID >= 0 Then AddStatGridStatistic(statItem.ID, statItem.Team, statItem.Player)
             End Select
         End If
     End Sub
@@ -212,7 +213,7 @@ Partial Public Class MatchForm
             Case "Score"
                 DeleteStatGridScore(statItem.Name, statItem.Team, statItem.Player)
             Case "Statistic"
-                DeleteStatGridStatistic(statItem.ID, statItem.Team, statItem.Player)
+                If statItem.ID >= 0 Then DeleteStatGridStatistic(statItem.ID, statItem.Team, statItem.Player)
         End Select
     End Sub
 #End Region

@@ -215,7 +215,7 @@ Partial Public Class MatchForm
         ' An exception here skips the clock increment and label update for this tick only. The
         ' timer keeps running.
         Try
-            If GlobalMatch.CurrentTime Mod 30 <> 0 Then
+            If GlobalMatch.CurrentTime Mod 30 = 0 Then
                 Try
                     SaveMatchBackup()
                 Catch ex As Exception
@@ -251,7 +251,7 @@ Partial Public Class MatchForm
     End Sub
     Private Sub PauseQuarterButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PauseQuarterButton.Click
         'Pauses/resumes the quarter
-        If MessageBox.Show(String.Format("This will {0} the current quarter.{1}Do you want to continue?", If(GlobalMatch.InProgress, "pause", "resume"), vbNewLine), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
+        If MessageBox.Show(String.Format("This will {0} the current quarter.{1}Do you want to continue?", If(GlobalMatch.IsPaused, "resume", "pause"), vbNewLine), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         SendNetworkMessage(203)
         PauseQuarter()
     End Sub
@@ -344,7 +344,7 @@ Partial Public Class MatchForm
     Private Sub GoalButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GoalButton.Click
         ' After SpacePress the player is -2, so a score is ignored until a player or team button
         ' is chosen again. The team button (99) passes this check.
-        If _currentPlayer <= 0 Then Exit Sub
+        If _currentPlayer < 0 Then Exit Sub
         ' The payload is a team digit ("2" for Away, "1" for anything else) followed by a
         ' two-digit player number. For example, Home player 7 gives "107" and Away team button 99
         ' gives "299".
@@ -353,7 +353,7 @@ Partial Public Class MatchForm
         SpacePress()
     End Sub
     Private Sub BehindButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BehindButton.Click
-        If _currentPlayer <= 0 Then Exit Sub
+        If _currentPlayer < 0 Then Exit Sub
         SendNetworkMessage(305, If(_currentTeam = "Away", "2", "1") & _currentPlayer.ToString.PadLeft(2, "0"))
         AddBehind(_currentTeam, _currentPlayer)
         SpacePress()

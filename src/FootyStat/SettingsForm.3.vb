@@ -60,6 +60,9 @@ Partial Public Class SettingsForm
         'Clear the panel control
         StatisticPanel.Controls.Clear()
 
+        'Size the button array to the collection, which adding, deleting or importing changes
+        ReDim _statButton(GlobalSettings.FootyStat.StatCollection.Count - 1)
+
         'Initialise dynamic table layout panel
         columnCount = Math.Ceiling(Math.Sqrt(GlobalSettings.FootyStat.StatCollection.Count))
         rowCount = Math.Round(Math.Sqrt(GlobalSettings.FootyStat.StatCollection.Count))
@@ -306,7 +309,7 @@ Partial Public Class SettingsForm
         StatisticInfluenceNegativeRadioButton.Checked = GlobalSettings.FootyStat.StatCollection(_selectedStat).Influence = "Negative"
         StatisticInfluenceNeutralRadioButton.Checked = GlobalSettings.FootyStat.StatCollection(_selectedStat).Influence = "Neutral"
         StatisticBackColourPanel.BackColor = GlobalSettings.FootyStat.StatCollection(_selectedStat).BackColour
-        StatisticForeColourPanel.ForeColor = GlobalSettings.FootyStat.StatCollection(_selectedStat).ForeColour
+        StatisticForeColourPanel.BackColor = GlobalSettings.FootyStat.StatCollection(_selectedStat).ForeColour
 
         'Enable the controls
         StatisticApplyButton.Enabled = True

@@ -103,7 +103,7 @@ Partial Public Class SettingsForm
             ' The VB bound is the upper index, so passing the old Length grows the array by one
             ' element.
             ReDim Preserve _statButton(_statButton.Length)
-            newStat.ID = _statButton.Length
+            newStat.ID = _statButton.Length - 1
             GlobalSettings.FootyStat.StatCollection.Add(newStat)
             CreateStatisticCollection()
         Else

@@ -55,7 +55,8 @@ Partial Public Class SettingsForm
     ''' <summary>
     ''' Field initializers run before InitializeComponent, so the _statButton array is sized from
     ''' the statistic count at the moment this form is created. With no statistics its upper bound
-    ''' is -1, which gives an empty array. Statistics added while the form is open do not resize it.
+    ''' is -1, which gives an empty array. CreateStatisticCollection sizes it again whenever it
+    ''' rebuilds the buttons.
     ''' Every WithEvents control field stays Nothing until InitializeComponent has assigned it, so
     ''' nothing in the constructor may touch a control before that call.
     ''' </summary>

@@ -71,7 +71,8 @@ Namespace FTLibrary.FootyStat
 
     ''' <summary>
     ''' One team's FootyStat display: whether its players are shown, and the column (0 number,
-    ''' 1 name, 2 and on the stat columns) and order (0 ascending) each grid sorts by.
+    ''' 1 name, 2 and on the stat columns) and order each grid sorts by. The home grids store the
+    ''' order as 0 ascending and 1 descending, the away grids as SortOrder values (1 and 2).
     ''' </summary>
     <Serializable>
     Public Class TeamSettings
