@@ -252,7 +252,7 @@ Public Class MatchListForm
                 .Filter = String.Format("LanmeRel Match Files|*{0}", My.Resources.MatchFileExtension)
                 If .ShowDialog = DialogResult.OK Then
                     Try
-                        SaveMatch(.FileName.Substring(0, .FileName.LastIndexOf("\")), .FileName.Substring(.FileName.LastIndexOf("\") + 1))
+                        SaveMatch(Path.GetDirectoryName(.FileName), Path.GetFileName(.FileName))
                     Catch ex As Exception
                         LogMessage(38, ex.Message)
                         MessageBox.Show(String.Format("Error: Unable to export selected match.{0}{1}", ControlChars.NewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -681,7 +681,7 @@ Public Class MatchListForm
             .Filter = String.Format("Data Files|*{0}", My.Resources.DataFileExtension)
             If .ShowDialog = DialogResult.OK Then
                 Try
-                    SaveCertificate(.FileName.Substring(0, .FileName.LastIndexOf("\")), .FileName.Substring(.FileName.LastIndexOf("\") + 1))
+                    SaveCertificate(Path.GetDirectoryName(.FileName), Path.GetFileName(.FileName))
                 Catch ex As Exception
                     MessageBox.Show(String.Format("Error: Unable to export license.{0}{1}", ControlChars.NewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End Try

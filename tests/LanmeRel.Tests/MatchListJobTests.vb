@@ -77,7 +77,7 @@ Public Class MatchListJobTests
         listener.Start()
         Dim port As Integer = CType(listener.LocalEndpoint, Net.IPEndPoint).Port
         listener.Stop()
-        _servers.Add(Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format(arguments, port)) With {.WorkingDirectory = _folder, .UseShellExecute = False}))
+        _servers.Add(Process.Start(New ProcessStartInfo("/usr/bin/python3", String.Format(arguments, port)) With {.WorkingDirectory = _folder, .UseShellExecute = False, .RedirectStandardError = True}))
         Dim until As Date = Now.AddSeconds(10)
         Do
             Try
