@@ -306,8 +306,10 @@ Public Class MatchListJobTests
     <Fact>
     Public Sub CreatedLeagueFileIsImportedUnderItsNameAfterAskingToOverwrite()
         Dim file As String = Path.Combine(_folder, "hills.dat")
+        Forms.MatchListForm.Show()
+        TypeAdminWord("dxadmin")
+        Find(Forms.MatchListForm, "AdminCreateLeagueMenuItem").PerformClick()
         Dim form As Form = Forms.CreateLeagueForm
-        form.Show()
         Find(form, "NameTextBox").Text = "Hills FL"
         Find(form, "TeamsTextBox").Text = "North" & vbLf & "South" & vbLf ' as typed under Mono
         Find(form, "VenuesTextBox").Text = "Oval"
@@ -425,6 +427,7 @@ Public Class MatchListJobTests
         Next
 
         ' A licence that needs activation is refused by the licence server, so no file is written.
+        TypeAdminWord("dxadmin")
         Find(Forms.MatchListForm, "AdminCreateLicenseMenuItem").PerformClick()
         Find(Forms.CreateLicenseForm, "LicenseClubNameTextBox").Text = "Hills"
         Find(Forms.CreateLicenseForm, "LicenseTrialCheckBox").Checked = True
@@ -441,6 +444,7 @@ Public Class MatchListJobTests
         Dim mailbox As String = StartSmtpSink()
         Dim file As String = Path.Combine(_folder, "licence.dat")
         Forms.MatchListForm.Show()
+        TypeAdminWord("dxadmin")
         Find(Forms.MatchListForm, "AdminCreateLicenseMenuItem").PerformClick()
         Find(Forms.CreateLicenseForm, "LicenseClubNameTextBox").Text = "Hills"
         Find(Forms.CreateLicenseForm, "LicenseTrialCheckBox").Checked = True
