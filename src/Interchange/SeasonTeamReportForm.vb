@@ -118,8 +118,8 @@ Public Class SeasonTeamReportForm
                     homeaway = "Away"
                 End If
                 For Each currentPlayer As MatchPlayer In currentMatch.Team(homeaway).Players
-                    'Create a new list player
-                    playerlist.Add(New Player With {.ID = currentPlayer.ID, .LastName = currentPlayer.LastName, _
+                    'Create a new list player, once however many of the matches he played
+                    If Not playerlist.Exists(Function(listed) listed.ID = currentPlayer.ID) Then playerlist.Add(New Player With {.ID = currentPlayer.ID, .LastName = currentPlayer.LastName, _
                                                     .FirstName = currentPlayer.FirstName})
                 Next
             Next

@@ -279,8 +279,10 @@ Public Class InterchangeEventJobTests
         Dim spells = ReportRows(Of Interchange.PlayerMatchReportForm)()("Q1Rotation")
         Assert.Equal({"Field", "Bench"}, {Cell(spells, 0, "Status"), Cell(spells, 1, "Status")})
 
-        ' The season reports read the year's saved matches from the Match List.
+        ' The season reports read the year's saved matches from the Match List; a second match,
+        ' not started, adds a round to each player's row.
         form.Close()
+        OpenInterchange().Close()
         Dim matchList = Global.LanmeRel.My.MyProject.Forms.MatchListForm
         Press(matchList, "InterchangeSeasonReportMenuItem")
         Dim season = Application.OpenForms.OfType(Of Interchange.SeasonTeamReportForm).Single()
@@ -289,15 +291,15 @@ Public Class InterchangeEventJobTests
         season.TeamComboBox.SelectedItem = "Adelaide"
         season.GenerateButton.PerformClick()
         Dim teamRows = ReportRows(Of Interchange.SeasonTeamReportForm)()
-        Assert.Equal("1", Cell(teamRows("Q1Report"), 0, "Rotations"))
-        Assert.Equal(22 * 3, teamRows("PlayerMatrix").Rows.Count)
+        Assert.Equal({"1", "0"}, {Cell(teamRows("Q1Report"), 0, "Rotations"), Cell(teamRows("Q1Report"), 1, "Rotations")})
+        Assert.Equal(22 * (2 + 2), teamRows("PlayerMatrix").Rows.Count)
         Press(matchList, "InterchangePlayerReportMenuItem")
         Dim seasonPlayer = Application.OpenForms.OfType(Of Interchange.SeasonPlayerReportForm).Single()
         For Each choice In {({"YearComboBox", Now.Year.ToString}), ({"LeagueComboBox", "AFL"}), ({"TeamComboBox", "Adelaide"}), ({"PlayerComboBox", "4, Player"})}
             Part(Of ToolStripComboBox)(seasonPlayer, choice(0)).SelectedItem = choice(1)
         Next
         Press(seasonPlayer, "GenerateButton")
-        Assert.Equal(1, ReportRows(Of Interchange.SeasonPlayerReportForm)()("PlayerSeasonMatchReport").Rows.Count)
+        Assert.Equal(2, ReportRows(Of Interchange.SeasonPlayerReportForm)()("PlayerSeasonMatchReport").Rows.Count)
     End Sub
     <Fact>
     Public Sub InjuryFlagsStartATeamEventOnlyAcrossInjuredAndUndoFoldsOnlyThose()
