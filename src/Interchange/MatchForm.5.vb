@@ -190,8 +190,8 @@ Partial Public Class MatchForm
 
     Private Sub MainTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MainTimer.Tick
         Try
-            'Secondary Save backup
-            If GlobalMatch.CurrentTime Mod 30 <> 0 Then
+            'Secondary Save backup, every 30 seconds of the quarter
+            If GlobalMatch.CurrentTime Mod 30 = 0 Then
                 Try
                     SaveModule.SaveMatchBackup()
                 Catch ex As Exception

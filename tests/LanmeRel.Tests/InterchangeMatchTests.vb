@@ -247,12 +247,21 @@ Public Class InterchangeMatchTests
     End Sub
 
     <Fact>
-    Public Sub ReplayAtFullTimeClearsTheQuarterAndGoesBackToFullTime()
+    Public Sub ClockBacksUpOnTheHalfMinuteAndReplayAtFullTimeGoesBackToFullTime()
         Dim form = OpenInterchange(False)
         GlobalSettings.ScoreboardAtInterval = False
+        Dim backup = Path.Combine(GlobalSettings.MatchFileDirectory, "Backup" & LanmeRel.My.Resources.MatchFileExtension)
         For quarter = 1 To 4
             Click(form, "StartQuarterButton")
+            File.Delete(backup)
             Handle(form, "MainTimer_Tick")
+            If quarter = 1 Then
+                ' The clock backs the match up on the quarter's 30-second marks only (0, 30...).
+                Assert.True(File.Exists(backup))
+                File.Delete(backup)
+                Handle(form, "MainTimer_Tick")
+                Assert.False(File.Exists(backup))
+            End If
             Click(form, "StartQuarterButton")
         Next
         Assert.Equal("FULL TIME", GlobalMatch.Status)
@@ -269,7 +278,7 @@ Public Class InterchangeMatchTests
 
         Assert.Equal("FULL TIME", GlobalMatch.Status)
         Assert.True(Member(Of ToolStripItem)(form, "ReplayQuarterButton").Visible)
-        Assert.Equal({1, 2, 1, 1}, LoadMatch(MatchFile).Quarter.Skip(1).Select(Function(quarter) quarter.Time))
+        Assert.Equal({2, 2, 1, 1}, LoadMatch(MatchFile).Quarter.Skip(1).Select(Function(quarter) quarter.Time))
     End Sub
 
     ''' <summary>
