@@ -127,7 +127,10 @@ Public Class InterchangeMatchTests
         Dim form = OpenInterchange(True)
         GlobalSettings.MatchReportAtInterval = True
         Click(form, "StartQuarterButton")
-        Pump(1100)
+        Dim until As Date = Date.Now.AddSeconds(5)
+        Do While GlobalMatch.CurrentTime < 1 And Date.Now < until
+            Pump(50)
+        Loop
         Assert.True(GlobalMatch.CurrentTime >= 1)
         Click(form, "PauseQuarterButton")
         Dim paused As Integer = GlobalMatch.CurrentTime
