@@ -7,7 +7,8 @@ Imports LanmeRel.My
 ''' <summary>
 ''' The network jobs between two copies of the program over 127.0.0.1: the server is this test's
 ''' copy, the client a second copy started in its own application domain of the same process (its
-''' own modules, forms, settings and data folder).
+''' own modules, forms and settings; the process has one environment, so after its start both copies
+''' save to this test's data folder).
 ''' </summary>
 Public Class NetworkJobTests
     Inherits ProgramTest
@@ -20,9 +21,6 @@ Public Class NetworkJobTests
         Public Class Started
             Inherits ProgramTest
             Public ReadOnly Property Boxes As List(Of String) = Answered
-            Public Sub Answers(ParamArray results() As DialogResult)
-                Answer(results)
-            End Sub
         End Class
 
         Public Sub New()
