@@ -52,9 +52,9 @@ Partial Public Class MatchForm
         Neutral.Nodes.Add(New TreeNodeItem With {.Text = "Boundary Throw In", .Tag = "Boundary Throw In", .Checked = True})
         _neutralFilter.Add("Boundary Throw In")
         Neutral.Nodes.Add(New TreeNodeItem With {.Text = GlobalMatch.HomeTeam.Name & " Kick In", .Tag = GlobalMatch.HomeTeam.Name & " Kick In", .Checked = True})
-        _neutralFilter.Add("Kick In")
+        _neutralFilter.Add(GlobalMatch.HomeTeam.Name & " Kick In")
         Neutral.Nodes.Add(New TreeNodeItem With {.Text = GlobalMatch.AwayTeam.Name & " Kick In", .Tag = GlobalMatch.AwayTeam.Name & " Kick In", .Checked = True})
-        _neutralFilter.Add("Opposition Kick In")
+        _neutralFilter.Add(GlobalMatch.AwayTeam.Name & " Kick In")
         StatisticsFilterTreeView.Nodes.Add(Neutral)
         'statistic filter
         Dim Stats As New TreeNodeItem
@@ -199,10 +199,10 @@ Partial Public Class MatchForm
         End If
         ' Only the last moment is compared, so an overlap is detected only with the previous
         ' checked clip in list order. For example, if the last moment's CalcEndTime is 140 and
-        ' this clip's CalcStartTime is 135, no new moment is added and the last one takes this
-        ' clip's EndTime.
+        ' this clip's CalcStartTime is 135, no new moment is added and the last one is stretched
+        ' to the later of the two ends (buffers included).
         If stat.CalcStartTime <= quarter.Moments(quarter.Moments.Count - 1).CalcEndTime Then
-            quarter.Moments(quarter.Moments.Count - 1).EndTime = stat.EndTime
+            quarter.Moments(quarter.Moments.Count - 1).EndTime = Math.Max(quarter.Moments(quarter.Moments.Count - 1).CalcEndTime, stat.CalcEndTime) - quarter.Moments(quarter.Moments.Count - 1).PostBuffer
         Else
             quarter.Moments.Add(stat)
         End If

@@ -110,9 +110,9 @@ Partial Public Class MatchForm
     End Sub
 
     Private Sub VideoTagCompileCheck()
-        ' Compile and export both need at least one checked row.
+        ' Compile and export both need at least one checked row; export is closed on a trial.
         VideoTagCompileButton.Enabled = VideoTagListView.Items.Count > 0 And VideoTagListView.CheckedItems.Count > 0
-        VideoTagExportButton.Enabled = VideoTagListView.Items.Count > 0 And VideoTagListView.CheckedItems.Count > 0
+        VideoTagExportButton.Enabled = Not GlobalCertificate.TrialFlag And VideoTagListView.Items.Count > 0 And VideoTagListView.CheckedItems.Count > 0
     End Sub
 
 #End Region
@@ -187,7 +187,7 @@ Partial Public Class MatchForm
 
     Private Sub DataTagCompileCheck()
         DataTagCompileButton.Enabled = DataTagListView.Items.Count > 0 And DataTagListView.CheckedItems.Count > 0
-        DataTagExportButton.Enabled = DataTagListView.Items.Count > 0 And DataTagListView.CheckedItems.Count > 0
+        DataTagExportButton.Enabled = Not GlobalCertificate.TrialFlag And DataTagListView.Items.Count > 0 And DataTagListView.CheckedItems.Count > 0
     End Sub
 
     Private Sub DataTagMatchTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles DataTagMatchTimer.Tick

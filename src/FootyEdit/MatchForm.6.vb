@@ -300,6 +300,8 @@ Partial Public Class MatchForm
             End If
 
             targetLV.Items.Add(dragItem)
+            ' Mono raises no ItemChecked for an added checked row, so the button is checked here.
+            FootyStatCustomCompileCheck()
 
             'Add the moment to the stat list
             For Each stat As MatchStat In GlobalMatch.Quarter(draggedItem.SubItems(StatisticsQuarterColumn.Index).Text).Stats

@@ -258,9 +258,8 @@ Public Class VideoMergeForm
                     ' Any result other than OK from the processing window shows nothing here and
                     ' leaves this dialog open with the slots unchanged, so the user can retry.
                     If VideoMergeProcessingForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        ' A file at the save path is taken as proof of success. If the user chose
-                        ' to overwrite an existing file and processing left it in place, this
-                        ' still reports success.
+                        ' Processing reports OK only when ffmpeg succeeded; the file at the save
+                        ' path is checked as well.
                         If IO.File.Exists(.FileName) = True Then
                             Windows.Forms.MessageBox.Show(.FileName & " created successfully.", My.Resources.MessageBoxCaption, Windows.Forms.MessageBoxButtons.OK, Windows.Forms.MessageBoxIcon.Information, Windows.Forms.MessageBoxDefaultButton.Button1)
                             ' This dialog closes only on a confirmed output file. Every other path

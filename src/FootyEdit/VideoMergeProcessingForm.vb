@@ -52,13 +52,16 @@ Public Class VideoMergeProcessingForm
 
         Dim command As String = ""
 
-        ' Each -i adds one input in list order. The filter's [0:v] and [1:v] refer to these
+        ' Each -i adds one input in list order. The filter's [n:v] and [n:a:0] refer to these
         ' positions, so FileList order sets clip order.
-        For Each file In FileList
-            command += " -i " & QuoteArgument(file)
+        Dim streams As String = ""
+        For i As Integer = 0 To FileList.Count - 1
+            command += " -i " & QuoteArgument(FileList(i))
+            streams += String.Format("[{0}:v] [{0}:a:0] ", i)
         Next
 
-        command += " -filter_complex ""[0:v] [0:a:0] [1:v] [1:a:0] concat=n=2:v=1:a=1 [v] [a]"" -map ""[v]"" -map ""[a]"" "
+        ' -y: the save dialog has already asked whether to replace an existing file.
+        command += " -filter_complex """ & streams & "concat=n=" & FileList.Count & ":v=1:a=1 [v] [a]"" -map ""[v]"" -map ""[a]"" -y "
 
         command += QuoteArgument(SaveLocation)
 
@@ -75,6 +78,7 @@ Public Class VideoMergeProcessingForm
         ' This blocks the worker thread, not the UI, until the converter exits.
         x.WaitForExit()
 
+        If x.ExitCode <> 0 Then Return String.Format("Error: Unable to merge the video files (ffmpeg exit code {0}).", x.ExitCode)
         Return "Success"
     End Function
 
