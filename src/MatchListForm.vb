@@ -252,7 +252,7 @@ Public Class MatchListForm
                 .Filter = String.Format("LanmeRel Match Files|*{0}", My.Resources.MatchFileExtension)
                 If .ShowDialog = DialogResult.OK Then
                     Try
-                        SaveMatch(.FileName.Substring(0, .FileName.LastIndexOf("\")), .FileName.Substring(.FileName.LastIndexOf("\") + 1))
+                        SaveMatch(Path.GetDirectoryName(.FileName), Path.GetFileName(.FileName))
                     Catch ex As Exception
                         LogMessage(38, ex.Message)
                         MessageBox.Show(String.Format("Error: Unable to export selected match.{0}{1}", ControlChars.NewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -272,7 +272,7 @@ Public Class MatchListForm
                     If MessageBox.Show(deleteText, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Cancel Then Exit Sub
                     For i As Integer = 0 To .SelectedItems.Count - 1
                         _seasonList(MatchTabControl.SelectedIndex).Matches.RemoveAt(.SelectedItems(0).Index)
-                        If File.Exists(.SelectedItems(0).Tag) Then My.Computer.FileSystem.DeleteFile(.SelectedItems(0).Tag, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                        If File.Exists(.SelectedItems(0).Tag) Then FileIO.FileSystem.DeleteFile(.SelectedItems(0).Tag, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
                         .SelectedItems(0).Remove()
                     Next
                     UpdateMatchCountLabel()
@@ -424,6 +424,7 @@ Public Class MatchListForm
 
             Next file
             LoadMatches()
+            CreateTabs()
             FillMatches()
             UpdateMatchCountLabel()
         End If
@@ -680,7 +681,7 @@ Public Class MatchListForm
             .Filter = String.Format("Data Files|*{0}", My.Resources.DataFileExtension)
             If .ShowDialog = DialogResult.OK Then
                 Try
-                    SaveCertificate(.FileName.Substring(0, .FileName.LastIndexOf("\")), .FileName.Substring(.FileName.LastIndexOf("\") + 1))
+                    SaveCertificate(Path.GetDirectoryName(.FileName), Path.GetFileName(.FileName))
                 Catch ex As Exception
                     MessageBox.Show(String.Format("Error: Unable to export license.{0}{1}", ControlChars.NewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
                 End Try
