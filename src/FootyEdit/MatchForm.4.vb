@@ -193,7 +193,7 @@ Partial Public Class MatchForm
     Private Sub DataTagMatchTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles DataTagMatchTimer.Tick
         ' Any failure in a tick is swallowed so the timer keeps firing.
         Try
-            If GlobalMatch.CurrentTime() Mod 30 <> 0 Then SaveMatchBackup()
+            If GlobalMatch.CurrentTime() Mod 30 = 0 Then SaveMatchBackup()
             ' Time counts one unit per tick of the current quarter only.
             GlobalMatch.Quarter(GlobalMatch.CurrentQuarter).Time += 1
             DataTagCurrentTimeLabel.Text = String.Format("Current Time: {0} [Q{1}]", CalcMinutes(GlobalMatch.CurrentTime(), False), GlobalMatch.CurrentQuarter)

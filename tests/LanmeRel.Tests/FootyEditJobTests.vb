@@ -495,4 +495,18 @@ Public Class FootyEditJobTests
         Assert.DoesNotContain(Answered, Function(text) text.Contains("created successfully"))
     End Sub
 
+    <Fact>
+    Public Sub BackupIsWrittenEveryThirtySeconds()
+        Dim form As MatchForm = OpenFootyEdit()
+        Click(form, "DataTagStartQuarterButton")
+        form.DataTagMatchTimer.Stop()
+        Dim backup As String = Path.Combine(GlobalSettings.MatchFileDirectory, "Backup" & Global.LanmeRel.My.Resources.MatchFileExtension)
+        For tick As Integer = 0 To 31
+            IO.File.Delete(backup)
+            GetType(MatchForm).GetMethod("DataTagMatchTimer_Tick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form.DataTagMatchTimer, EventArgs.Empty})
+            Assert.Equal(tick Mod 30 = 0, IO.File.Exists(backup))
+        Next
+        Assert.Equal(32, GlobalMatch.CurrentTime)
+    End Sub
+
 End Class
