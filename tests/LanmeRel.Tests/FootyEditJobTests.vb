@@ -202,6 +202,12 @@ Public Class FootyEditJobTests
         Assert.False(GlobalMatch.InProgress)
         Assert.Equal("QUARTER TIME", Part(Of ToolStripLabel)(form, "DataTagCurrentTimeLabel").Text)
         Assert.Equal("Start Quarter", Part(Of ToolStripButton)(form, "DataTagStartQuarterButton").Text)
+
+        ' Undo in a quarter with no tags takes back its start.
+        Click(form, "DataTagStartQuarterButton")
+        Click(form, "DataTagUndoButton")
+        Assert.Equal({1, 0}, {GlobalMatch.CurrentQuarter, GlobalMatch.Quarter(2).Time})
+        Assert.Equal("QUARTER TIME", Part(Of ToolStripLabel)(form, "DataTagCurrentTimeLabel").Text)
     End Sub
 
     <Fact>
