@@ -110,9 +110,9 @@ Partial Public Class MatchForm
     End Sub
 
     Private Sub VideoTagCompileCheck()
-        ' Compile and export both need at least one checked row.
+        ' Compile and export both need at least one checked row; export is closed on a trial.
         VideoTagCompileButton.Enabled = VideoTagListView.Items.Count > 0 And VideoTagListView.CheckedItems.Count > 0
-        VideoTagExportButton.Enabled = VideoTagListView.Items.Count > 0 And VideoTagListView.CheckedItems.Count > 0
+        VideoTagExportButton.Enabled = Not GlobalCertificate.TrialFlag And VideoTagListView.Items.Count > 0 And VideoTagListView.CheckedItems.Count > 0
     End Sub
 
 #End Region
@@ -187,13 +187,13 @@ Partial Public Class MatchForm
 
     Private Sub DataTagCompileCheck()
         DataTagCompileButton.Enabled = DataTagListView.Items.Count > 0 And DataTagListView.CheckedItems.Count > 0
-        DataTagExportButton.Enabled = DataTagListView.Items.Count > 0 And DataTagListView.CheckedItems.Count > 0
+        DataTagExportButton.Enabled = Not GlobalCertificate.TrialFlag And DataTagListView.Items.Count > 0 And DataTagListView.CheckedItems.Count > 0
     End Sub
 
     Private Sub DataTagMatchTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles DataTagMatchTimer.Tick
         ' Any failure in a tick is swallowed so the timer keeps firing.
         Try
-            If GlobalMatch.CurrentTime() Mod 30 <> 0 Then SaveMatchBackup()
+            If GlobalMatch.CurrentTime() Mod 30 = 0 Then SaveMatchBackup()
             ' Time counts one unit per tick of the current quarter only.
             GlobalMatch.Quarter(GlobalMatch.CurrentQuarter).Time += 1
             DataTagCurrentTimeLabel.Text = String.Format("Current Time: {0} [Q{1}]", CalcMinutes(GlobalMatch.CurrentTime(), False), GlobalMatch.CurrentQuarter)
