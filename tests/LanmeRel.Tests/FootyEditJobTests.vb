@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports FTLibrary.FootyEdit
 Imports LanmeRel.FootyEdit
 
@@ -33,11 +32,7 @@ Public Class FootyEditJobTests
     ''' <summary>The next file dialog gets this file name and its Open/Save button.</summary>
     Private Sub ChooseFile(fileName As String)
         OnDialog(Function(form) form.GetType().Name = "DialogForm",
-                 Sub(form)
-                     Dim dialog As Object = Field(form, "owner")
-                     DirectCast(Field(dialog, "fileNameComboBox"), ComboBox).Text = fileName
-                     DirectCast(Field(dialog, "openSaveButton"), Button).PerformClick()
-                 End Sub)
+                 Sub(form) ConfirmFile(form, fileName))
     End Sub
 
     ''' <summary>The next input box gets this text and OK.</summary>
@@ -47,25 +42,6 @@ Public Class FootyEditJobTests
                      form.Controls.OfType(Of TextBox).Single().Text = text
                      form.Controls.OfType(Of Button).First(Function(b) b.Text = "OK").PerformClick()
                  End Sub)
-    End Sub
-
-    Private Shared Function Field(target As Object, name As String) As Object
-        Dim type As Type = target.GetType()
-        Do Until type Is Nothing
-            Dim info As FieldInfo = type.GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public)
-            If info IsNot Nothing Then Return info.GetValue(target)
-            type = type.BaseType
-        Loop
-        Throw New MissingFieldException(name)
-    End Function
-
-    ''' <summary>A control of a form that the designer keeps private.</summary>
-    Private Shared Function Part(Of T)(owner As Object, name As String) As T
-        Return DirectCast(owner.GetType().GetProperty(name, BindingFlags.Instance Or BindingFlags.NonPublic Or BindingFlags.Public).GetValue(owner), T)
-    End Function
-
-    Private Shared Sub Raise(control As Control, method As String, args As EventArgs)
-        GetType(Control).GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(control, {args})
     End Sub
 
     Private Sub DialogTick(sender As Object, e As EventArgs) Handles _dialogTimer.Tick
@@ -82,21 +58,8 @@ Public Class FootyEditJobTests
     ''' Select Players, then FootyEdit picked in the selector.
     ''' </summary>
     Private Function OpenFootyEdit() As MatchForm
-        Dim newMatch As NewMatchForm = Forms.NewMatchForm
-        newMatch.Show()
-        Part(Of ComboBox)(newMatch, "LeagueComboBox").SelectedItem = "VFL"
-        Part(Of ComboBox)(newMatch, "HomeComboBox").SelectedIndex = 0
-        Part(Of ComboBox)(newMatch, "AwayComboBox").SelectedIndex = 1
-        Part(Of ComboBox)(newMatch, "VenueComboBox").SelectedIndex = 0
-        Part(Of TextBox)(newMatch, "RoundTextBox").Text = "1"
-        Part(Of Button)(newMatch, "OkButton").PerformClick()
-        Dim selectPlayers As SelectPlayersForm = Forms.SelectPlayersForm
-        For i As Integer = 0 To 21
-            Part(Of ListView)(selectPlayers, "HomeListView").Items(i).Checked = True
-        Next
-        Part(Of Button)(selectPlayers, "OkButton").PerformClick()
-        Raise(MatchSelectorFormThread.FootyEditPictureBox, "OnClick", EventArgs.Empty)
-        MatchSelectorFormThread.OkButton.PerformClick()
+        NewMatch("VFL", {"HomeListView"})
+        Choose("FootyEdit")
         Pump(200)
         Return Forms.LanmeRel_FootyEdit_MatchForm
     End Function
@@ -118,7 +81,7 @@ Public Class FootyEditJobTests
     End Function
 
     Private Shared Sub Click(form As MatchForm, button As String)
-        Part(Of ToolStripButton)(form, button).PerformClick()
+        Member(Of ToolStripButton)(form, button).PerformClick()
     End Sub
 
     Private Shared Sub Tag(form As MatchForm, name As String)
@@ -155,11 +118,10 @@ Public Class FootyEditJobTests
                                           preview.StartTimeButton.PerformClick()
                                       End Sub)
         Dim matchList As MatchListForm = Forms.MatchListForm
-        Dim matches As ListView = Part(Of TabControl)(matchList, "MatchTabControl").SelectedTab.Controls.OfType(Of ListView).Single()
+        Dim matches As ListView = Member(Of TabControl)(matchList, "MatchTabControl").SelectedTab.Controls.OfType(Of ListView).Single()
         matches.Items(0).Selected = True
-        Part(Of Button)(matchList, "OpenButton").PerformClick()
-        Raise(MatchSelectorFormThread.FootyEditPictureBox, "OnClick", EventArgs.Empty)
-        MatchSelectorFormThread.OkButton.PerformClick()
+        Member(Of Button)(matchList, "OpenButton").PerformClick()
+        Choose("FootyEdit")
         Pump(200)
 
         Assert.Contains(Answered, Function(text) text.Contains("Video settings successfully set for Quarter 1."))
@@ -172,7 +134,7 @@ Public Class FootyEditJobTests
     Public Sub LiveDataTagsFollowTheClock()
         Dim form As MatchForm = OpenFootyEdit()
         Click(form, "DataTagStartQuarterButton")
-        Assert.Equal("End Quarter", Part(Of ToolStripButton)(form, "DataTagStartQuarterButton").Text)
+        Assert.Equal("End Quarter", Member(Of ToolStripButton)(form, "DataTagStartQuarterButton").Text)
         Pump(1300)
         Tag(form, "Goal")
         Tag(form, "Mark")
@@ -200,14 +162,14 @@ Public Class FootyEditJobTests
 
         Click(form, "DataTagStartQuarterButton")
         Assert.False(GlobalMatch.InProgress)
-        Assert.Equal("QUARTER TIME", Part(Of ToolStripLabel)(form, "DataTagCurrentTimeLabel").Text)
-        Assert.Equal("Start Quarter", Part(Of ToolStripButton)(form, "DataTagStartQuarterButton").Text)
+        Assert.Equal("QUARTER TIME", Member(Of ToolStripLabel)(form, "DataTagCurrentTimeLabel").Text)
+        Assert.Equal("Start Quarter", Member(Of ToolStripButton)(form, "DataTagStartQuarterButton").Text)
 
         ' Undo in a quarter with no tags takes back its start.
         Click(form, "DataTagStartQuarterButton")
         Click(form, "DataTagUndoButton")
         Assert.Equal({1, 0}, {GlobalMatch.CurrentQuarter, GlobalMatch.Quarter(2).Time})
-        Assert.Equal("QUARTER TIME", Part(Of ToolStripLabel)(form, "DataTagCurrentTimeLabel").Text)
+        Assert.Equal("QUARTER TIME", Member(Of ToolStripLabel)(form, "DataTagCurrentTimeLabel").Text)
     End Sub
 
     <Fact>
@@ -341,8 +303,7 @@ Public Class FootyEditJobTests
         form.Close()
         GlobalMatch = SavedMatch()
         ShowMatchForm(False)
-        Raise(MatchSelectorFormThread.FootyEditPictureBox, "OnClick", EventArgs.Empty)
-        MatchSelectorFormThread.OkButton.PerformClick()
+        Choose("FootyEdit")
         form = Forms.LanmeRel_FootyEdit_MatchForm
 
         Dim shown = Function() form.StatisticsListView.Items.Cast(Of ListViewItem).Select(Function(item) CInt(item.Tag)).ToArray()
@@ -509,7 +470,7 @@ Public Class FootyEditJobTests
         Dim backup As String = Path.Combine(GlobalSettings.MatchFileDirectory, "Backup" & Global.LanmeRel.My.Resources.MatchFileExtension)
         For tick As Integer = 0 To 31
             IO.File.Delete(backup)
-            GetType(MatchForm).GetMethod("DataTagMatchTimer_Tick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form.DataTagMatchTimer, EventArgs.Empty})
+            Handle(form, "DataTagMatchTimer_Tick", {form.DataTagMatchTimer, EventArgs.Empty})
             Assert.Equal(tick Mod 30 = 0, IO.File.Exists(backup))
         Next
         Assert.Equal(32, GlobalMatch.CurrentTime)

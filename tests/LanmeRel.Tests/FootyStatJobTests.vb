@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports FTReports.FootyStat
 Imports LanmeRel.FootyStat
@@ -9,15 +8,6 @@ Imports LanmeRel.FootyStat
 ''' </summary>
 Public Class FootyStatJobTests
     Inherits ProgramTest
-
-    ''' <summary>The type names of the forms that WhenShown closed, in order.</summary>
-    Private ReadOnly _shown As New List(Of String)
-    Private ReadOnly _timers As New List(Of Timer)
-
-    Public Overrides Sub Dispose()
-        _timers.ForEach(Sub(timer) timer.Stop())
-        MyBase.Dispose()
-    End Sub
 
 #Region "Helpers"
 
@@ -34,35 +24,9 @@ Public Class FootyStatJobTests
         Return list.SelectMany(Function(i) {i}.Concat(Items(If(TryCast(i, ToolStripDropDownItem)?.DropDownItems.Cast(Of ToolStripItem), {}))))
     End Function
 
-    ''' <summary>Raises a control's event as the user's mouse or keyboard does (OnMouseClick, OnClick...).</summary>
-    Private Shared Sub Raise(control As Control, method As String, args As EventArgs)
-        control.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {args.GetType()}, Nothing).Invoke(control, {args})
-    End Sub
-
-    Private Shared Sub Click(control As Control)
-        Raise(control, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
-    End Sub
-
-    ''' <summary>Runs the action on the next form of this type that opens, then closes it.</summary>
-    Private Sub WhenShown(typeName As String, Optional action As Action(Of Form) = Nothing)
-        Dim timer As New Timer With {.Interval = 50}
-        _timers.Add(timer)
-        AddHandler timer.Tick,
-            Sub()
-                Dim form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = typeName AndAlso f.Visible)
-                If form Is Nothing Then Return
-                timer.Stop()
-                _shown.Add(typeName)
-                action?.Invoke(form)
-                If Not form.IsDisposed AndAlso form.Visible Then form.Close()
-            End Sub
-        timer.Start()
-    End Sub
-
     ''' <summary>Picks FootyStat in the match selector.</summary>
     Private Shared Function ChooseFootyStat() As MatchForm
-        Raise(MatchSelectorFormThread.FootyStatPictureBox, "OnClick", EventArgs.Empty)
-        MatchSelectorFormThread.OkButton.PerformClick()
+        Choose("FootyStat")
         Return FootyStatFormThread
     End Function
 
@@ -74,20 +38,13 @@ Public Class FootyStatJobTests
         Dim forms = LanmeRel.My.MyProject.Forms
         forms.MatchListForm.Show()
         Find(Of Button)(forms.MatchListForm, "NewButton").PerformClick()
-        Dim details As Form = forms.NewMatchForm
-        Find(Of ComboBox)(details, "LeagueComboBox").SelectedItem = "AFL"
-        Find(Of TextBox)(details, "RoundTextBox").Text = "1"
-        Find(Of ComboBox)(details, "HomeComboBox").SelectedIndex = 0
-        Find(Of ComboBox)(details, "AwayComboBox").SelectedIndex = 1
-        Find(Of ComboBox)(details, "VenueComboBox").SelectedIndex = 0
-        Find(Of CheckBox)(details, "RecordOppositionStatisticsCheckBox").Checked = True
-        Find(Of Button)(details, "OkButton").PerformClick()
-        Dim away = Find(Of ListView)(forms.SelectPlayersForm, "AwayListView")
-        For i As Integer = 0 To 21
-            Find(Of ListView)(forms.SelectPlayersForm, "HomeListView").Items(i).Checked = True
-            away.Items(away.Items.Count - 22 + i).Checked = True
-        Next
-        Find(Of Button)(forms.SelectPlayersForm, "OkButton").PerformClick()
+        NewMatch("AFL", {"HomeListView"}, {"RecordOppositionStatisticsCheckBox"},
+                 Sub(selectPlayers)
+                     Dim away = Find(Of ListView)(selectPlayers, "AwayListView")
+                     For i As Integer = 0 To 21
+                         away.Items(away.Items.Count - 22 + i).Checked = True
+                     Next
+                 End Sub)
         Return ChooseFootyStat()
     End Function
 
@@ -102,8 +59,8 @@ Public Class FootyStatJobTests
     End Function
 
     Private Shared Sub Record(form As MatchForm, team As String, i As Integer, statName As String)
-        Click(Player(form, team, i))
-        Click(Stat(form, statName))
+        MouseClick(Player(form, team, i))
+        MouseClick(Stat(form, statName))
     End Sub
 
     ''' <summary>The text of a grid cell: the player's row (or "Home"/"Away" totals) under the heading.</summary>
@@ -163,7 +120,7 @@ Public Class FootyStatJobTests
 
         WhenShown("ScoreboardForm")
         start.PerformClick()
-        Assert.Equal({"ScoreboardForm"}, _shown)
+        Assert.Equal({"ScoreboardForm"}, Shown)
         Assert.Equal("QUARTER TIME", Item(form, "CurrentTimeLabel").Text)
         Assert.Equal("Start Quarter", start.Text)
         Dim saved = LoadMatch(Path.Combine(GlobalSettings.MatchFileDirectory, GlobalMatch.Year, GlobalMatch.Title & LanmeRel.My.Resources.MatchFileExtension))
@@ -178,13 +135,13 @@ Public Class FootyStatJobTests
         Item(form, "StartQuarterButton").PerformClick()
 
         Record(form, "Home", 0, "Kick")
-        Click(Player(form, "Home", 0)) : form.GoalButton.PerformClick()
-        Click(Player(form, "Away", -1)) : form.BehindButton.PerformClick()
+        MouseClick(Player(form, "Home", 0)) : form.GoalButton.PerformClick()
+        MouseClick(Player(form, "Away", -1)) : form.BehindButton.PerformClick()
         form.ThrowInButton.PerformClick()
         form.ZoneForwardButton.PerformClick()
         Record(form, "Away", 3, "Handball")
         Raise(form, "OnKeyDown", New KeyEventArgs(Keys.Space))
-        Click(Stat(form, "Mark"))
+        MouseClick(Stat(form, "Mark"))
 
         Assert.Equal({"Handball|Player 12", "Boundary Throw In|Stoppage", "Behind|Brisbane Lions", "Goal|Player 1", "Kick|Player 1", "Centre Bounce|Stoppage"}, History(form))
         Dim handball = GlobalMatch.Quarter(1).Stats.Last()
@@ -201,7 +158,7 @@ Public Class FootyStatJobTests
         Item(form, "StartQuarterButton").PerformClick()
         Record(form, "Home", 1, "Kick")
         Record(form, "Home", 2, "Mark")
-        Click(Player(form, "Home", 1)) : form.GoalButton.PerformClick()
+        MouseClick(Player(form, "Home", 1)) : form.GoalButton.PerformClick()
 
         ' The goal becomes a behind, then the kick a Miscellaneous stat, which counts in no column.
         For Each change In {"Behind", "Miscellaneous"}
@@ -267,7 +224,7 @@ Public Class FootyStatJobTests
         Assert.Equal({awayNumber & "=1", "Away=1", "Home=1"}, Rows(Of AwayMatchReport)(compare.AwayMatchReportBindingSource, "K"))
         WhenShown("DialogForm")
         compare.PrintMenuItem.PerformClick()
-        Assert.Equal({"DialogForm"}, _shown)
+        Assert.Equal({"DialogForm"}, Shown)
         compare.Close()
 
         form.PercenterReportMenuItem.PerformClick()
@@ -327,7 +284,7 @@ Public Class FootyStatJobTests
         settings.StatisticForeColourPanel.BackColor = Drawing.Color.White
         settings.StatisticApplyButton.PerformClick()
         Assert.Equal(16, GlobalSettings.FootyStat.StatCollection.Last().ID)
-        Click(buttons().Last())
+        MouseClick(buttons().Last())
         settings.StatisticNameTextBox.Text = "Goal Assists"
         settings.StatisticApplyButton.PerformClick()
         Assert.Equal(Drawing.Color.White, GlobalSettings.FootyStat.StatCollection.Last().ForeColour)
@@ -350,11 +307,11 @@ Public Class FootyStatJobTests
         settings.CompareGridApplyButton.PerformClick()
         ' Statistics: Kick deleted, Goal Assists moved up; the last one cannot move down.
         Find(Of TabControl)(settings, "MainTabControl").SelectedIndex = 0
-        Click(buttons().First())
+        MouseClick(buttons().First())
         settings.StatisticDeleteButton.PerformClick()
-        Click(buttons().Last())
+        MouseClick(buttons().Last())
         settings.StatisticUpButton.PerformClick()
-        Click(buttons().Last())
+        MouseClick(buttons().Last())
         Assert.False(settings.StatisticDownButton.Enabled)
         settings.OkButton.PerformClick()
 
@@ -419,7 +376,7 @@ Public Class FootyStatJobTests
         For tick As Integer = 0 To 31
             Dim second As Integer = GlobalMatch.CurrentTime
             File.Delete(backup)
-            GetType(MatchForm).GetMethod("MatchTimer_Tick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, {form.MatchTimer, EventArgs.Empty})
+            Handle(form, "MatchTimer_Tick", {form.MatchTimer, EventArgs.Empty})
             Assert.Equal(second Mod 30 = 0, File.Exists(backup))
             Assert.Equal(second + 1, GlobalMatch.CurrentTime)
         Next
@@ -440,11 +397,7 @@ Public Class FootyStatJobTests
         Dim settings = Application.OpenForms.OfType(Of SettingsForm).Single()
         Assert.False(settings.ExportMenuItem.Enabled)
 
-        WhenShown("DialogForm", Sub(dialog)
-                                    Dim controls = dialog.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(c.Controls.Cast(Of Control)))
-                                    controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
-                                    controls.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Open").PerformClick()
-                                End Sub)
+        WhenShown("DialogForm", Sub(dialog) ConfirmFile(dialog, file))
         settings.ImportMenuItem.PerformClick()
 
         Assert.Contains(Answered, Function(a) a.Contains("Settings successfully imported."))

@@ -6,60 +6,11 @@
 Public Class InterchangeEventJobTests
     Inherits ProgramTest
 
-    Private Const Members = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
-
-    ''' <summary>A control, menu item or field of a form, by its name in the designer.</summary>
-    Private Shared Function Part(Of T)(owner As Object, name As String) As T
-        Dim member = owner.GetType().GetProperty(name, Members)
-        Return If(member IsNot Nothing, member.GetValue(owner), owner.GetType().GetField(name, Members).GetValue(owner))
-    End Function
-
-    ''' <summary>Calls a handler of a form as the UI does.</summary>
-    Private Shared Sub Run(owner As Object, name As String, ParamArray args() As Object)
-        owner.GetType().GetMethod(name, Members).Invoke(owner, args)
-    End Sub
-
-    Private Shared Sub Press(owner As Object, name As String)
-        Dim item As Object = Part(Of Object)(owner, name)
-        item.PerformClick()
-    End Sub
-
-    ''' <summary>Acts on a dialog of type T once ShowDialog has opened it.</summary>
-    Private Shared Sub OnDialog(Of T As Form)(action As Action(Of T))
-        Dim timer As New Timer With {.Interval = 100}
-        AddHandler timer.Tick, Sub()
-                                   Dim dialog = Application.OpenForms.OfType(Of T).FirstOrDefault()
-                                   If dialog IsNot Nothing AndAlso dialog.Visible Then
-                                       timer.Stop()
-                                       action(dialog)
-                                   End If
-                               End Sub
-        timer.Start()
-    End Sub
-
     ''' <summary>New match (AFL, first two clubs) with the first players picked, Interchange chosen.</summary>
     Private Function OpenInterchange(Optional opposition As Boolean = False, Optional matchRule As String = Nothing) As Interchange.MatchForm
-        Dim forms = Global.LanmeRel.My.MyProject.Forms
-        forms.MatchListForm.Hide()
-        Dim newMatch = forms.NewMatchForm
-        newMatch.Show()
-        Part(Of ComboBox)(newMatch, "LeagueComboBox").SelectedItem = "AFL"
-        Part(Of ComboBox)(newMatch, "HomeComboBox").SelectedIndex = 0
-        Part(Of ComboBox)(newMatch, "AwayComboBox").SelectedIndex = 1
-        Part(Of ComboBox)(newMatch, "VenueComboBox").SelectedIndex = 0
-        Part(Of TextBox)(newMatch, "RoundTextBox").Text = "1"
-        Part(Of CheckBox)(newMatch, "RecordOppositionInterchangeCheckBox").Checked = opposition
-        If matchRule IsNot Nothing Then Part(Of CheckBox)(newMatch, matchRule).Checked = True
-        Press(newMatch, "OkButton")
-        Dim selectPlayers = forms.SelectPlayersForm
-        For i As Integer = 0 To 21
-            Part(Of ListView)(selectPlayers, "HomeListView").Items(i).Checked = True
-            If opposition Then Part(Of ListView)(selectPlayers, "AwayListView").Items(i).Checked = True
-        Next
-        Press(selectPlayers, "OkButton")
-        Dim selector = Application.OpenForms.OfType(Of MatchSelectorForm).Single()
-        Run(selector, "InterchangePictureBox_Click", Nothing, EventArgs.Empty)
-        Press(selector, "OkButton")
+        Global.LanmeRel.My.MyProject.Forms.MatchListForm.Hide()
+        NewMatch("AFL", If(opposition, {"HomeListView", "AwayListView"}, {"HomeListView"}), {If(opposition, "RecordOppositionInterchangeCheckBox", Nothing), matchRule})
+        Choose("Interchange")
         Return InterchangeFormThread
     End Function
 
@@ -78,11 +29,11 @@ Public Class InterchangeEventJobTests
 
     ''' <summary>A left click on a player's button in the team list.</summary>
     Private Shared Sub ClickPlayer(form As Interchange.MatchForm, player As Integer, Optional team As String = "home")
-        Run(form, team & "PlayerButton_MouseClick", PlayerButton(form, player, team), New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+        Handle(form, team & "PlayerButton_MouseClick", {PlayerButton(form, player, team), New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0)})
     End Sub
 
     Private Shared Function PlayerButton(form As Interchange.MatchForm, player As Integer, Optional team As String = "home") As Button
-        Return Part(Of Button())(form, team & "PlayerButton")(player)
+        Return Member(Of Button())(form, team & "PlayerButton")(player)
     End Function
 
     ''' <summary>Right-clicks a player's button (WM_CONTEXTMENU, as Windows sends it) and picks an item the menu offers.</summary>
@@ -90,29 +41,29 @@ Public Class InterchangeEventJobTests
         Dim button = PlayerButton(form, player, team)
         Dim rightClick = Message.Create(button.Handle, &H7B, button.Handle, New IntPtr(-1))
         button.GetType().GetMethod("WndProc", Members).Invoke(button, New Object() {rightClick})
-        Dim menuItem = Part(Of ToolStripMenuItem)(form, item)
+        Dim menuItem = Member(Of ToolStripMenuItem)(form, item)
         Dim offered As ToolStripItem = menuItem
         Do While offered IsNot Nothing
             Assert.True(offered.Available, offered.Name)
             offered = offered.OwnerItem
         Loop
         menuItem.PerformClick()
-        Part(Of ContextMenuStrip)(form, "PlayerContextMenu").Close()
+        Member(Of ContextMenuStrip)(form, "PlayerContextMenu").Close()
     End Sub
 
     Private Shared Function MenuOffers(form As Interchange.MatchForm, player As Integer, item As String) As Boolean
         Dim button = PlayerButton(form, player)
         Dim rightClick = Message.Create(button.Handle, &H7B, button.Handle, New IntPtr(-1))
         button.GetType().GetMethod("WndProc", Members).Invoke(button, New Object() {rightClick})
-        MenuOffers = Part(Of ToolStripMenuItem)(form, item).Available
-        Part(Of ContextMenuStrip)(form, "PlayerContextMenu").Close()
+        MenuOffers = Member(Of ToolStripMenuItem)(form, item).Available
+        Member(Of ContextMenuStrip)(form, "PlayerContextMenu").Close()
     End Function
 
     ''' <summary>The tables the report-viewer stand-in of the open report form shows, by data source name.</summary>
     Private Shared Function ReportRows(Of T As Form)() As Dictionary(Of String, DataGridView)
         Dim report = Application.OpenForms.OfType(Of T).Single()
         Pump(50)
-        Return Part(Of Microsoft.Reporting.WinForms.ReportViewer)(report, "MainReport").Tables.ToDictionary(Function(table) table.Name)
+        Return Member(Of Microsoft.Reporting.WinForms.ReportViewer)(report, "MainReport").Tables.ToDictionary(Function(table) table.Name)
     End Function
 
     Private Shared Function Cell(table As DataGridView, row As Integer, column As String) As String
@@ -143,8 +94,8 @@ Public Class InterchangeEventJobTests
         ' The player panel of a field player: warning, alert and ready-to-go times for this quarter,
         ' all quarters and all players; its status and rotation group boxes.
         ClickPlayer(form, 6)
-        Assert.Equal({"Normal", "Assessing"}, Part(Of ComboBox)(form, "HomePlayerPanelStatusComboBox").Items.Cast(Of String))
-        Part(Of MaskedTextBox)(form, "HomePlayerPanelWarningTextBox").Text = "05:00"
+        Assert.Equal({"Normal", "Assessing"}, Member(Of ComboBox)(form, "HomePlayerPanelStatusComboBox").Items.Cast(Of String))
+        Member(Of MaskedTextBox)(form, "HomePlayerPanelWarningTextBox").Text = "05:00"
         Press(form, "HomePlayerPanelAlertUpButton")
         Press(form, "HomePlayerPanelApplyButton")
         Assert.Equal({300, 30, 0}, {players(6).Settings.Quarter(1).FieldWarning, players(6).Settings.Quarter(1).FieldAlert, players(6).Settings.Quarter(2).FieldWarning})
@@ -152,12 +103,12 @@ Public Class InterchangeEventJobTests
         Press(form, "HomePlayerPanelApplyQuarterButton")
         Assert.Equal(300, players(6).Settings.Quarter(4).FieldWarning)
         ClickPlayer(form, 6)
-        Part(Of MaskedTextBox)(form, "HomePlayerPanelBenchTextBox").Text = "02:00"
+        Member(Of MaskedTextBox)(form, "HomePlayerPanelBenchTextBox").Text = "02:00"
         Press(form, "HomePlayerPanelApplyPlayerButton")
         Assert.All(players, Sub(player) Assert.Equal(120, player.Settings.Quarter(3).ReadyToGo))
         ClickPlayer(form, 6)
-        Part(Of ComboBox)(form, "HomePlayerPanelStatusComboBox").SelectedIndex = MatchPlayerInjuryStatus.Assessing
-        Part(Of ComboBox)(form, "HomePlayerPanelRotationGroupComboBox").SelectedItem = "Red"
+        Member(Of ComboBox)(form, "HomePlayerPanelStatusComboBox").SelectedIndex = MatchPlayerInjuryStatus.Assessing
+        Member(Of ComboBox)(form, "HomePlayerPanelRotationGroupComboBox").SelectedItem = "Red"
         Assert.Equal(MatchPlayerInjuryStatus.Assessing, players(6).InjuryStatus)
         Assert.Equal(Drawing.Color.Red, players(6).Settings.RotationColour)
     End Sub
@@ -180,14 +131,14 @@ Public Class InterchangeEventJobTests
         Press(form, "AwayGoalButton")
         Assert.Equal({1, 0, 1}, {players(4).Quarter(1).GoalsFor, players(19).Quarter(1).GoalsFor, players(0).Quarter(1).GoalsFor})
         Assert.Equal({0, 1, 1}, {players(4).Quarter(1).GoalsAgainst, players(19).Quarter(1).GoalsAgainst, players(0).Quarter(1).GoalsAgainst})
-        Assert.Equal("Adelaide Goal [1]", Part(Of ToolStripButton)(form, "HomeGoalButton").Text)
-        Assert.Equal("Brisbane Lions Goal [1]", Part(Of ToolStripButton)(form, "AwayGoalButton").Text)
+        Assert.Equal("Adelaide Goal [1]", Member(Of ToolStripButton)(form, "HomeGoalButton").Text)
+        Assert.Equal("Brisbane Lions Goal [1]", Member(Of ToolStripButton)(form, "AwayGoalButton").Text)
 
         Press(form, "UndoButton")
         Press(form, "UndoButton")
         Assert.Empty(GlobalMatch.HomeTeam.Quarter(1).GoalList)
         Assert.Equal({0, 0}, {players(4).Quarter(1).GoalsFor, players(19).Quarter(1).GoalsAgainst})
-        Assert.Equal("Adelaide Goal [0]", Part(Of ToolStripButton)(form, "HomeGoalButton").Text)
+        Assert.Equal("Adelaide Goal [0]", Member(Of ToolStripButton)(form, "HomeGoalButton").Text)
         Press(form, "UndoButton")
         Assert.Equal({MatchPlayer.MatchPlayerStatus.Field, MatchPlayer.MatchPlayerStatus.Bench}, {players(4).Status, players(19).Status})
         Assert.Equal(0, GlobalMatch.HomeTeam.Quarter(1).Rotations)
@@ -197,7 +148,7 @@ Public Class InterchangeEventJobTests
         Press(form, "UndoButton")
         Assert.Equal(0, GlobalMatch.CurrentQuarter)
         Assert.False(GlobalMatch.InProgress)
-        Assert.False(Part(Of ToolStripButton)(form, "UndoButton").Enabled)
+        Assert.False(Member(Of ToolStripButton)(form, "UndoButton").Enabled)
     End Sub
 
     <Fact>
@@ -208,20 +159,20 @@ Public Class InterchangeEventJobTests
             Press(form, item)
         Next
         Assert.Equal("1 Player 1", PlayerButton(form, 0).Text)
-        OnDialog(Of Interchange.RotationsSpeedForm)(Sub(dialog)
-                                                        Part(Of NumericUpDown)(dialog, "QuarterLengthUpDown").Value = 25
+        WhenShown(Of Interchange.RotationsSpeedForm)(Sub(dialog)
+                                                        Member(Of NumericUpDown)(dialog, "QuarterLengthUpDown").Value = 25
                                                         Press(dialog, "OkButton")
                                                     End Sub)
         Press(form, "RotationSpeedMenuItem")
-        OnDialog(Of Interchange.GoalCheckForm)(Sub(dialog)
+        WhenShown(Of Interchange.GoalCheckForm)(Sub(dialog)
                                                    Assert.StartsWith("Goal Check", dialog.Text)
-                                                   Part(Of NumericUpDown)(dialog, "LengthUpDown").Value = 45
+                                                   Member(Of NumericUpDown)(dialog, "LengthUpDown").Value = 45
                                                    Press(dialog, "OkButton")
                                                End Sub)
         Press(form, "GoalCheckHelpMenuItem")
-        OnDialog(Of Interchange.SettingsForm)(Sub(dialog)
-                                                  Part(Of NumericUpDown)(dialog, "SpeedAlertUpDown").Value = 9.5D
-                                                  Part(Of ListBox)(dialog, "ColourListBox").SelectedIndex = 2
+        WhenShown(Of Interchange.SettingsForm)(Sub(dialog)
+                                                  Member(Of NumericUpDown)(dialog, "SpeedAlertUpDown").Value = 9.5D
+                                                  Member(Of ListBox)(dialog, "ColourListBox").SelectedIndex = 2
                                                   Press(dialog, "ColourUpButton")
                                                   Press(dialog, "OkButton")
                                               End Sub)
@@ -231,8 +182,8 @@ Public Class InterchangeEventJobTests
         ' Match List > Edit > Interchange Settings, back to the Match List on OK.
         Press(Global.LanmeRel.My.MyProject.Forms.MatchListForm, "InterchangeSettingsMenuItem")
         Dim settings = Application.OpenForms.OfType(Of Interchange.SettingsForm).Single()
-        Part(Of NumericUpDown)(settings, "QuarterWarningUpDown").Value = 12
-        Part(Of CheckBox)(settings, "MatchReportCheckBox").Checked = True
+        Member(Of NumericUpDown)(settings, "QuarterWarningUpDown").Value = 12
+        Member(Of CheckBox)(settings, "MatchReportCheckBox").Checked = True
         Press(settings, "OkButton")
         Assert.True(Application.OpenForms.OfType(Of MatchListForm).Single().Visible)
 
@@ -296,7 +247,7 @@ Public Class InterchangeEventJobTests
         Press(matchList, "InterchangePlayerReportMenuItem")
         Dim seasonPlayer = Application.OpenForms.OfType(Of Interchange.SeasonPlayerReportForm).Single()
         For Each choice In {({"YearComboBox", Now.Year.ToString}), ({"LeagueComboBox", "AFL"}), ({"TeamComboBox", "Adelaide"}), ({"PlayerComboBox", "4, Player"})}
-            Part(Of ToolStripComboBox)(seasonPlayer, choice(0)).SelectedItem = choice(1)
+            Member(Of ToolStripComboBox)(seasonPlayer, choice(0)).SelectedItem = choice(1)
         Next
         Press(seasonPlayer, "GenerateButton")
         Assert.Equal(2, ReportRows(Of Interchange.SeasonPlayerReportForm)()("PlayerSeasonMatchReport").Rows.Count)
@@ -365,8 +316,8 @@ Public Class InterchangeEventJobTests
     <Fact>
     Public Sub GoalCheckAsksOnlyAboutRotationsWithinItsLength()
         Dim form = OpenInterchange()
-        OnDialog(Of Interchange.GoalCheckForm)(Sub(dialog)
-                                                   Part(Of NumericUpDown)(dialog, "LengthUpDown").Value = 1
+        WhenShown(Of Interchange.GoalCheckForm)(Sub(dialog)
+                                                   Member(Of NumericUpDown)(dialog, "LengthUpDown").Value = 1
                                                    Press(dialog, "OkButton")
                                                End Sub)
         Press(form, "GoalCheckHelpMenuItem")
@@ -394,9 +345,9 @@ Public Class InterchangeEventJobTests
         Dim form = OpenInterchange()
         StartQuarter(form)
         ClickPlayer(form, 2)
-        Part(Of MaskedTextBox)(form, "HomePlayerPanelWarningTextBox").Text = "00:01"
-        Part(Of MaskedTextBox)(form, "HomePlayerPanelAlertTextBox").Text = "00:03"
-        Part(Of MaskedTextBox)(form, "HomePlayerPanelBenchTextBox").Text = "00:01"
+        Member(Of MaskedTextBox)(form, "HomePlayerPanelWarningTextBox").Text = "00:01"
+        Member(Of MaskedTextBox)(form, "HomePlayerPanelAlertTextBox").Text = "00:03"
+        Member(Of MaskedTextBox)(form, "HomePlayerPanelBenchTextBox").Text = "00:01"
         Press(form, "HomePlayerPanelApplyPlayerButton")
         ChooseFromMenu(form, 3, "DisableAlertsContextItem")
         ChooseFromMenu(form, 20, "ManualAlertContextItem")

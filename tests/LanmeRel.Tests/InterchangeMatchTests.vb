@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports LanmeRel.My
 
 ''' <summary>
@@ -9,28 +8,14 @@ Imports LanmeRel.My
 Public Class InterchangeMatchTests
     Inherits ProgramTest
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
-    Private ReadOnly _shown As New List(Of String)
-
-    Private Shared Function Member(Of T)(target As Object, name As String) As T
-        Dim field = target.GetType().GetField(name, Flags)
-        Return CType(If(field IsNot Nothing, field.GetValue(target), target.GetType().GetProperty(name, Flags).GetValue(target)), T)
-    End Function
-
-    ''' <summary>Calls a form's event handler as its control does.</summary>
-    Private Shared Sub Handle(target As Object, name As String)
-        target.GetType().GetMethod(name, Flags).Invoke(target, {Nothing, EventArgs.Empty})
-        Pump(50)
-    End Sub
-
     Private Shared Sub Click(target As Object, name As String)
-        Member(Of Object)(target, name).PerformClick()
+        Press(target, name)
         Pump(50)
     End Sub
 
     ''' <summary>Raises a mouse event on a player button as a press, drag or click does.</summary>
     Private Shared Sub Mouse(button As Button, handler As String, Optional x As Integer = 5, Optional y As Integer = 5)
-        button.GetType().GetMethod(handler, Flags).Invoke(button, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
+        Raise(button, handler, New MouseEventArgs(MouseButtons.Left, 1, x, y, 0))
     End Sub
 
     ''' <summary>A click on a field-view button: press, release and click.</summary>
@@ -46,20 +31,6 @@ Public Class InterchangeMatchTests
         Mouse(button, "OnMouseUp", 10 + dx, 10 + dy)
     End Sub
 
-    ''' <summary>Answers a dialog opened with ShowDialog (which blocks the caller) once it shows.</summary>
-    Private Sub WhenShown(name As String, act As Action(Of Form))
-        Dim watcher As New Timer With {.Interval = 50}
-        AddHandler watcher.Tick, Sub()
-                                     Dim dialog = Application.OpenForms(name)
-                                     If dialog IsNot Nothing AndAlso dialog.Visible Then
-                                         watcher.Stop()
-                                         _shown.Add(name)
-                                         act(dialog)
-                                     End If
-                                 End Sub
-        watcher.Start()
-    End Sub
-
     Private Shared Function Cell(form As Form, list As String, row As Integer, column As Integer) As String
         Return Member(Of ListView)(form, list).Items(row).SubItems(column).Text
     End Function
@@ -72,28 +43,12 @@ Public Class InterchangeMatchTests
 
     ''' <summary>New Match, Select Players (the first 22 of each list), then Interchange in the selector.</summary>
     Private Shared Function OpenInterchange(opposition As Boolean) As Interchange.MatchForm
-        Dim newMatch = MyProject.Forms.NewMatchForm
-        newMatch.Show()
-        Member(Of ComboBox)(newMatch, "LeagueComboBox").SelectedItem = "AFL"
-        Member(Of ComboBox)(newMatch, "HomeComboBox").SelectedIndex = 0
-        Member(Of ComboBox)(newMatch, "AwayComboBox").SelectedIndex = 1
-        Member(Of ComboBox)(newMatch, "VenueComboBox").SelectedIndex = 0
-        Member(Of TextBox)(newMatch, "RoundTextBox").Text = "1"
-        Member(Of CheckBox)(newMatch, "RecordOppositionInterchangeCheckBox").Checked = opposition
-        Click(newMatch, "OkButton")
-        Dim selectPlayers = MyProject.Forms.SelectPlayersForm
-        For Each list In If(opposition, {"HomeListView", "AwayListView"}, {"HomeListView"})
-            For i = 0 To 21
-                Member(Of ListView)(selectPlayers, list).Items(i).Checked = True
-            Next
-        Next
-        Click(selectPlayers, "OkButton")
+        NewMatch("AFL", If(opposition, {"HomeListView", "AwayListView"}, {"HomeListView"}), {If(opposition, "RecordOppositionInterchangeCheckBox", Nothing)})
         Return ChooseInterchange()
     End Function
 
     Private Shared Function ChooseInterchange() As Interchange.MatchForm
-        Handle(MatchSelectorFormThread, "InterchangePictureBox_Click")
-        Click(MatchSelectorFormThread, "OkButton")
+        Choose("Interchange")
         Pump(200)
         Return InterchangeFormThread
     End Function
@@ -155,9 +110,9 @@ Public Class InterchangeMatchTests
         Handle(form, "MainTimer_Tick")
         Assert.NotEqual(row(4), Cell(form, "HomeRotationsListView", 0, 5))
 
-        WhenShown("ScoreboardForm", Sub(dialog) dialog.Close())
+        WhenShown("ScoreboardForm")
         Click(form, "StartQuarterButton")
-        Assert.Equal({"ScoreboardForm"}, _shown)
+        Assert.Equal({"ScoreboardForm"}, Shown)
         Assert.NotNull(Application.OpenForms("MatchReportForm"))
         Assert.Equal("Start Quarter", Member(Of ToolStripItem)(form, "StartQuarterButton").Text)
         Dim saved As Match = LoadMatch(MatchFile)

@@ -1,4 +1,3 @@
-Imports System.Reflection
 
 ''' <summary>
 ''' The Match List jobs, from the program's start on its 14-day trial: new match, open, import,
@@ -9,7 +8,6 @@ Imports System.Reflection
 Public Class MatchListJobTests
     Inherits ProgramTest
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
     Private ReadOnly _files As New Queue(Of String)
     Private ReadOnly _servers As New List(Of Process)
     Private ReadOnly _smtpPort As Integer = LanmeRel.My.MySettings.Default.SmtpPort
@@ -41,16 +39,6 @@ Public Class MatchListJobTests
         End Get
     End Property
 
-    ''' <summary>A control or menu item of a form, by its name in the designer.</summary>
-    Private Shared Function Find(owner As Object, name As String) As Object
-        Return owner.GetType().GetProperty(name, Flags).GetValue(owner)
-    End Function
-
-    ''' <summary>Calls a form's event handler as the UI does.</summary>
-    Private Shared Sub Raise(owner As Object, handler As String, e As EventArgs)
-        owner.GetType().GetMethod(handler, Flags).Invoke(owner, {Nothing, e})
-    End Sub
-
     ''' <summary>The next file and folder dialogs get these paths typed in and confirmed.</summary>
     Private Sub AnswerFile(ParamArray paths() As String)
         For Each file In paths
@@ -60,13 +48,12 @@ Public Class MatchListJobTests
 
     Private Sub FileTick(sender As Object, e As EventArgs) Handles _fileTimer.Tick
         For Each form As Form In Application.OpenForms.Cast(Of Form).ToList()
-            Dim dialog = TryCast(form.GetType().GetField("owner", Flags)?.GetValue(form), CommonDialog)
+            Dim dialog = TryCast(form.GetType().GetField("owner", Members)?.GetValue(form), CommonDialog)
             If TypeOf dialog Is FileDialog AndAlso _files.Count > 0 AndAlso form.Visible Then
-                GetType(FileDialog).GetField("fileNameComboBox", Flags).GetValue(dialog).Text = _files.Dequeue()
-                GetType(FileDialog).GetField("openSaveButton", Flags).GetValue(dialog).PerformClick()
+                ConfirmFile(form, _files.Dequeue())
             ElseIf TypeOf dialog Is FolderBrowserDialog AndAlso _files.Count > 0 AndAlso form.Visible Then
                 CType(dialog, FolderBrowserDialog).SelectedPath = _files.Dequeue()
-                GetType(FolderBrowserDialog).GetField("okButton", Flags).GetValue(dialog).PerformClick()
+                GetType(FolderBrowserDialog).GetField("okButton", Members).GetValue(dialog).PerformClick()
             End If
         Next
     End Sub
@@ -117,7 +104,7 @@ Public Class MatchListJobTests
 
     ''' <summary>The list of the Match List's selected year tab.</summary>
     Private Shared Function MatchList() As ListView
-        Return Find(Forms.MatchListForm, "MatchTabControl").SelectedTab.Controls(0)
+        Return Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedTab.Controls(0)
     End Function
 
     Private Shared Function Rows() As String()
@@ -130,26 +117,26 @@ Public Class MatchListJobTests
     ''' </summary>
     Private Function CreateMatch(round As String, Optional home As String = "Adelaide", Optional day As Date = Nothing, Optional pick As Action(Of Form) = Nothing, Optional details As Action(Of Form) = Nothing) As String
         Forms.MatchListForm.Show()
-        Find(Forms.MatchListForm, "NewButton").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "NewButton").PerformClick()
         Dim form As Form = Forms.NewMatchForm
-        Find(form, "LeagueComboBox").SelectedItem = "AFL"
-        Find(form, "HomeComboBox").SelectedItem = home
-        Find(form, "AwayComboBox").SelectedItem = "Carlton"
-        Find(form, "VenueComboBox").SelectedIndex = 0
-        If day <> Nothing Then Find(form, "DateComboBox").Value = day
+        Member(Of Object)(form, "LeagueComboBox").SelectedItem = "AFL"
+        Member(Of Object)(form, "HomeComboBox").SelectedItem = home
+        Member(Of Object)(form, "AwayComboBox").SelectedItem = "Carlton"
+        Member(Of Object)(form, "VenueComboBox").SelectedIndex = 0
+        If day <> Nothing Then Member(Of Object)(form, "DateComboBox").Value = day
         details?.Invoke(form)
-        Assert.False(Find(form, "OkButton").Enabled)
-        Find(form, "RoundTextBox").Text = round
-        Find(form, "OkButton").PerformClick()
+        Assert.False(Member(Of Object)(form, "OkButton").Enabled)
+        Member(Of Object)(form, "RoundTextBox").Text = round
+        Member(Of Object)(form, "OkButton").PerformClick()
         form = Forms.SelectPlayersForm
         If pick Is Nothing Then
             For i As Integer = 0 To 21
-                Find(form, "HomeListView").Items(i).Checked = True
+                Member(Of Object)(form, "HomeListView").Items(i).Checked = True
             Next
         Else
             pick(form)
         End If
-        Find(form, "OkButton").PerformClick()
+        Member(Of Object)(form, "OkButton").PerformClick()
         Pump(50)
         Return Path.Combine(GlobalSettings.MatchFileDirectory, GlobalMatch.Year, GlobalMatch.Title & ".lrm")
     End Function
@@ -173,8 +160,8 @@ Public Class MatchListJobTests
         splash.Show()
         PumpUntil(Function() Application.OpenForms("MatchListForm") IsNot Nothing)
 
-        Assert.Equal(Now.Year.ToString, Find(Forms.MatchListForm, "MatchTabControl").SelectedTab.Text)
-        Assert.Equal("Total Matches: 0", Find(Forms.MatchListForm, "MatchCountLabel").Text)
+        Assert.Equal(Now.Year.ToString, Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedTab.Text)
+        Assert.Equal("Total Matches: 0", Member(Of Object)(Forms.MatchListForm, "MatchCountLabel").Text)
         Assert.True(WaitForMail(mailbox, "LanmeRel - New Installation"))
         PumpUntil(Function() Not MailWorker.IsBusy)
         Assert.Empty(GlobalSettings.MailQueue)
@@ -183,13 +170,13 @@ Public Class MatchListJobTests
     <Fact>
     Public Sub NewMatchIsSavedUnderItsYearAndOpensProductSelector()
         Dim file As String = CreateMatch("3", details:=Sub(form)
-                                                           Find(form, "SubstituteCheckBox").Checked = True
-                                                           Find(form, "RecordOppositionInterchangeCheckBox").Checked = True
+                                                           Member(Of Object)(form, "SubstituteCheckBox").Checked = True
+                                                           Member(Of Object)(form, "RecordOppositionInterchangeCheckBox").Checked = True
                                                        End Sub,
                                               pick:=Sub(form)
                                                         For i As Integer = 0 To 21
-                                                            Find(form, "HomeListView").Items(i).Checked = True
-                                                            Find(form, "AwayListView").Items(i + 1).Checked = True
+                                                            Member(Of Object)(form, "HomeListView").Items(i).Checked = True
+                                                            Member(Of Object)(form, "AwayListView").Items(i + 1).Checked = True
                                                         Next
                                                     End Sub)
 
@@ -207,15 +194,15 @@ Public Class MatchListJobTests
     Public Sub NewMatchTakesItsSideFromAnEarlierMatch()
         CreateMatchAndReturn("1", pick:=Sub(form)
                                            For i As Integer = 8 To 29
-                                               Find(form, "HomeListView").Items(i).Checked = True
+                                               Member(Of Object)(form, "HomeListView").Items(i).Checked = True
                                            Next
                                        End Sub)
         Dim earlier As Integer() = GlobalMatch.HomeTeam.Players.Select(Function(player) player.ID).ToArray()
 
         CreateMatch("2", pick:=Sub(form)
-                                   Find(form, "HomePreviousButton").PerformClick()
-                                   Find(form, "HomePreviousListView").Items(0).Selected = True
-                                   Find(form, "HomePreviousOkButton").PerformClick()
+                                   Member(Of Object)(form, "HomePreviousButton").PerformClick()
+                                   Member(Of Object)(form, "HomePreviousListView").Items(0).Selected = True
+                                   Member(Of Object)(form, "HomePreviousOkButton").PerformClick()
                                End Sub)
 
         Assert.Equal(earlier, GlobalMatch.HomeTeam.Players.Select(Function(player) player.ID))
@@ -227,7 +214,7 @@ Public Class MatchListJobTests
         GlobalMatch = Nothing
 
         MatchList().Items(0).Selected = True
-        Find(Forms.MatchListForm, "OpenButton").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "OpenButton").PerformClick()
 
         Assert.Equal("AFL - Round 4 - Adelaide vs Carlton", GlobalMatch.Title)
         Assert.NotNull(Application.OpenForms("MatchSelectorForm"))
@@ -239,11 +226,11 @@ Public Class MatchListJobTests
         Dim file As String = CreateMatchAndReturn("5")
 
         MatchList().Items(0).Selected = True
-        Find(Forms.MatchListForm, "DeleteButton").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "DeleteButton").PerformClick()
 
         Assert.False(IO.File.Exists(file))
         Assert.Empty(Rows())
-        Assert.Equal("Total Matches: 0", Find(Forms.MatchListForm, "MatchCountLabel").Text)
+        Assert.Equal("Total Matches: 0", Member(Of Object)(Forms.MatchListForm, "MatchCountLabel").Text)
     End Sub
 
     <Fact>
@@ -256,15 +243,15 @@ Public Class MatchListJobTests
         Assert.Empty(Rows())
 
         AnswerFile(first)
-        Find(Forms.MatchListForm, "ImportButton").PerformClick()
-        Raise(Forms.MatchListForm, "MatchListView_DragDrop", New DragEventArgs(New DataObject(DataFormats.FileDrop, {second}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Member(Of Object)(Forms.MatchListForm, "ImportButton").PerformClick()
+        Handle(Forms.MatchListForm, "MatchListView_DragDrop", {Nothing, New DragEventArgs(New DataObject(DataFormats.FileDrop, {second}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
         AnswerFile(first)
-        Find(Forms.MatchListForm, "ImportMatchMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "ImportMatchMenuItem").PerformClick()
 
         Assert.Equal({"6 Adelaide vs. Carlton"}, Rows())
         Assert.Equal(1, Directory.GetFiles(Path.Combine(GlobalSettings.MatchFileDirectory, Now.Year.ToString)).Length)
-        Find(Forms.MatchListForm, "MatchTabControl").SelectedIndex = 1
-        Assert.Equal((Now.Year - 1).ToString, Find(Forms.MatchListForm, "MatchTabControl").SelectedTab.Text)
+        Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedIndex = 1
+        Assert.Equal((Now.Year - 1).ToString, Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedTab.Text)
         Assert.Equal({"7 Geelong vs. Carlton"}, Rows())
         Assert.Contains(Answered, Function(a) a.EndsWith("Match already exists in the list."))
         Assert.DoesNotContain(Answered, Function(a) a.Contains("Error"))
@@ -276,8 +263,8 @@ Public Class MatchListJobTests
 
         MatchList().Items(0).Selected = True
 
-        Assert.True(Find(Forms.MatchListForm, "OpenButton").Enabled)
-        Assert.False(Find(Forms.MatchListForm, "ExportButton").Enabled)
+        Assert.True(Member(Of Object)(Forms.MatchListForm, "OpenButton").Enabled)
+        Assert.False(Member(Of Object)(Forms.MatchListForm, "ExportButton").Enabled)
     End Sub
 
     <Fact>
@@ -286,12 +273,12 @@ Public Class MatchListJobTests
             CreateMatchAndReturn(round)
         Next
 
-        Raise(Forms.MatchListForm, "MatchListView_ColumnClick", New ColumnClickEventArgs(2))
+        Handle(Forms.MatchListForm, "MatchListView_ColumnClick", {Nothing, New ColumnClickEventArgs(2)})
         Dim descending As String() = Rows()
         Forms.MatchListForm.Close()
         Forms.MatchListForm.Show()
         Dim reopened As String() = Rows()
-        Raise(Forms.MatchListForm, "MatchListView_ColumnClick", New ColumnClickEventArgs(2))
+        Handle(Forms.MatchListForm, "MatchListView_ColumnClick", {Nothing, New ColumnClickEventArgs(2)})
 
         Assert.Equal({"SF", "10", "2", "P1"}, descending.Select(Function(row) row.Split(" "c)(0)))
         Assert.Equal(descending, reopened)
@@ -308,19 +295,19 @@ Public Class MatchListJobTests
         Dim file As String = Path.Combine(_folder, "hills.dat")
         Forms.MatchListForm.Show()
         TypeAdminWord("dxadmin")
-        Find(Forms.MatchListForm, "AdminCreateLeagueMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "AdminCreateLeagueMenuItem").PerformClick()
         Dim form As Form = Forms.CreateLeagueForm
-        Find(form, "NameTextBox").Text = "Hills FL"
-        Find(form, "TeamsTextBox").Text = "North" & vbLf & "South" & vbLf ' as typed under Mono
-        Find(form, "VenuesTextBox").Text = "Oval"
+        Member(Of Object)(form, "NameTextBox").Text = "Hills FL"
+        Member(Of Object)(form, "TeamsTextBox").Text = "North" & vbLf & "South" & vbLf ' as typed under Mono
+        Member(Of Object)(form, "VenuesTextBox").Text = "Oval"
         AnswerFile(file)
-        Find(form, "CreateButton").PerformClick()
+        Member(Of Object)(form, "CreateButton").PerformClick()
         form.Close()
 
         AnswerFile(file, file)
-        Find(Forms.MatchListForm, "ImportLeagueMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "ImportLeagueMenuItem").PerformClick()
         Answer(DialogResult.Cancel)
-        Find(Forms.MatchListForm, "ImportLeagueMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "ImportLeagueMenuItem").PerformClick()
 
         Dim league As League = LoadLeague("Hills FL")
         Assert.Equal({"North", "South"}, league.Teams.Select(Function(team) team.Name))
@@ -332,24 +319,24 @@ Public Class MatchListJobTests
     <Fact>
     Public Sub ListManagementChangesAreSavedAndReplayedOnNewerBundledLeague()
         Forms.MatchListForm.Show()
-        Find(Forms.MatchListForm, "ListManagementMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "ListManagementMenuItem").PerformClick()
         Dim form As Form = Forms.ListManagementForm
-        Find(form, "SelectTeamLeagueComboBox").SelectedItem = "AFL"
-        Find(form, "SelectTeamTeamComboBox").SelectedItem = "Adelaide"
-        Find(form, "SelectTeamOkButton").PerformClick()
-        Find(form, "ManageTypeCreateNewButton").PerformClick()
-        Find(form, "CreateNewFirstNameTextBox").Text = "New"
-        Find(form, "CreateNewLastNameTextBox").Text = "Player"
-        Raise(form, "CreateNewLastNameTextBox_KeyUp", New KeyEventArgs(Keys.R))
-        Find(form, "CreateNewOkButton").PerformClick()
-        Find(form, "ManageTypeEditExistingButton").PerformClick()
-        Find(form, "EditExistingPlayerComboBox").SelectedItem = "Player, New"
-        Find(form, "EditExistingFirstNameTextBox").Text = "Renamed"
-        Find(form, "EditExistingOkButton").PerformClick()
-        Find(form, "ManageTypeEditExistingButton").PerformClick()
-        Find(form, "EditExistingPlayerComboBox").SelectedItem = "1, Player"
-        Find(form, "EditExistingDeleteButton").PerformClick()
-        Find(form, "OkButton").PerformClick()
+        Member(Of Object)(form, "SelectTeamLeagueComboBox").SelectedItem = "AFL"
+        Member(Of Object)(form, "SelectTeamTeamComboBox").SelectedItem = "Adelaide"
+        Member(Of Object)(form, "SelectTeamOkButton").PerformClick()
+        Member(Of Object)(form, "ManageTypeCreateNewButton").PerformClick()
+        Member(Of Object)(form, "CreateNewFirstNameTextBox").Text = "New"
+        Member(Of Object)(form, "CreateNewLastNameTextBox").Text = "Player"
+        Handle(form, "CreateNewLastNameTextBox_KeyUp", {Nothing, New KeyEventArgs(Keys.R)})
+        Member(Of Object)(form, "CreateNewOkButton").PerformClick()
+        Member(Of Object)(form, "ManageTypeEditExistingButton").PerformClick()
+        Member(Of Object)(form, "EditExistingPlayerComboBox").SelectedItem = "Player, New"
+        Member(Of Object)(form, "EditExistingFirstNameTextBox").Text = "Renamed"
+        Member(Of Object)(form, "EditExistingOkButton").PerformClick()
+        Member(Of Object)(form, "ManageTypeEditExistingButton").PerformClick()
+        Member(Of Object)(form, "EditExistingPlayerComboBox").SelectedItem = "1, Player"
+        Member(Of Object)(form, "EditExistingDeleteButton").PerformClick()
+        Member(Of Object)(form, "OkButton").PerformClick()
 
         Dim names = Function() LoadLeague("AFL").Teams.Single(Function(team) team.Name = "Adelaide").Players.Select(Function(player) player.ToString())
         Assert.Equal({"Addition", "Update", "Removal"}, LoadLeague("AFL").Updates.Select(Function(update) update.Type.ToString()))
@@ -376,29 +363,29 @@ Public Class MatchListJobTests
     Public Sub PlayerSettingsAreSavedAndImported()
         Dim copy As String = Path.Combine(_folder, "players.dat")
         Dim manage = Sub(colour As String)
-                         Find(Forms.MatchListForm, "PlayerSettingsMenuItem").PerformClick()
+                         Member(Of Object)(Forms.MatchListForm, "PlayerSettingsMenuItem").PerformClick()
                          Dim form As Form = Forms.PlayerSettingsForm
-                         Find(form, "SelectPlayerLeagueComboBox").SelectedItem = "AFL"
-                         Find(form, "SelectPlayerTeamComboBox").SelectedItem = "Adelaide"
-                         Find(form, "SelectPlayerPlayerComboBox").SelectedItem = "1, Player"
-                         Find(form, "SelectPlayerOkButton").PerformClick()
-                         Find(form, "ManageTypeMatchSettingsButton").PerformClick()
-                         Find(form, "MatchSettingsRotationComboBox").Text = colour
-                         Find(form, "MatchSettingsAlertsNoRadioButton").Checked = True
-                         Find(form, "MatchSettingOkButton").PerformClick()
-                         Find(form, "ManageTypeMatchAlertButton").PerformClick()
-                         Find(form, "MatchAlertMinutesWarningTextBox").Text = "20:30"
-                         Find(form, "MatchAlertOkButton").PerformClick()
-                         Assert.False(Find(form, "ExportMenuItem").Enabled)
+                         Member(Of Object)(form, "SelectPlayerLeagueComboBox").SelectedItem = "AFL"
+                         Member(Of Object)(form, "SelectPlayerTeamComboBox").SelectedItem = "Adelaide"
+                         Member(Of Object)(form, "SelectPlayerPlayerComboBox").SelectedItem = "1, Player"
+                         Member(Of Object)(form, "SelectPlayerOkButton").PerformClick()
+                         Member(Of Object)(form, "ManageTypeMatchSettingsButton").PerformClick()
+                         Member(Of Object)(form, "MatchSettingsRotationComboBox").Text = colour
+                         Member(Of Object)(form, "MatchSettingsAlertsNoRadioButton").Checked = True
+                         Member(Of Object)(form, "MatchSettingOkButton").PerformClick()
+                         Member(Of Object)(form, "ManageTypeMatchAlertButton").PerformClick()
+                         Member(Of Object)(form, "MatchAlertMinutesWarningTextBox").Text = "20:30"
+                         Member(Of Object)(form, "MatchAlertOkButton").PerformClick()
+                         Assert.False(Member(Of Object)(form, "ExportMenuItem").Enabled)
                      End Sub
         Forms.MatchListForm.Show()
         manage("Green")
-        Find(Forms.PlayerSettingsForm, "OkButton").PerformClick()
+        Member(Of Object)(Forms.PlayerSettingsForm, "OkButton").PerformClick()
         IO.File.Copy(Path.Combine(DataFileDirectory, "Players.dat"), copy)
         manage("Pink")
         AnswerFile(copy)
-        Find(Forms.PlayerSettingsForm, "ImportMenuItem").PerformClick()
-        Find(Forms.PlayerSettingsForm, "OkButton").PerformClick()
+        Member(Of Object)(Forms.PlayerSettingsForm, "ImportMenuItem").PerformClick()
+        Member(Of Object)(Forms.PlayerSettingsForm, "OkButton").PerformClick()
 
         PlayerSettings = Nothing
         LoadPlayerSettings()
@@ -417,23 +404,23 @@ Public Class MatchListJobTests
     <Fact>
     Public Sub LicenceMenuShowsTrialAndRefusesExportAndActivation()
         Forms.MatchListForm.Show()
-        Find(Forms.MatchListForm, "LicenseDetailsMenuItem").PerformClick()
-        Find(Forms.MatchListForm, "LicenseExportMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "LicenseDetailsMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "LicenseExportMenuItem").PerformClick()
 
         Assert.Contains(Answered, Function(a) a.EndsWith(String.Format("Trial will be expire on {0} [14 days].", GlobalCertificate.ExpiryDate)))
         Assert.Contains(Answered, Function(a) a.Contains("LanmeRel is currently not licensed."))
         For Each item In {"LicenseExportMenuItem", "LicenseActivateMenuItem", "LicenseDeactivateMenuItem"}
-            Assert.False(Find(Forms.MatchListForm, item).Available, item)
+            Assert.False(Member(Of Object)(Forms.MatchListForm, item).Available, item)
         Next
 
         ' A licence that needs activation is refused by the licence server, so no file is written.
         TypeAdminWord("dxadmin")
-        Find(Forms.MatchListForm, "AdminCreateLicenseMenuItem").PerformClick()
-        Find(Forms.CreateLicenseForm, "LicenseClubNameTextBox").Text = "Hills"
-        Find(Forms.CreateLicenseForm, "LicenseTrialCheckBox").Checked = True
-        Find(Forms.CreateLicenseForm, "ActivationCheckBox").Checked = True
+        Member(Of Object)(Forms.MatchListForm, "AdminCreateLicenseMenuItem").PerformClick()
+        Member(Of Object)(Forms.CreateLicenseForm, "LicenseClubNameTextBox").Text = "Hills"
+        Member(Of Object)(Forms.CreateLicenseForm, "LicenseTrialCheckBox").Checked = True
+        Member(Of Object)(Forms.CreateLicenseForm, "ActivationCheckBox").Checked = True
         AnswerFile(Path.Combine(_folder, "licence.dat"))
-        Find(Forms.CreateLicenseForm, "OkButton").PerformClick()
+        Member(Of Object)(Forms.CreateLicenseForm, "OkButton").PerformClick()
 
         Assert.False(IO.File.Exists(Path.Combine(_folder, "licence.dat")))
         Assert.Contains(Answered, Function(a) a.Contains("The license server is not available."))
@@ -445,15 +432,15 @@ Public Class MatchListJobTests
         Dim file As String = Path.Combine(_folder, "licence.dat")
         Forms.MatchListForm.Show()
         TypeAdminWord("dxadmin")
-        Find(Forms.MatchListForm, "AdminCreateLicenseMenuItem").PerformClick()
-        Find(Forms.CreateLicenseForm, "LicenseClubNameTextBox").Text = "Hills"
-        Find(Forms.CreateLicenseForm, "LicenseTrialCheckBox").Checked = True
+        Member(Of Object)(Forms.MatchListForm, "AdminCreateLicenseMenuItem").PerformClick()
+        Member(Of Object)(Forms.CreateLicenseForm, "LicenseClubNameTextBox").Text = "Hills"
+        Member(Of Object)(Forms.CreateLicenseForm, "LicenseTrialCheckBox").Checked = True
         AnswerFile(file)
-        Find(Forms.CreateLicenseForm, "OkButton").PerformClick()
+        Member(Of Object)(Forms.CreateLicenseForm, "OkButton").PerformClick()
         Assert.True(WaitForMail(mailbox, "LanmeRel - License Created"))
 
         AnswerFile(file)
-        Find(Forms.MatchListForm, "LicenseImportMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "LicenseImportMenuItem").PerformClick()
 
         Assert.Equal("Hills", GlobalCertificate.ClubName)
         Assert.True(GlobalCertificate.TrialFlag)
@@ -467,24 +454,24 @@ Public Class MatchListJobTests
     ''' <summary>Types a word and Enter in the About box, as Help > About does.</summary>
     Private Shared Sub TypeAdminWord(word As String)
         Forms.AboutForm.Show()
-        Find(Forms.AboutForm, "AdminTextBox").Text = word
-        Raise(Forms.AboutForm, "AdminTextBox_KeyDown", New KeyEventArgs(Keys.Enter))
+        Member(Of Object)(Forms.AboutForm, "AdminTextBox").Text = word
+        Handle(Forms.AboutForm, "AdminTextBox_KeyDown", {Nothing, New KeyEventArgs(Keys.Enter)})
     End Sub
 
     <Fact>
     Public Sub AdminWordTogglesAdminModeAndItsMenu()
         Forms.MatchListForm.Show()
         TypeAdminWord("admin")
-        Assert.Equal("", Find(Forms.AboutForm, "AdminTextBox").Text)
-        Assert.False(Find(Forms.MatchListForm, "AdminMenuItem").Available)
+        Assert.Equal("", Member(Of Object)(Forms.AboutForm, "AdminTextBox").Text)
+        Assert.False(Member(Of Object)(Forms.MatchListForm, "AdminMenuItem").Available)
 
         TypeAdminWord("DXADMIN")
-        Dim shown As Boolean = Find(Forms.MatchListForm, "AdminMenuItem").Available And Find(Forms.MatchListForm, "AdminSettingsMenuItem").Available
+        Dim shown As Boolean = Member(Of Object)(Forms.MatchListForm, "AdminMenuItem").Available And Member(Of Object)(Forms.MatchListForm, "AdminSettingsMenuItem").Available
         TypeAdminWord("dxadmin")
 
         Assert.True(shown)
         Assert.False(SuperAdminMode)
-        Assert.False(Find(Forms.MatchListForm, "AdminMenuItem").Available)
+        Assert.False(Member(Of Object)(Forms.MatchListForm, "AdminMenuItem").Available)
         Assert.Equal({"LanmeRel: Administration Mode: True", "LanmeRel: Administration Mode: False"}, Answered)
     End Sub
 
@@ -498,28 +485,28 @@ Public Class MatchListJobTests
         IO.File.WriteAllLines(Path.Combine(source, "North.txt"), {"False", "ID,Number,Surname,First", "1001,5,Smith,John", "1002,6,Brown,Bob"})
         IO.File.WriteAllLines(Path.Combine(_folder, "new.txt"), {"7,SMITH,JOHN", "8,jones,tom"})
         TypeAdminWord("dxadmin")
-        Find(Forms.MatchListForm, "AdminSettingsMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "AdminSettingsMenuItem").PerformClick()
         Dim form As Form = Forms.AdminForm
 
-        Assert.True(Find(form, "LicenseTrialCheckBox").Checked)
-        Assert.Equal(DataFileDirectory, Find(form, "DataFileDirectoryTextBox").Text)
-        Assert.NotEmpty(Find(form, "SystemVersionTextBox").Text)
+        Assert.True(Member(Of Object)(form, "LicenseTrialCheckBox").Checked)
+        Assert.Equal(DataFileDirectory, Member(Of Object)(form, "DataFileDirectoryTextBox").Text)
+        Assert.NotEmpty(Member(Of Object)(form, "SystemVersionTextBox").Text)
 
-        Find(form, "MainTabControl").SelectedTab = Find(form, "CreateLeagueTabPage")
+        Member(Of Object)(form, "MainTabControl").SelectedTab = Member(Of Object)(form, "CreateLeagueTabPage")
         AnswerFile(source)
-        Find(form, "CreateLeagueDirectoryButton").PerformClick()
-        Find(form, "CreateLeagueButton").PerformClick()
+        Member(Of Object)(form, "CreateLeagueDirectoryButton").PerformClick()
+        Member(Of Object)(form, "CreateLeagueButton").PerformClick()
         AnswerFile(Path.Combine(source, "North.txt"), Path.Combine(_folder, "new.txt"), Path.Combine(_folder, "team.txt"))
-        Find(form, "CreateTeamOldFileButton").PerformClick()
-        Find(form, "CreateTeamNewFileButton").PerformClick()
-        Find(form, "CreateTeamIDTextBox").Text = "2000"
-        Find(form, "CreateTeamButton").PerformClick()
-        Find(form, "MainTabControl").SelectedTab = Find(form, "LogViewerTabPage")
+        Member(Of Object)(form, "CreateTeamOldFileButton").PerformClick()
+        Member(Of Object)(form, "CreateTeamNewFileButton").PerformClick()
+        Member(Of Object)(form, "CreateTeamIDTextBox").Text = "2000"
+        Member(Of Object)(form, "CreateTeamButton").PerformClick()
+        Member(Of Object)(form, "MainTabControl").SelectedTab = Member(Of Object)(form, "LogViewerTabPage")
         AnswerFile(Path.Combine(DataFileDirectory, "Logs", Format(Now, "yyyyMMdd") & "_" & Environment.MachineName & ".dat"))
-        Find(form, "LogFileButton").PerformClick()
-        Find(form, "LogListView").Items(0).Selected = True
-        Dim logMessage As String = Find(form, "LogMessageTextBox").Text
-        Find(form, "OkButton").PerformClick()
+        Member(Of Object)(form, "LogFileButton").PerformClick()
+        Member(Of Object)(form, "LogListView").Items(0).Selected = True
+        Dim logMessage As String = Member(Of Object)(form, "LogMessageTextBox").Text
+        Member(Of Object)(form, "OkButton").PerformClick()
 
         Dim league As League
         Using stream As New FileStream(Path.Combine(source, "Hills FL.dat"), FileMode.Open)
@@ -539,9 +526,9 @@ Public Class MatchListJobTests
         Dim form As Form = Forms.ExportLogsForm
         form.Show()
         AnswerFile(file)
-        Find(form, "OkButton").PerformClick()
-        Find(form, "DateComboBox").Value = Now.AddDays(-3)
-        Find(form, "OkButton").PerformClick()
+        Member(Of Object)(form, "OkButton").PerformClick()
+        Member(Of Object)(form, "DateComboBox").Value = Now.AddDays(-3)
+        Member(Of Object)(form, "OkButton").PerformClick()
 
         Assert.Equal(IO.File.ReadAllBytes(Path.Combine(DataFileDirectory, "Logs", Format(Now, "yyyyMMdd") & "_" & Environment.MachineName & ".dat")), IO.File.ReadAllBytes(file))
         Assert.Contains(Answered, Function(a) a.EndsWith("Log file exported successfully."))
@@ -554,10 +541,10 @@ Public Class MatchListJobTests
         update("1.0.0.0")
         LanmeRel.My.MySettings.Default("UpdateServerPath") = String.Format("http://127.0.0.1:{0}/", StartServer("-m http.server --bind 127.0.0.1 {0}"))
         Forms.MatchListForm.Show()
-        Find(Forms.MatchListForm, "UpdateMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "UpdateMenuItem").PerformClick()
         update("1.0.1.0")
         Answer(DialogResult.No)
-        Find(Forms.MatchListForm, "UpdateMenuItem").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "UpdateMenuItem").PerformClick()
 
         Assert.Contains(Answered, Function(a) a.Contains("LanmeRel is up-to-date."))
         Assert.Contains(Answered, Function(a) a.Contains("An update for LanmeRel has been found.") And a.Contains("New Version: 1.0.1.0"))
@@ -570,20 +557,20 @@ Public Class MatchListJobTests
         Dim form As Form = Forms.ScoreboardForm
         form.Show()
         Dim score = Sub(team As String, quarter As Integer, superGoals As Integer, goals As Integer, behinds As Integer)
-                        Find(form, String.Format("{0}SuperGoalsQ{1}UpDown", team, quarter)).Value = superGoals
-                        Find(form, String.Format("{0}GoalsQ{1}UpDown", team, quarter)).Value = goals
-                        Find(form, String.Format("{0}BehindsQ{1}UpDown", team, quarter)).Value = behinds
+                        Member(Of Object)(form, String.Format("{0}SuperGoalsQ{1}UpDown", team, quarter)).Value = superGoals
+                        Member(Of Object)(form, String.Format("{0}GoalsQ{1}UpDown", team, quarter)).Value = goals
+                        Member(Of Object)(form, String.Format("{0}BehindsQ{1}UpDown", team, quarter)).Value = behinds
                     End Sub
         score("Home", 1, 1, 10, 8)
         score("Home", 2, 1, 12, 9)
         score("Away", 1, 0, 3, 1)
         score("Away", 2, 0, 2, 4)
-        Find(form, "OkButton").PerformClick()
+        Member(Of Object)(form, "OkButton").PerformClick()
         Dim refused As Integer = GlobalMatch.AwayTeam.Quarter(2).Goals
         score("Away", 2, 0, 5, 4)
-        Find(form, "OkButton").PerformClick()
+        Member(Of Object)(form, "OkButton").PerformClick()
 
-        Assert.Equal({"77", "90", "19", "34"}, {Find(form, "HomeScoreQ1TextBox").Text, Find(form, "HomeScoreQ2TextBox").Text, Find(form, "AwayScoreQ1TextBox").Text, Find(form, "AwayScoreQ2TextBox").Text})
+        Assert.Equal({"77", "90", "19", "34"}, {Member(Of Object)(form, "HomeScoreQ1TextBox").Text, Member(Of Object)(form, "HomeScoreQ2TextBox").Text, Member(Of Object)(form, "AwayScoreQ1TextBox").Text, Member(Of Object)(form, "AwayScoreQ2TextBox").Text})
         Assert.Contains(Answered, Function(a) a.EndsWith("Goals for Carlton at Half Time cannot be less than at Quarter Time"))
         Assert.Equal(0, refused)
         Assert.Equal({10, 2}, {GlobalMatch.HomeTeam.Quarter(1).Goals, GlobalMatch.HomeTeam.Quarter(2).Goals})

@@ -1,6 +1,5 @@
 Imports System.Net
 Imports System.Net.Sockets
-Imports System.Reflection
 Imports System.Text
 Imports LanmeRel.My
 
@@ -36,7 +35,6 @@ Public Class NetworkJobTests
         End Sub
     End Class
 
-    Private Const Flags As BindingFlags = BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic
     Private ReadOnly _domain As AppDomain = AppDomain.CreateDomain("other", Nothing, AppDomain.CurrentDomain.SetupInformation)
     Private ReadOnly _other As OtherCopy
     Private ReadOnly _port As Integer
@@ -94,57 +92,15 @@ Public Class NetworkJobTests
         Return Nothing
     End Function
 
-    Private Shared Function Member(Of T)(target As Object, name As String) As T
-        Dim field = target.GetType().GetField(name, Flags)
-        Return CType(If(field IsNot Nothing, field.GetValue(target), target.GetType().GetProperty(name, Flags).GetValue(target)), T)
-    End Function
-
-    ''' <summary>Calls a form's own method or event handler as its control or menu would.</summary>
-    Private Shared Sub Handle(target As Object, name As String, Optional args() As Object = Nothing)
-        target.GetType().GetMethod(name, Flags).Invoke(target, If(args, {Nothing, EventArgs.Empty}))
-    End Sub
-
     ''' <summary>The status bar's connection label of a match form.</summary>
     Private Shared Function Connection(form As Form) As String
         Return Member(Of ToolStripItem)(form, "ConnectionLabel").Text
     End Function
 
-    ''' <summary>Presses a button of a form.</summary>
-    Private Shared Sub Press(form As Form, button As String)
-        Member(Of Object)(form, button).PerformClick()
-    End Sub
-
-    ''' <summary>Clicks a button of a form's button array (a player or a stat) with the mouse.</summary>
-    Private Shared Sub ClickButton(form As Form, buttons As String, index As Integer)
-        GetType(Control).GetMethod("OnMouseClick", Flags).Invoke(Member(Of Button())(form, buttons)(index), {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
-    End Sub
-
     ''' <summary>New Match (AFL, first two teams, 22 players a side), opened in the product through the selector.</summary>
     Private Shared Sub OpenNewMatch(product As String)
-        Dim newMatch = MyProject.Forms.NewMatchForm
-        newMatch.Show()
-        Member(Of ComboBox)(newMatch, "LeagueComboBox").SelectedItem = "AFL"
-        Member(Of ComboBox)(newMatch, "HomeComboBox").SelectedIndex = 0
-        Member(Of ComboBox)(newMatch, "AwayComboBox").SelectedIndex = 1
-        Member(Of ComboBox)(newMatch, "VenueComboBox").SelectedIndex = 0
-        Member(Of TextBox)(newMatch, "RoundTextBox").Text = "1"
-        Member(Of CheckBox)(newMatch, "RecordOppositionStatisticsCheckBox").Checked = True
-        Member(Of CheckBox)(newMatch, "RecordOppositionInterchangeCheckBox").Checked = True
-        Member(Of Button)(newMatch, "OkButton").PerformClick()
-        Pump(50)
-        For Each list In {"HomeListView", "AwayListView"}
-            For i = 0 To 21
-                Member(Of ListView)(MyProject.Forms.SelectPlayersForm, list).Items(i).Checked = True
-            Next
-        Next
-        Member(Of Button)(MyProject.Forms.SelectPlayersForm, "OkButton").PerformClick()
+        NewMatch("AFL", {"HomeListView", "AwayListView"}, {"RecordOppositionStatisticsCheckBox", "RecordOppositionInterchangeCheckBox"})
         Choose(product)
-    End Sub
-
-    ''' <summary>Picks the product in the match selector and presses OK.</summary>
-    Private Shared Sub Choose(product As String)
-        Handle(MatchSelectorFormThread, product & "PictureBox_Click")
-        MatchSelectorFormThread.OkButton.PerformClick()
     End Sub
 
     ''' <summary>
@@ -247,8 +203,8 @@ Public Class NetworkJobTests
         Assert.Equal("Stoppage", GlobalMatch.Quarter(1).Stats.Single().Type)
 
         ' The server records a stat for home player 3 (301).
-        ClickButton(form, "homePlayerButton", 3)
-        ClickButton(form, "statButton", 0)
+        MouseClick(Member(Of Button())(form, "homePlayerButton")(3))
+        MouseClick(Member(Of Button())(form, "statButton")(0))
         PumpBoth(300)
         Dim stat = GlobalMatch.Quarter(1).Stats.Last()
         Assert.Equal(stat.Name & ",Home,3", Other(Function()
@@ -259,7 +215,7 @@ Public Class NetworkJobTests
         ' The client kicks a goal for away player 5 (304), then the server pauses (203) and the
         ' client ends the quarter (202).
         Other(Function()
-                  ClickButton(FootyStatFormThread, "awayPlayerButton", 5)
+                  MouseClick(Member(Of Button())(FootyStatFormThread, "awayPlayerButton")(5))
                   Press(FootyStatFormThread, "GoalButton")
                   Return Nothing
               End Function)
@@ -298,7 +254,7 @@ Public Class NetworkJobTests
         For Each player In {onField, onBench}
             _domain.SetData("player", player)
             Other(Function()
-                      ClickButton(InterchangeFormThread, "homePlayerButton", CInt(AppDomain.CurrentDomain.GetData("player")))
+                      MouseClick(Member(Of Button())(InterchangeFormThread, "homePlayerButton")(CInt(AppDomain.CurrentDomain.GetData("player"))))
                       Return Nothing
                   End Function)
         Next
@@ -308,7 +264,7 @@ Public Class NetworkJobTests
 
         ' The server flags the player now on the bench as injured (414) and kicks a home goal (401).
         _domain.SetData("player", onField)
-        ClickButton(form, "homePlayerButton", onField)
+        MouseClick(Member(Of Button())(form, "homePlayerButton")(onField))
         PumpBoth(100)
         Member(Of ComboBox)(form, "HomePlayerPanelStatusComboBox").SelectedIndex = MatchPlayerInjuryStatus.Injured
         PumpBoth(300)
