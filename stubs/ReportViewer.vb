@@ -6,13 +6,10 @@ Imports System.ComponentModel
 Namespace Global.Microsoft.Reporting.WinForms
 
     Public Enum DisplayMode
-        Normal = 0
         PrintLayout = 1
     End Enum
 
     Public Enum ZoomMode
-        FullPage = 0
-        PageWidth = 1
         Percent = 2
     End Enum
 

@@ -6,7 +6,6 @@ Namespace FTLibrary.FootyEdit
     ''' <summary>
     ''' Video work done through ffmpeg.exe beside the program, reading an AviSynth script.
     ''' </summary>
-    <Serializable>
     Public Class VideoEdit
 
         ''' <summary>
