@@ -65,30 +65,43 @@ Module AwayMatchModule
     End Select
   End Function
 
+  Public Sub CreateAwayTimeline(ByVal AwayPlayer As MatchPlayer, ByVal timelineType As Integer)
+    CreateTeamTimeline(GlobalMatch.AwayTeam, AwayPlayer, timelineType)
+  End Sub
+  Public Sub UpdateAwayTimeline(ByVal AwayPlayer As MatchPlayer)
+    UpdateTeamTimeline(GlobalMatch.AwayTeam, AwayPlayer)
+  End Sub
+  Public Sub SetAwayProjectedRotations()
+    SetTeamProjectedRotations(GlobalMatch.AwayTeam)
+  End Sub
+  Public Function CalcAwayProjectedRotations() As Integer
+    Return CalcTeamProjectedRotations(GlobalMatch.AwayTeam)
+  End Function
+
   ''' <summary>
   ''' Stamps the event with both the quarter clock and the match clock, and files it under the
   ''' current quarter.
   ''' </summary>
-  Public Sub CreateAwayTimeline(ByVal AwayPlayer As MatchPlayer, ByVal timelineType As Integer)
-    Dim timeLine As New MatchTeamTimeline With {.Player = GetMatchPlayerExtended(AwayPlayer), .QuarterTime = GlobalMatch.CurrentTime(), .MatchTime = GlobalMatch.MatchTime(), .Type = timelineType}
-    GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline.Add(timeLine)
+  Public Sub CreateTeamTimeline(ByVal team As MatchTeam, ByVal player As MatchPlayer, ByVal timelineType As Integer)
+    Dim timeLine As New MatchTeamTimeline With {.Player = GetMatchPlayerExtended(player), .QuarterTime = GlobalMatch.CurrentTime(), .MatchTime = GlobalMatch.MatchTime(), .Type = timelineType}
+    team.Quarter(GlobalMatch.CurrentQuarter).Timeline.Add(timeLine)
   End Sub
-  Public Sub UpdateAwayTimeline(ByVal AwayPlayer As MatchPlayer)
-    For count = GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline.Count - 1 To 0 Step -1   'Start from the bottom of the timeline.  If a substitution occurs, the last event for that player is the important one.
+  Public Sub UpdateTeamTimeline(ByVal team As MatchTeam, ByVal player As MatchPlayer)
+    For count = team.Quarter(GlobalMatch.CurrentQuarter).Timeline.Count - 1 To 0 Step -1   'Start from the bottom of the timeline.  If a substitution occurs, the last event for that player is the important one.
       ' Only entries whose Type is below SubRecall take a length. If no entry matches, nothing
       ' changes.
-      If GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Player.MatchID = AwayPlayer.MatchID And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Type < MatchTeamTimeline.TimelineTypes.SubRecall Then
-        GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Length = AwayPlayer.StatusTime
+      If team.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Player.MatchID = player.MatchID And team.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Type < MatchTeamTimeline.TimelineTypes.SubRecall Then
+        team.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Length = player.StatusTime
         Exit For
       End If
     Next
   End Sub
 
   ''' <summary>
-  ''' Averages each quarter's rotations over this team's other saved matches from the same year and
+  ''' Averages each quarter's rotations over the team's other saved matches from the same year and
   ''' league, skipping the current match date. Files that fail to load are skipped without notice.
   ''' </summary>
-  Public Sub SetAwayProjectedRotations()
+  Public Sub SetTeamProjectedRotations(ByVal team As MatchTeam)
     Try
       Dim avg(3) As Integer
       Dim totalrotations(3) As Integer
@@ -98,12 +111,12 @@ Module AwayMatchModule
       For Each file As System.IO.FileInfo In matchFiles.GetFiles("*" & My.Resources.MatchFileExtension)
         Try
           Dim matchFile As Match = LoadMatch(file.FullName)
-          If matchFile.Year = GlobalMatch.Year And matchFile.League = GlobalMatch.League And (matchFile.HomeTeam.Name = GlobalMatch.AwayTeam.Name Or matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name) And matchFile.MatchDate <> GlobalMatch.MatchDate Then
-            If matchFile.AwayTeam.Name = GlobalMatch.AwayTeam.Name And matchFile.AwayTeam.MatchRotations > 0 Then
+          If matchFile.Year = GlobalMatch.Year And matchFile.League = GlobalMatch.League And (matchFile.HomeTeam.Name = team.Name Or matchFile.AwayTeam.Name = team.Name) And matchFile.MatchDate <> GlobalMatch.MatchDate Then
+            If matchFile.AwayTeam.Name = team.Name And matchFile.AwayTeam.MatchRotations > 0 Then
               For count = 1 To 4
                 totalrotations(count - 1) += matchFile.AwayTeam.Quarter(count).Rotations
               Next
-            ElseIf matchFile.HomeTeam.Name = GlobalMatch.AwayTeam.Name And matchFile.HomeTeam.MatchRotations > 0 Then
+            ElseIf matchFile.HomeTeam.Name = team.Name And matchFile.HomeTeam.MatchRotations > 0 Then
               For count = 1 To 4
                 totalrotations(count - 1) += matchFile.HomeTeam.Quarter(count).Rotations
               Next
@@ -126,7 +139,7 @@ Module AwayMatchModule
       ' By default each quarter keeps its actual count, so finished quarters are never
       ' overwritten.
       For count = 1 To 4
-        GlobalMatch.AwayTeam.Quarter(count).ProjectedRotations = GlobalMatch.AwayTeam.Quarter(count).Rotations
+        team.Quarter(count).ProjectedRotations = team.Quarter(count).Rotations
       Next
 
       If matchesFound > 0 Then
@@ -134,7 +147,7 @@ Module AwayMatchModule
           If count > GlobalMatch.CurrentQuarter Or (count = GlobalMatch.CurrentQuarter And GlobalMatch.InProgress = True) Then
             ' Math.Round rounds to even on a tie. For example, 14 / 3 = 4.67 gives 5, but 5 / 2 =
             ' 2.5 gives 2.
-            GlobalMatch.AwayTeam.Quarter(count).ProjectedRotations = Math.Round(totalrotations(count - 1) / matchesFound)
+            team.Quarter(count).ProjectedRotations = Math.Round(totalrotations(count - 1) / matchesFound)
           End If
         Next
       End If
@@ -147,17 +160,17 @@ Module AwayMatchModule
   ''' Actual rotations plus the current rate times the minutes left. For example, 6 rotations at 600
   ''' s in a 20-minute quarter gives a rate of 0.60 × 10 = 6, so 12.
   ''' </summary>
-  Public Function CalcAwayProjectedRotations() As Integer
+  Public Function CalcTeamProjectedRotations(ByVal team As MatchTeam) As Integer
     If GlobalMatch.CurrentTime > GlobalSettings.QuarterLength * 60 Then 'End of quarter takes max time for Quarter length
-      Return GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Rotations
-    ElseIf GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Rotations = 0 Then
-      Return GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).ProjectedRotations
+      Return team.Quarter(GlobalMatch.CurrentQuarter).Rotations
+    ElseIf team.Quarter(GlobalMatch.CurrentQuarter).Rotations = 0 Then
+      Return team.Quarter(GlobalMatch.CurrentQuarter).ProjectedRotations
     Else
       Dim quarterLeft As Integer = (GlobalSettings.QuarterLength * 60) - GlobalMatch.CurrentTime
       ' The rate comes back as an N2 string and is parsed again under the current culture.
-      Dim projectedRotations As Integer = Math.Round(CType(CalcRotationsRate(GlobalMatch.CurrentTime, GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Rotations, False), Double) * (quarterLeft / 60))
+      Dim projectedRotations As Integer = Math.Round(CType(CalcRotationsRate(GlobalMatch.CurrentTime, team.Quarter(GlobalMatch.CurrentQuarter).Rotations, False), Double) * (quarterLeft / 60))
 
-      Return GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Rotations + projectedRotations
+      Return team.Quarter(GlobalMatch.CurrentQuarter).Rotations + projectedRotations
     End If
   End Function
 End Module

@@ -64,99 +64,16 @@ Module HomeMatchModule
     End Select
   End Function
 
-  ''' <summary>
-  ''' Stamps the event with both the quarter clock and the match clock, and files it under the
-  ''' current quarter.
-  ''' </summary>
   Public Sub CreateHomeTimeline(ByVal HomePlayer As MatchPlayer, ByVal timelineType As Integer)
-    Dim timeLine As New MatchTeamTimeline With {.Player = GetMatchPlayerExtended(HomePlayer), .QuarterTime = GlobalMatch.CurrentTime(), .MatchTime = GlobalMatch.MatchTime(), .Type = timelineType}
-    GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline.Add(timeLine)
+    CreateTeamTimeline(GlobalMatch.HomeTeam, HomePlayer, timelineType)
   End Sub
   Public Sub UpdateHomeTimeline(ByVal HomePlayer As MatchPlayer)
-    For count = GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline.Count - 1 To 0 Step -1   'Start from the bottom of the timeline.  If a substitution occurs, the last event for that player is the important one.
-      ' Only entries whose Type is below SubRecall take a length. If no entry matches, nothing
-      ' changes.
-      If GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Player.MatchID = HomePlayer.MatchID And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Type < MatchTeamTimeline.TimelineTypes.SubRecall Then
-        GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline(count).Length = HomePlayer.StatusTime
-        Exit For
-      End If
-    Next
+    UpdateTeamTimeline(GlobalMatch.HomeTeam, HomePlayer)
   End Sub
-
-  ''' <summary>
-  ''' Averages each quarter's rotations over this team's other saved matches from the same year and
-  ''' league, skipping the current match date. Files that fail to load are skipped without notice.
-  ''' </summary>
   Public Sub SetHomeProjectedRotations()
-    Try
-      Dim avg(3) As Integer
-      Dim totalrotations(3) As Integer
-      Dim matchesFound As Integer
-
-      Dim matchFiles As New System.IO.DirectoryInfo(IO.Path.Combine(GlobalSettings.MatchFileDirectory, GlobalMatch.Year)) 'Process files in the directory specified
-      For Each file As System.IO.FileInfo In matchFiles.GetFiles("*" & My.Resources.MatchFileExtension)
-        Try
-          Dim matchFile As Match = LoadMatch(file.FullName)
-          If matchFile.Year = GlobalMatch.Year And matchFile.League = GlobalMatch.League And (matchFile.HomeTeam.Name = GlobalMatch.HomeTeam.Name Or matchFile.AwayTeam.Name = GlobalMatch.HomeTeam.Name) And matchFile.MatchDate <> GlobalMatch.MatchDate Then
-            If matchFile.HomeTeam.Name = GlobalMatch.HomeTeam.Name And matchFile.HomeTeam.MatchRotations > 0 Then
-              For count = 1 To 4
-                totalrotations(count - 1) += matchFile.HomeTeam.Quarter(count).Rotations
-              Next
-            ElseIf matchFile.AwayTeam.Name = GlobalMatch.HomeTeam.Name And matchFile.AwayTeam.MatchRotations > 0 Then
-              For count = 1 To 4
-                totalrotations(count - 1) += matchFile.AwayTeam.Quarter(count).Rotations
-              Next
-            Else
-              Continue For
-            End If
-            ' Only matches that added rotations are counted, so this is the divisor for the
-            ' averages.
-            matchesFound += 1
-
-            For count = 1 To 4
-              avg(count - 1) += matchFile.Quarter(count).Time
-            Next
-          End If
-        Catch ex As Exception
-          'Do Nothing
-        End Try
-      Next
-
-      ' By default each quarter keeps its actual count, so finished quarters are never
-      ' overwritten.
-      For count = 1 To 4
-        GlobalMatch.HomeTeam.Quarter(count).ProjectedRotations = GlobalMatch.HomeTeam.Quarter(count).Rotations
-      Next
-
-      If matchesFound > 0 Then
-        For count = 1 To 4
-          If count > GlobalMatch.CurrentQuarter Or (count = GlobalMatch.CurrentQuarter And GlobalMatch.InProgress = True) Then
-            ' Math.Round rounds to even on a tie. For example, 14 / 3 = 4.67 gives 5, but 5 / 2 =
-            ' 2.5 gives 2.
-            GlobalMatch.HomeTeam.Quarter(count).ProjectedRotations = Math.Round(totalrotations(count - 1) / matchesFound)
-          End If
-        Next
-      End If
-
-    Catch ex As Exception
-      LogMessage(262, ex.Message)
-    End Try
+    SetTeamProjectedRotations(GlobalMatch.HomeTeam)
   End Sub
-  ''' <summary>
-  ''' Actual rotations plus the current rate times the minutes left. For example, 6 rotations at 600
-  ''' s in a 20-minute quarter gives a rate of 0.60 × 10 = 6, so 12.
-  ''' </summary>
   Public Function CalcHomeProjectedRotations() As Integer
-    If GlobalMatch.CurrentTime > GlobalSettings.QuarterLength * 60 Then 'End of quarter takes max time for Quarter length
-      Return GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Rotations
-    ElseIf GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Rotations = 0 Then
-      Return GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).ProjectedRotations
-    Else
-      Dim quarterLeft As Integer = (GlobalSettings.QuarterLength * 60) - GlobalMatch.CurrentTime
-      ' The rate comes back as an N2 string and is parsed again under the current culture.
-      Dim projectedRotations As Integer = Math.Round(CType(CalcRotationsRate(GlobalMatch.CurrentTime, GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Rotations, False), Double) * (quarterLeft / 60))
-
-      Return GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Rotations + projectedRotations
-    End If
+    Return CalcTeamProjectedRotations(GlobalMatch.HomeTeam)
   End Function
 End Module
