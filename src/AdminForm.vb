@@ -249,8 +249,8 @@ Public Class AdminForm
                     End If
                 Loop
             End With
-            If IO.File.Exists(IO.Path.Combine(dirInfo.FullName, "Logos\" & newTeam.Name & ".png")) Then
-                newTeam.Logo = Image.FromFile(IO.Path.Combine(dirInfo.FullName, "Logos\" & newTeam.Name & ".png"))
+            If IO.File.Exists(IO.Path.Combine(dirInfo.FullName, "Logos", newTeam.Name & ".png")) Then
+                newTeam.Logo = Image.FromFile(IO.Path.Combine(dirInfo.FullName, "Logos", newTeam.Name & ".png"))
             Else
                 MessageBox.Show("Logo not found for " & newTeam.Name, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
             End If

@@ -107,6 +107,8 @@ Public Class InterchangeMatchTests
         Assert.Equal(now, GlobalMatch.HomeTeam.Players(1).Quarter(1).Position("Back").Time)
         Dim row As String() = {CalcMinutes(now, False), "1", CStr(CalcHomeProjectedRotations()), GlobalMatch.HomeTeam.Quarter(1).RotationSpeed.ToString("N1"), CalcRotationsRate(now, 1)}
         Assert.Equal(row, Member(Of ListView)(form, "HomeRotationsListView").Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Skip(1).Select(Function(item) item.Text))
+        ' The Match row projects the quarters' rows, the live one among them.
+        Assert.Equal(Enumerable.Range(0, 4).Sum(Function(quarter) CInt(Cell(form, "HomeRotationsListView", quarter, 3))), CInt(Cell(form, "HomeRotationsListView", 4, 3)))
         Handle(form, "MainTimer_Tick")
         Assert.NotEqual(row(4), Cell(form, "HomeRotationsListView", 0, 5))
 

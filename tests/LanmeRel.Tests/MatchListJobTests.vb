@@ -483,6 +483,10 @@ Public Class MatchListJobTests
         IO.File.WriteAllLines(Path.Combine(source, "League.dat"), {"Hills FL", "20260101", "False", "False", "True"})
         IO.File.WriteAllLines(Path.Combine(source, "Venues.dat"), {"Oval"})
         IO.File.WriteAllLines(Path.Combine(source, "North.txt"), {"False", "ID,Number,Surname,First", "1001,5,Smith,John", "1002,6,Brown,Bob"})
+        IO.File.WriteAllLines(Path.Combine(source, "South.txt"), {"False", "ID,Number,Surname,First"})
+        Using logo As New Drawing.Bitmap(3, 2)
+            logo.Save(Path.Combine(Directory.CreateDirectory(Path.Combine(source, "Logos")).FullName, "North.png"), Drawing.Imaging.ImageFormat.Png)
+        End Using
         IO.File.WriteAllLines(Path.Combine(_folder, "new.txt"), {"7,SMITH,JOHN", "8,jones,tom"})
         TypeAdminWord("dxadmin")
         Member(Of Object)(Forms.MatchListForm, "AdminSettingsMenuItem").PerformClick()
@@ -513,11 +517,38 @@ Public Class MatchListJobTests
             league = New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Deserialize(stream)
         End Using
         Assert.Equal({"John Smith", "Bob Brown"}, league.Teams.Single(Function(team) team.Name = "North").Players.Select(Function(player) player.ToString()))
+        Assert.Equal(New Drawing.Size(3, 2), league.Teams.Single(Function(team) team.Name = "North").Logo.Size)
+        Assert.Equal({"LanmeRel: Logo not found for South"}, Answered.Where(Function(a) a.Contains("Logo not found")))
+        Assert.Contains("LanmeRel: The Hills FL league file was successfully created.", Answered)
         Assert.Equal({"False", "", "1001,7,Smith,John", "2000,8,Jones,Tom"}, IO.File.ReadAllLines(Path.Combine(_folder, "team.txt")))
         Assert.StartsWith("Match Created", logMessage)
         Assert.Equal(expiry, GlobalCertificate.ExpiryDate)
         Assert.True(GlobalCertificate.TrialFlag)
         Assert.NotNull(Application.OpenForms("MatchListForm"))
+    End Sub
+
+    <Fact>
+    Public Sub ViewItemsShowTheProgramsFoldersThroughExplorer()
+        ' The README's start puts the Explorer stand-in (stubs/) on the PATH, as tests/run does; a
+        ' file manager that notes each folder it opens stands for the desktop's.
+        Dim opened As String = Path.Combine(_folder, "opened.txt")
+        IO.File.WriteAllText(Path.Combine(_folder, "xdg-open"), String.Format("#!/bin/sh{0}echo ""$1"" >> '{1}'{0}", vbLf, opened))
+        Process.Start("chmod", "+x " & Path.Combine(_folder, "xdg-open")).WaitForExit()
+        Dim searchPath As String = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", _folder & ":" & searchPath)
+        Try
+            Forms.MatchListForm.Show()
+            TypeAdminWord("dxadmin")
+            For Each item In {"ViewDataFilesMenuItem", "ViewLeagueFilesMenuItem", "ViewLogFilesMenuItem", "ViewMatchFilesMenuItem"}
+                Member(Of Object)(Forms.MatchListForm, item).PerformClick()
+            Next
+            PumpUntil(Function() IO.File.Exists(opened) AndAlso IO.File.ReadAllLines(opened).Length = 4)
+        Finally
+            Environment.SetEnvironmentVariable("PATH", searchPath)
+        End Try
+
+        Dim folders = {DataFileDirectory, GlobalSettings.LeagueFileDirectory, Path.Combine(DataFileDirectory, "Logs"), GlobalSettings.MatchFileDirectory}
+        Assert.Equal(folders.OrderBy(Function(folder) folder), IO.File.ReadAllLines(opened).OrderBy(Function(folder) folder))
     End Sub
 
     <Fact>
@@ -543,11 +574,15 @@ Public Class MatchListJobTests
         Forms.MatchListForm.Show()
         Member(Of Object)(Forms.MatchListForm, "UpdateMenuItem").PerformClick()
         update("1.0.1.0")
-        Answer(DialogResult.No)
+        IO.File.WriteAllBytes(Path.Combine(_folder, "LanmeRelSetup.exe"), {77, 90, 0, 255})
+        Answer(DialogResult.Yes)
+        AnswerFile(Path.Combine(_folder, "Saved.exe"))
         Member(Of Object)(Forms.MatchListForm, "UpdateMenuItem").PerformClick()
 
         Assert.Contains(Answered, Function(a) a.Contains("LanmeRel is up-to-date."))
         Assert.Contains(Answered, Function(a) a.Contains("An update for LanmeRel has been found.") And a.Contains("New Version: 1.0.1.0"))
+        Assert.Equal({77, 90, 0, 255}, IO.File.ReadAllBytes(Path.Combine(_folder, "Saved.exe")))
+        Assert.Contains(Answered, Function(a) a.Contains("The update failed to run automatically."))
     End Sub
 
     <Fact>
