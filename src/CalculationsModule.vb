@@ -53,14 +53,16 @@ Module CalculationsModule
   End Function
 
   ''' <summary>
-  ''' Each event's rate is weighted by its share of the elapsed quarter, and the sum is stored on
-  ''' the last event. Events must not be empty.
+  ''' Each event's rate is weighted by its share of the elapsed quarter. The last event keeps its
+  ''' own rate, so earlier events add their own rates, not sums. Events must not be empty.
   ''' </summary>
   Public Function CalcRotationsSpeed(ByVal team As String) As Decimal
     Dim additional As Decimal = 0
     Dim rate As Decimal = 0
+    GlobalMatch.Team(team).Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rate = 0
     If GlobalMatch.Team(team).Quarter(GlobalMatch.CurrentQuarter).Events.Last.Time > 0 And GlobalMatch.Team(team).Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rotations > 0 Then
       Dim wRate As Decimal = GlobalMatch.Team(team).Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rotations / (GlobalMatch.Team(team).Quarter(GlobalMatch.CurrentQuarter).Events.Last.Time / 60) / GlobalMatch.Team(team).ActiveBenchCount
+      GlobalMatch.Team(team).Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rate = wRate
       wRate *= (GlobalMatch.Team(team).Quarter(GlobalMatch.CurrentQuarter).Events.Last.Time / GlobalMatch.CurrentTime)
       rate += wRate
     End If
@@ -72,7 +74,6 @@ Module CalculationsModule
         rate += eRate
       Next
     End If
-    GlobalMatch.Team(team).Quarter(GlobalMatch.CurrentQuarter).Events.Last.Rate = rate
 
     ' At 600 s this leaves 3000 s, which is 50 minutes of rate per bench.
     Dim additionalSeconds As Integer = 60 * 60
