@@ -95,7 +95,7 @@ Public Class ConnectionForm
         End If
     End Sub
     Private Sub PingConnection(ByVal ip As String, ByVal port As String)
-        If My.Computer.Network.Ping(ip, port) Then
+        If My.Computer.Network.Ping(ip) Then
             MessageBox.Show("Test connection successful.", My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information)
         Else
             MessageBox.Show("Test connection failed.", My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Warning)
