@@ -100,12 +100,12 @@ Public Class CreateLeagueForm
                     Next
 
                     'create file
-                    Dim StreamFile As New FileStream(OpenDialog.FileName, FileMode.Create)
+                    Using StreamFile As New FileStream(OpenDialog.FileName, FileMode.Create)
 
-                    Dim StreamFormatter As New BinaryFormatter
+                        Dim StreamFormatter As New BinaryFormatter
 
-                    StreamFormatter.Serialize(StreamFile, FTLeague)
-                    StreamFile.Close()
+                        StreamFormatter.Serialize(StreamFile, FTLeague)
+                    End Using
 
                     MessageBox.Show("League file created successfully.", My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 
