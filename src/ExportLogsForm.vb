@@ -1,5 +1,5 @@
+Imports System.Globalization
 Imports System.IO
-Imports System.Threading
 
 Public Class ExportLogsForm
 
@@ -8,18 +8,18 @@ Public Class ExportLogsForm
         ' CustomFormat; if one changes without the other, ParseExact throws. The file looked for
         ' is under Logs in DataFileDirectory, named yyyyMMdd, "_", machine name, then
         ' DataFileExtension.
-        If File.Exists(Path.Combine(DataFileDirectory, "Logs\" & Format(Date.ParseExact(DateComboBox.Text, "dd/MM/yyyy", Thread.CurrentThread.CurrentCulture), "yyyyMMdd") & "_" & My.Computer.Name & My.Resources.DataFileExtension)) Then
+        If File.Exists(Path.Combine(DataFileDirectory, "Logs\" & Format(Date.ParseExact(DateComboBox.Text, "dd/MM/yyyy", CultureInfo.InvariantCulture), "yyyyMMdd") & "_" & My.Computer.Name & My.Resources.DataFileExtension)) Then
             Dim SaveFileDialog As New SaveFileDialog()
             SaveFileDialog.Title = "LanmeRel"
             ' The suggested name is the source file name with "LOG_" in front.
-            SaveFileDialog.FileName = "LOG_" & Format(Date.ParseExact(DateComboBox.Text, "dd/MM/yyyy", Thread.CurrentThread.CurrentCulture), "yyyyMMdd") & "_" & My.Computer.Name & My.Resources.DataFileExtension
+            SaveFileDialog.FileName = "LOG_" & Format(Date.ParseExact(DateComboBox.Text, "dd/MM/yyyy", CultureInfo.InvariantCulture), "yyyyMMdd") & "_" & My.Computer.Name & My.Resources.DataFileExtension
             SaveFileDialog.DefaultExt = My.Resources.DataFileExtension
             SaveFileDialog.Filter = String.Format("LanmeRel Data Files|*{0}", My.Resources.DataFileExtension)
             With SaveFileDialog
                 If .ShowDialog() = DialogResult.OK Then
                     Try
                         ' This rebuilds the path checked above, so the two must stay in step.
-                        My.Computer.FileSystem.CopyFile(Path.Combine(DataFileDirectory, "Logs\" & Format(Date.ParseExact(DateComboBox.Text, "dd/MM/yyyy", Thread.CurrentThread.CurrentCulture), "yyyyMMdd") & "_" & My.Computer.Name & My.Resources.DataFileExtension), .FileName)
+                        My.Computer.FileSystem.CopyFile(Path.Combine(DataFileDirectory, "Logs\" & Format(Date.ParseExact(DateComboBox.Text, "dd/MM/yyyy", CultureInfo.InvariantCulture), "yyyyMMdd") & "_" & My.Computer.Name & My.Resources.DataFileExtension), .FileName, True)
                         MessageBox.Show("Log file exported successfully.", My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
                     Catch ex As Exception
                         ' Failures are logged and shown, and the form stays open so another date
@@ -29,6 +29,7 @@ Public Class ExportLogsForm
                     End Try
                 End If
             End With
+            SaveFileDialog.Dispose()
         Else
             MessageBox.Show(String.Format("Log file not found for {0}{1}Please select a different date.", DateComboBox.Text, vbNewLine), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         End If
