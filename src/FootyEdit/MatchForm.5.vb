@@ -90,6 +90,7 @@ Partial Public Class MatchForm
     Private Sub DataTagImportButton_Click(sender As Object, e As EventArgs) Handles DataTagImportButton.Click
         Dim OFD As New OpenFileDialog() With {.DefaultExt = My.Resources.DataTagFileExtension, .Filter = String.Format("CSV Files|*{0}", My.Resources.Resources.DataTagFileExtension)}
         If OFD.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Dim Imported As Boolean = False
             Try
                 Using sr As New StreamReader(OFD.FileName)
                     ' The first line is the header written by export and is skipped. A file with
@@ -99,7 +100,7 @@ Partial Public Class MatchForm
                         ' Fields are read by position and must follow the export order: quarter,
                         ' name, start, end, pre-buffer, post-buffer. A row with fewer than six
                         ' fields throws and ends the import.
-                        Dim r = Split(sr.ReadLine, ",")
+                        Dim r = SplitCsvLine(sr.ReadLine)
                         ' Any ID in the file is ignored. Each row gets the next GlobalMatch.TagID,
                         ' and the counter goes up once per row, so imported tags cannot reuse an
                         ' existing ID.
@@ -110,6 +111,7 @@ Partial Public Class MatchForm
                         GlobalMatch.TagID += 1
                     Loop
                 End Using
+                Imported = True
             Catch ex As Exception
                 LogMessage(LogMessageType.DataTagImportError, ex.Message)
                 MessageBox.Show(String.Format("Error: Unable to import selected DataTag CSV.{0}{1}", vbNewLine, ex.Message), My.Resources.Resources.MessageBoxCAption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
@@ -117,9 +119,27 @@ Partial Public Class MatchForm
             ' This runs whether or not the import failed, so rows added before an error still
             ' appear in the list.
             FillDataTags()
-            MessageBox.Show("DataTag CSV imported successfully.", My.Resources.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            If Imported Then MessageBox.Show("DataTag CSV imported successfully.", My.Resources.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         End If
     End Sub
+
+    ''' <summary>
+    ''' Splits one exported row; a field in double quotes may hold commas and doubled quotes.
+    ''' </summary>
+    Private Function SplitCsvLine(ByVal line As String) As String()
+        Using parser As New FileIO.TextFieldParser(New StringReader(line)) With {.Delimiters = {","}, .TrimWhiteSpace = False}
+            Return parser.ReadFields()
+        End Using
+    End Function
+
+    ''' <summary>
+    ''' Quotes a name that holds a comma or a quote, doubling its quotes; other names are written
+    ''' as they are.
+    ''' </summary>
+    Private Function CsvField(ByVal text As String) As String
+        If text.Contains(",") Or text.Contains("""") Then Return """" & text.Replace("""", """""") & """"
+        Return text
+    End Function
 
     Private Sub DataTagExportButton_Click(sender As Object, e As EventArgs) Handles DataTagExportButton.Click
         If DataTagListView.CheckedItems.Count = 0 Then
@@ -139,7 +159,7 @@ Partial Public Class MatchForm
                     For i = 0 To DataTagListView.CheckedItems.Count - 1
                         ' Times and buffers go through CalcSeconds, so the file holds the
                         ' converted values that import assigns directly to the tag.
-                        sw.WriteLine(DataTagListView.CheckedItems.Item(i).SubItems(DataTagQuarterColumn.Index).Text & "," & DataTagListView.CheckedItems.Item(i).SubItems(DataTagNameColumn.Index).Text & "," & CalcSeconds(DataTagListView.CheckedItems.Item(i).SubItems(DataTagStartTimeColumn.Index).Text) & _
+                        sw.WriteLine(DataTagListView.CheckedItems.Item(i).SubItems(DataTagQuarterColumn.Index).Text & "," & CsvField(DataTagListView.CheckedItems.Item(i).SubItems(DataTagNameColumn.Index).Text) & "," & CalcSeconds(DataTagListView.CheckedItems.Item(i).SubItems(DataTagStartTimeColumn.Index).Text) & _
                                      "," & CalcSeconds(DataTagListView.CheckedItems.Item(i).SubItems(DataTagEndTimeColumn.Index).Text) & "," & CalcSeconds(DataTagListView.CheckedItems.Item(i).SubItems(DataTagPreBufferColumn.Index).Text) & "," & CalcSeconds(DataTagListView.CheckedItems.Item(i).SubItems(DataTagPostBufferColumn.Index).Text))
                     Next
                 End Using
@@ -154,11 +174,12 @@ Partial Public Class MatchForm
         ' Video tags use the same CSV extension and the DataTag type as data tags.
         Dim OFD As New OpenFileDialog() With {.DefaultExt = My.Resources.DataTagFileExtension, .Filter = String.Format("CSV Files|*{0}", My.Resources.Resources.DataTagFileExtension)}
         If OFD.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Dim Imported As Boolean = False
             Try
                 Using sr As New StreamReader(OFD.FileName)
                     sr.ReadLine()
                     Do While sr.Peek <> -1
-                        Dim r = Split(sr.ReadLine, ",")
+                        Dim r = SplitCsvLine(sr.ReadLine)
                         Dim newtag As New DataTag With {.MatchID = GlobalMatch.TagID, .Name = r(1), .StartTime = r(2), .EndTime = r(3), .PreBuffer = r(4), .PostBuffer = r(5)}
                         ' Imported rows go to VideoTags but draw from the same TagID counter as
                         ' data tags, so IDs stay unique across both lists.
@@ -166,12 +187,13 @@ Partial Public Class MatchForm
                         GlobalMatch.TagID += 1
                     Loop
                 End Using
+                Imported = True
             Catch ex As Exception
                 LogMessage(LogMessageType.VideoTagImportError, ex.Message)
                 MessageBox.Show(String.Format("Error: Unable to import selected VideoTag CSV.{0}{1}", vbNewLine, ex.Message), My.Resources.Resources.MessageBoxCAption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
             FillVideoTags()
-            MessageBox.Show("VideoTag CSV imported successfully.", My.Resources.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
+            If Imported Then MessageBox.Show("VideoTag CSV imported successfully.", My.Resources.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
         End If
     End Sub
 
@@ -188,7 +210,7 @@ Partial Public Class MatchForm
                     sw.WriteLine("Quarter,Name,StartTime,EndTime,PreBuffer,PostBuffer")
                     Dim i As Integer
                     For i = 0 To VideoTagListView.CheckedItems.Count - 1
-                        sw.WriteLine(VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagQuarterColumn.Index).Text & "," & VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagNameColumn.Index).Text & "," & CalcSeconds(VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagStartTimeColumn.Index).Text) & _
+                        sw.WriteLine(VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagQuarterColumn.Index).Text & "," & CsvField(VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagNameColumn.Index).Text) & "," & CalcSeconds(VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagStartTimeColumn.Index).Text) & _
                                      "," & CalcSeconds(VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagEndTimeColumn.Index).Text) & "," & CalcSeconds(VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagPreBufferColumn.Index).Text) & "," & CalcSeconds(VideoTagListView.CheckedItems.Item(i).SubItems(VideoTagPostBufferColumn.Index).Text))
                     Next
                 End Using
