@@ -98,6 +98,10 @@ Public Class ProcessingForm
 
     Private Sub _worker_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs)
         ' ShowDialog returns the DialogResult that DoWork set.
+        If e.Error IsNot Nothing Then
+            MessageBox.Show(e.Error.Message, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            DialogResult = Windows.Forms.DialogResult.Cancel
+        End If
         Me.Close()
     End Sub
 
@@ -147,7 +151,8 @@ Public Class ProcessingForm
             ' Drops the trailing " ++ " (4 characters) left after the last Trim.
             If quarter.ActionString <> "" Then quarter.ActionString = quarter.ActionString.Remove(quarter.ActionString.Length - 4)
             ' The .avs extension is what lets ffmpeg read the script through AviSynth.
-            Dim scriptFile As String = Path.GetTempFileName & ".avs"
+            Dim scriptBase As String = Path.GetTempFileName
+            Dim scriptFile As String = scriptBase & ".avs"
             Dim scriptWriter As StreamWriter = New StreamWriter(scriptFile)
             scriptWriter.WriteLine("LoadPlugin(""" & ffms2 & """)")
             scriptWriter.WriteLine("Import(""" & ffms2AVSI & """)")
@@ -157,21 +162,30 @@ Public Class ProcessingForm
             scriptWriter.Close()
 
             ' From here on, VideoLocation refers to the cut output rather than the original video.
-            quarter.VideoLocation = Path.GetTempFileName & ".mp4"
+            Dim videoBase As String = Path.GetTempFileName
+            quarter.VideoLocation = videoBase & ".mp4"
 
             Dim p1 As New ProcessStartInfo
             p1.FileName = ffmpegFile
             ' -y overwrites without prompting, since a hidden process could not answer a prompt.
             p1.Arguments = "-i """ & scriptFile & """ -vcodec libxvid -qscale 3 -y """ & quarter.VideoLocation & """"
             p1.WindowStyle = ProcessWindowStyle.Hidden
-            Dim process1 As Process = Process.Start(p1)
-            process1.WaitForExit()
+            Dim exitCode As Integer
+            Using process1 As Process = Process.Start(p1)
+                process1.WaitForExit()
+                exitCode = process1.ExitCode
+            End Using
             Try
                 ' A script that cannot be deleted does not stop the quarter from counting as
                 ' processed.
                 File.Delete(scriptFile)
+                File.Delete(scriptBase)
+                File.Delete(videoBase)
             Catch
             End Try
+            If exitCode <> 0 Then
+                Throw New InvalidOperationException("ffmpeg could not create " & quarter.VideoLocation & " (exit code " & exitCode & ").")
+            End If
             _quarterCount += 1
         End If
     End Sub
