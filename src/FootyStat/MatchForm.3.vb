@@ -26,9 +26,8 @@ Partial Public Class MatchForm
         tlp.Margin = New Padding(0)
         tlp.Dock = DockStyle.Fill
 
-        ' The loop bound is inclusive, so this adds columns + 1 column styles and columns + 1 row
-        ' styles, all at equal percent.
-        For i As Integer = 0 To columns
+        ' The loop adds one column style and one row style per column, all at equal percent.
+        For i As Integer = 0 To columns - 1
             tlp.ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
             tlp.RowStyles.Add(New RowStyle(SizeType.Percent, 100))
         Next
@@ -56,9 +55,9 @@ Partial Public Class MatchForm
             AddHandler statButton(i).MouseMove, AddressOf statButton_MouseMove
             AddHandler statButton(i).MouseLeave, AddressOf statButton_MouseLeave
 
-            ' A row wraps only after columns + 1 buttons. This lines up with the columns + 1
-            ' column styles added above.
-            If currentColumn = (columns + 1) Then
+            ' A row wraps after columns buttons. This lines up with the column styles added
+            ' above.
+            If currentColumn = columns Then
                 currentColumn = 0
                 currentRow += 1
             End If
