@@ -220,7 +220,7 @@ Partial Public Class MatchForm
                 Next
 
             Catch ex As Exception
-
+                Throw
             End Try
         End If
     End Sub
@@ -473,7 +473,7 @@ Partial Public Class MatchForm
                 Next
 
             Catch ex As Exception
-
+                Throw
             End Try
         End If
     End Sub
