@@ -143,7 +143,7 @@ Partial Public Class SettingsForm
         ' Button2, Cancel, is the default so that a stray Enter does not delete.
         If MessageBox.Show("Are you sure you want to delete this statistic?", My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
             GlobalSettings.FootyStat.StatCollection.RemoveAt(_selectedStat)
-            ReDim Preserve _statButton(_statButton.Length - 1)
+            ReDim Preserve _statButton(_statButton.Length - 2)
             ' Keeps each remaining statistic's ID equal to its new index. For example, deleting
             ' index 2 of five statistics turns the IDs 3 and 4 into 2 and 3.
             For counter As Integer = _selectedStat To GlobalSettings.FootyStat.StatCollection.Count - 1 Step 1
