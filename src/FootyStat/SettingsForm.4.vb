@@ -293,6 +293,7 @@ Partial Public Class SettingsForm
     Private Sub CompareGridListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CompareGridListView.SelectedIndexChanged
         If CompareGridListView.SelectedItems.Count = 1 Then
             _selectedColumn = CompareGridListView.SelectedItems(0).Index
+            _compareGridAdding = False
             ' Loading the Type text triggers the type handler, which refills the Statistic list
             ' before the Statistic text is set.
             With GlobalSettings.FootyStat.StatGridCompareColumns(_selectedColumn)
@@ -352,6 +353,7 @@ Partial Public Class SettingsForm
     ''' </summary>
     Private Sub CompareGridAddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompareGridAddButton.Click
         _selectedColumn = -1
+        _compareGridAdding = True
         ClearCompareGridEdit()
         CompareGridGroupBox.Enabled = True
         CompareGridDeleteButton.Enabled = False

@@ -8,7 +8,16 @@ Partial Public Class SettingsForm
     ' Class Variables
     '''''''''''''''''''''''''''''''''''''''''''''''''''''
 
+    ' True while that grid's editor is adding a new column rather than editing a row, since the
+    ' other grids' row selections also set _selectedColumn.
+    Private _compareGridAdding As Boolean
+    Private _teamGridAdding As Boolean
+    Private _percenterGridAdding As Boolean
+
     Private Sub CompareGridApplyButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CompareGridApplyButton.Click
+        If _compareGridAdding Then
+            _selectedColumn = -1
+        End If
         ' _selectedColumn is one field shared by all three grids. -1 means the editor is adding a
         ' new column. Any other value is the row being edited, and it is the same index in the
         ' settings list and in the list view.
@@ -50,6 +59,7 @@ Partial Public Class SettingsForm
     Private Sub TeamGridListView_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TeamGridListView.SelectedIndexChanged
         If TeamGridListView.SelectedItems.Count = 1 Then
             _selectedColumn = TeamGridListView.SelectedItems(0).Index
+            _teamGridAdding = False
             TeamGridHeadingTextBox.Text = GlobalSettings.FootyStat.StatGridTeamColumns.Item(_selectedColumn).Heading
             ' Type is set before Statistic. A type selection change clears and refills the
             ' statistic list, which would wipe a statistic set earlier.
@@ -114,6 +124,7 @@ Partial Public Class SettingsForm
     ''' </summary>
     Private Sub TeamGridAddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TeamGridAddButton.Click
         _selectedColumn = -1
+        _teamGridAdding = True
         ClearTeamGridEdit()
         TeamGridGroupBox.Enabled = True
         TeamGridDeleteButton.Enabled = False
@@ -209,6 +220,9 @@ Partial Public Class SettingsForm
     End Sub
 
     Private Sub TeamGridApplyButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TeamGridApplyButton.Click
+        If _teamGridAdding Then
+            _selectedColumn = -1
+        End If
         If _selectedColumn = -1 Then
             ' The settings entry and the list row are added together, so the new column sits at
             ' the same index in both.
@@ -252,6 +266,7 @@ Partial Public Class SettingsForm
             ' Same pattern as the team grid. _selectedColumn now refers to a row of the percenter
             ' grid.
             _selectedColumn = PercenterGridListView.SelectedItems(0).Index
+            _percenterGridAdding = False
             PercenterGridHeadingTextBox.Text = GlobalSettings.FootyStat.StatGridPercenterColumns.Item(_selectedColumn).Heading
             PercenterGridTypeComboBox.Text = GlobalSettings.FootyStat.StatGridPercenterColumns.Item(_selectedColumn).Type
             PercenterGridStatisticComboBox.Text = GlobalSettings.FootyStat.StatGridPercenterColumns.Item(_selectedColumn).Statistic
@@ -300,6 +315,7 @@ Partial Public Class SettingsForm
 
     Private Sub PercenterGridAddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PercenterGridAddButton.Click
         _selectedColumn = -1
+        _percenterGridAdding = True
         ClearPercenterGridEdit()
         PercenterGridGroupBox.Enabled = True
         PercenterGridDeleteButton.Enabled = False
@@ -381,6 +397,9 @@ Partial Public Class SettingsForm
     End Sub
 
     Private Sub PercenterGridApplyButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PercenterGridApplyButton.Click
+        If _percenterGridAdding Then
+            _selectedColumn = -1
+        End If
         If _selectedColumn = -1 Then
             GlobalSettings.FootyStat.StatGridPercenterColumns.Add(New StatColumn(CInt(If(PercenterGridTypeComboBox.Text = "Statistic", PercenterGridStatisticComboBox.SelectedIndex, 100)), PercenterGridHeadingTextBox.Text, PercenterGridTypeComboBox.Text, PercenterGridStatisticComboBox.Text, PercenterGridBackColourPanel.BackColor, PercenterGridForeColourPanel.BackColor))
             PercenterGridListView.Items.Add(New ListViewItem(New String() {PercenterGridHeadingTextBox.Text, PercenterGridTypeComboBox.Text, PercenterGridStatisticComboBox.Text}) With {.BackColor = PercenterGridBackColourPanel.BackColor, .ForeColor = PercenterGridForeColourPanel.BackColor})
