@@ -26,7 +26,7 @@ Namespace Global.Microsoft.Reporting.WinForms
         Friend Viewer As ReportViewer
 
         Public Sub Refresh()
-            If Viewer IsNot Nothing Then Viewer.Refresh()
+            If Viewer IsNot Nothing Then Viewer.RefreshReport()
         End Sub
     End Class
 
@@ -53,7 +53,7 @@ Namespace Global.Microsoft.Reporting.WinForms
         End Sub
 
         ''' <summary>Shows a table of rows for every data source.</summary>
-        Public Overrides Sub Refresh()
+        Public Sub RefreshReport()
             Clear()
             _caption.Text = LocalReport.DisplayName
             For Each source In LocalReport.DataSources
@@ -64,7 +64,7 @@ Namespace Global.Microsoft.Reporting.WinForms
                 _panel.Controls.Add(grid)
                 Tables.Add(grid)
             Next
-            MyBase.Refresh()
+            Refresh()
         End Sub
 
         Public Sub Clear()

@@ -69,7 +69,7 @@ Public Class DetailedMatchReportForm
             'refresh the report
             MainReport.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
             MainReport.LocalReport.DisplayName = "Detailed Match Report - LanmeRel"
-            MainReport.Refresh()
+            MainReport.RefreshReport()
 
         Catch e As Exception
             ' Errors are logged and not rethrown, so a failed refresh leaves the viewer with
