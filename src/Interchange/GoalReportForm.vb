@@ -47,7 +47,7 @@ Public Class GoalReportForm
         Dim goalPlayers As List(Of FTLibrary.MatchPlayerExtended)
 
         ' Any failure leaves the binding sources as they were, so the viewer shows no new data.
-        ' The only trace is the log entry.
+        ' The failure is logged and the user is told the report could not be produced.
         Try
 
             '=== Spin through roster players and generate goal summary report ===
@@ -203,11 +203,12 @@ Public Class GoalReportForm
             MainReport.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
             '=== Sets the display name for the local report ===
             MainReport.LocalReport.DisplayName = "Goal Report - LanmeRel"
-            MainReport.Refresh()
+            MainReport.RefreshReport()
 
         Catch ex As Exception
             ' Only the exception message is kept, so the stack trace and exception type are lost.
             LogMessage(251, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub  'CreateReport
