@@ -246,7 +246,7 @@ Partial Class MatchForm
                     HomePositionLayoutPanel.RowStyles.Add(New RowStyle(SizeType.Percent, 100.0F))
                 Next
             ElseIf HomePositionLayoutPanel.RowStyles.Count > HomePositionLayoutPanel.RowCount Then
-                For count = HomePositionLayoutPanel.RowCount To HomePositionLayoutPanel.RowStyles.Count + 1 Step -1
+                For count = HomePositionLayoutPanel.RowStyles.Count - 1 To HomePositionLayoutPanel.RowCount Step -1
                     HomePositionLayoutPanel.RowStyles.RemoveAt(count)
                 Next
             End If
@@ -548,7 +548,7 @@ Partial Class MatchForm
                     ' Lower IDs fill column 0 and the rest fill column 1 from row 0; with 8
                     ' players, IDs 0 to 3 sit in column 0 rows 0 to 3, and IDs 4 to 7 in column 1
                     ' rows 0 to 3 (ID minus Ceiling(8 / 2)).
-                    If player.MatchID < ((GlobalMatch.AwayTeam.Players.Count - 1) / 2) Then
+                    If player.MatchID < (GlobalMatch.AwayTeam.Players.Count / 2) Then
                         playerListLayout.Controls.Add(awayPlayerButton(player.MatchID), 0, player.MatchID)
                     Else
                         playerListLayout.Controls.Add(awayPlayerButton(player.MatchID), 1, player.MatchID - CInt(Math.Ceiling(GlobalMatch.AwayTeam.Players.Count / 2)))
