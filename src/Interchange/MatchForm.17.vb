@@ -433,7 +433,7 @@ Partial Public Class MatchForm
                         ' the active list, stacked from the bottom of the bench panel; other bench
                         ' players go to the inactive list, stacked from the top; players matching
                         ' neither test are not moved here.
-                        If player.Status = 2 Or (player.Status = 1 And player.InjuryStatus = 2 Or player.InjuryStatus = 3) Then
+                        If player.Status = 2 Or (player.Status = 1 And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
 
                             activePlayers.Add(player)
 
