@@ -117,22 +117,22 @@ Partial Public Class MatchForm
 
 	Private Sub HomePlayerPanelTextBox_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomePlayerPanelBenchTextBox.KeyUp, HomePlayerPanelAlertTextBox.KeyUp, HomePlayerPanelWarningTextBox.KeyUp
 		' MaskCompleted is True only when every required position of the box's mask is filled. The
-		' three Apply buttons follow the box that raised the key-up.
-		HomePlayerPanelApplyButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
-		HomePlayerPanelApplyQuarterButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
-		HomePlayerPanelApplyPlayerButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
+		' three Apply buttons are enabled only when all three boxes are complete.
+		HomePlayerPanelApplyButton.Enabled = HomePlayerPanelBenchTextBox.MaskCompleted And HomePlayerPanelAlertTextBox.MaskCompleted And HomePlayerPanelWarningTextBox.MaskCompleted
+		HomePlayerPanelApplyQuarterButton.Enabled = HomePlayerPanelApplyButton.Enabled
+		HomePlayerPanelApplyPlayerButton.Enabled = HomePlayerPanelApplyButton.Enabled
 	End Sub
 
 	Private Sub HomePositionPlayerPanelTextBox_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomePositionPlayerPanelBenchTextBox.KeyUp, HomePositionPlayerPanelAlertTextBox.KeyUp, HomePositionPlayerPanelWarningTextBox.KeyUp
-		HomePositionPlayerPanelApplyButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
-		HomePositionPlayerPanelApplyQuarterButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
-		HomePositionPlayerPanelApplyPlayerButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
+		HomePositionPlayerPanelApplyButton.Enabled = HomePositionPlayerPanelBenchTextBox.MaskCompleted And HomePositionPlayerPanelAlertTextBox.MaskCompleted And HomePositionPlayerPanelWarningTextBox.MaskCompleted
+		HomePositionPlayerPanelApplyQuarterButton.Enabled = HomePositionPlayerPanelApplyButton.Enabled
+		HomePositionPlayerPanelApplyPlayerButton.Enabled = HomePositionPlayerPanelApplyButton.Enabled
 	End Sub
 
 	Private Sub FieldPlayerPanelTextBox_KeyUp(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FieldPlayerPanelBenchTextBox.KeyUp, FieldPlayerPanelAlertTextBox.KeyUp, FieldPlayerPanelWarningTextBox.KeyUp
-		FieldPlayerPanelApplyButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
-		FieldPlayerPanelApplyQuarterButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
-		FieldPlayerPanelApplyPlayerButton.Enabled = CType(sender, MaskedTextBox).MaskCompleted
+		FieldPlayerPanelApplyButton.Enabled = FieldPlayerPanelBenchTextBox.MaskCompleted And FieldPlayerPanelAlertTextBox.MaskCompleted And FieldPlayerPanelWarningTextBox.MaskCompleted
+		FieldPlayerPanelApplyQuarterButton.Enabled = FieldPlayerPanelApplyButton.Enabled
+		FieldPlayerPanelApplyPlayerButton.Enabled = FieldPlayerPanelApplyButton.Enabled
 	End Sub
 
 	Private Sub PlayerPanelReportButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FieldPlayerPanelReportButton.Click, HomePositionPlayerPanelReportButton.Click, HomePlayerPanelReportButton.Click
@@ -338,10 +338,10 @@ Partial Public Class MatchForm
 						' edge to the next one's top edge, with a 2 px gap at each end. If it is
 						' higher, the edges are swapped. On the same row both ends stay at the
 						' centres.
-						If homeFieldPlayerButton(_homeFieldSwitchList(i + 1)).Top > p1.Y Then
+						If homeFieldPlayerButton(_homeFieldSwitchList(i + 1)).Top > homeFieldPlayerButton(_homeFieldSwitchList(i)).Top Then
 							p1.Y = homeFieldPlayerButton(_homeFieldSwitchList(i)).Bottom + 2
 							p2.Y = homeFieldPlayerButton(_homeFieldSwitchList(i + 1)).Top - 2
-						ElseIf homeFieldPlayerButton(_homeFieldSwitchList(i + 1)).Top < p1.Y Then
+						ElseIf homeFieldPlayerButton(_homeFieldSwitchList(i + 1)).Top < homeFieldPlayerButton(_homeFieldSwitchList(i)).Top Then
 							p1.Y = homeFieldPlayerButton(_homeFieldSwitchList(i)).Top - 2
 							p2.Y = homeFieldPlayerButton(_homeFieldSwitchList(i + 1)).Bottom + 2
 						End If
@@ -372,6 +372,7 @@ Partial Public Class MatchForm
 
 						g.DrawLine(BlackPen, p1, p2)
 						BlackPen.Dispose()
+						g.Dispose()
 					Next
 				End If
 
