@@ -196,14 +196,14 @@ Partial Public Class MatchForm
                         ' is rounded to the nearest even integer when converted to Integer.
                         Dim pointA As New Point(awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Left + (awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Width / 2), awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Top + (awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Height / 2))
                         Dim pointB As New Point(awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Left + (awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Width / 2), awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Top + (awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Height / 2))
-                        ' When the next button's top is below this centre, the arrow runs from
-                        ' this button's bottom to the next one's top, 2 pixels clear. When it is
-                        ' above, the arrow runs the other way. Otherwise the centre points are
-                        ' kept.
-                        If awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Top > pointA.Y Then
+                        ' When the next button's top is below this button's top, the arrow runs
+                        ' from this button's bottom to the next one's top, 2 pixels clear. When it
+                        ' is above, the arrow runs the other way. On the same row the centre
+                        ' points are kept.
+                        If awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Top > awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Top Then
                             pointA.Y = awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Bottom + 2
                             pointB.Y = awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Top - 2
-                        ElseIf awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Top < pointA.Y Then
+                        ElseIf awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Top < awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Top Then
                             pointA.Y = awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Top - 2
                             pointB.Y = awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Bottom + 2
                         End If
@@ -230,6 +230,7 @@ Partial Public Class MatchForm
                         myPen.EndCap = LineCap.ArrowAnchor
                         egr.DrawLine(myPen, pointA, pointB)
                         myPen.Dispose()
+                        egr.Dispose()
                     Next
                 End If
             Catch ex As Exception
