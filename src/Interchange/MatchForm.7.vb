@@ -144,7 +144,7 @@ Partial Public Class MatchForm
                         AwayBenchListView.Items(awayPlayer.BenchListID).SubItems(AwayBenchCurrentColumn.Index).BackColor = Color.Cornsilk
 
                         If awayPlayer.IsMonitored Then
-                            AwayMonitorListView.Items(awayPlayer.MonitorListID).SubItems(AwayMonitorCurrentColumn.Index).BackColor = Color.White
+                            AwayMonitorListView.Items(awayPlayer.MonitorListID).SubItems(AwayMonitorCurrentColumn.Index).BackColor = Color.Cornsilk
                         End If
 
                     End If
@@ -360,13 +360,13 @@ Partial Public Class MatchForm
         ' show error message and exit sub when bench is full
         Dim benchSize As Integer = 0
 
-        ' Every non-starter is counted, including the clicked player if already on the bench. With
-        ' 12 on the bench, moving one of them to the field is also refused.
+        ' Every non-starter is counted, including the clicked player if already on the bench. The
+        ' limit applies only when a starter is moved to the bench.
         For Each benchPlayer As MatchPlayer In GlobalMatch.Team(_selectedContextType).Players
             If benchPlayer.Status > MatchPlayer.MatchPlayerStatus.Field Then benchSize += 1
         Next
 
-        If benchSize >= 12 Then
+        If benchSize >= 12 And GlobalMatch.Team(_selectedContextType).Players(_selectedContextID).Status = MatchPlayer.MatchPlayerStatus.Field Then
             MessageBox.Show(String.Format("Maximum bench players (12) reached for [{0}].{1}[{2}] cannot be moved.", GlobalMatch.Team(_selectedContextType).Name, vbCrLf, GlobalMatch.Team(_selectedContextType).Players(_selectedContextID).ToString), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             Exit Sub
         End If
