@@ -82,7 +82,7 @@ Public Class PlayerMatchReportForm
       ' Print layout makes the preview match the printed page.
       MainReport.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
       MainReport.LocalReport.DisplayName = "Player Match Report - LanmeRel"
-      MainReport.Refresh()
+      MainReport.RefreshReport()
     Catch _ex As Exception
       ' Any failure is logged with code 253 and not rethrown, so the form still opens with
       ' whatever was bound before the error.
