@@ -90,7 +90,7 @@ Public Class PositionReportForm
             MainReport.LocalReport.DisplayName = "Position Report - LanmeRel"
 
             'Forces the report to update and render
-            MainReport.Refresh()
+            MainReport.RefreshReport()
 
         Catch ex As Exception
 
