@@ -96,7 +96,7 @@ Public Class ProjectionsReportForm
             MainReport.LocalReport.DisplayName = "Projections Report - LanmeRel"
 
             ' Re-renders the report with the data sources just replaced.
-            MainReport.Refresh()
+            MainReport.RefreshReport()
 
         Catch ex As Exception
 
