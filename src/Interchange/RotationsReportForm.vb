@@ -103,11 +103,12 @@ Public Class RotationsReportForm
             Me.RotationsQ4ReportBindingSource.DataSource = q4RotList
             Me.MainReport.SetDisplayMode(DisplayMode.PrintLayout)
             Me.MainReport.LocalReport.DisplayName = "Rotations Report - LanmeRel"
-            Me.MainReport.Refresh()
+            Me.MainReport.RefreshReport()
         Catch ex As Exception
-            ' Any failure skips the remaining bindings and the refresh. Only the message is
-            ' logged.
+            ' Any failure skips the remaining bindings and the refresh. The message is logged and
+            ' shown.
             LogMessage(257, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 
