@@ -183,9 +183,9 @@ Public Class SeasonPlayerReportForm
                         End If
 
                         'Calculate lowest match time
-                        If currentPlayer.MatchTime < lowestMatchTime Or lowestMatchTime = 0 Then
-                            ' lowestMatchTime starts at 0 and 0 is read as "not set yet", so the
-                            ' first counted match always sets it.
+                        If currentPlayer.MatchTime < lowestMatchTime Or totalGames = 1 Then
+                            ' totalGames has already been counted for this match, so the first
+                            ' counted match always sets it.
                             lowestMatchTime = currentPlayer.MatchTime
                             lowestMatchMatchTime = currentMatch.MatchTime
                         End If
@@ -202,12 +202,20 @@ Public Class SeasonPlayerReportForm
                 For Each currentPlayer In currentMatch.AwayTeam.Players
                     'Check ID
                     If currentPlayer.ID = playerId Then
+                        'Create new report item for match
+                        Dim currentMatchReport As FTReports.PlayerSeasonMatchReport = New FTReports.PlayerSeasonMatchReport
+                        currentMatchReport.League = currentMatch.League
+                        currentMatchReport.Round = currentMatch.Round
+                        currentMatchReport.Opposition = currentMatch.HomeTeam.Name
+
                         'Session totals
                         totalGames += 1
                         totalRotations = totalRotations + CType(currentPlayer, FTLibrary.MatchPlayer).MatchRotations
 
                         'Add quarter data
                         For i As Integer = 1 To 4
+                            currentMatchReport.QuarterTime(i) = CType(currentPlayer.Quarter(i), FTLibrary.Quarter).Time
+                            currentMatchReport.MatchQuarterTime(i) = CType(currentMatch.Quarter(i), FTLibrary.Quarter).Time
                             totalQuarterTime(i - 1) = totalQuarterTime(i - 1) + CType(currentPlayer.Quarter(i), FTLibrary.Quarter).Time
                             quarterTime(i - 1) = quarterTime(i - 1) + CType(currentMatch.Quarter(i), FTLibrary.Quarter).Time
                         Next
@@ -219,13 +227,14 @@ Public Class SeasonPlayerReportForm
                         End If
 
                         'Calculate lowest match time
-                        If currentPlayer.MatchTime < lowestMatchTime Or lowestMatchTime = 0 Then
+                        If currentPlayer.MatchTime < lowestMatchTime Or totalGames = 1 Then
                             lowestMatchTime = currentPlayer.MatchTime
                             lowestMatchMatchTime = currentMatch.MatchTime
                         End If
-                        ' Only the first matching away player is counted. Unlike the home branch,
-                        ' no per-match report row is added here, so away games count toward the
-                        ' totals only.
+
+                        'Add to match list
+                        playerSeasonMatchReport.Add(currentMatchReport)
+                        ' Only the first matching away player is counted.
                         Exit For
                     End If
                 Next
