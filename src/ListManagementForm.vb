@@ -301,7 +301,7 @@ Public Class ListManagementForm
                 'Obtain selected team
                 selectedTeam = (From team In LoadLeague(AddExistingLeagueComboBox.Text).Teams Where team.Name = AddExistingTeamComboBox.Text Select team).Single
                 'Obtain selected player
-                selectedPlayer = (From player In selectedTeam.Players Where String.Format("{0}, {1}", player.LastName, player.FirstName) = AddExistingPlayerComboBox.Text Select player).Single
+                selectedPlayer = (From player In selectedTeam.Players Where String.Format("{0}, {1}", player.LastName, player.FirstName) = AddExistingPlayerComboBox.Text Select player).ElementAt(SameNameIndex(AddExistingPlayerComboBox))
                 'If no number is specified, set default number (100)
                 If AddExistingNumberTextBox.Text = "" Then
                     ' Only Number is changed on the chosen player. It keeps the ID it had in its
@@ -436,12 +436,21 @@ Public Class ListManagementForm
 
 #Region "Edit Existing Events"
 
+    ''' <summary>
+    ''' The player combos are sorted by "Last, First", so players sharing a name stand together.
+    ''' This counts those above the selected item, which picks the same-named player in team
+    ''' order.
+    ''' </summary>
+    Private Function SameNameIndex(ByVal combo As ComboBox) As Integer
+        Return combo.Items.Cast(Of String).Take(combo.SelectedIndex).Count(Function(item) item = combo.Text)
+    End Function
+
     Private Sub EditExistingPlayerComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditExistingPlayerComboBox.SelectedIndexChanged
-        ' An empty Text means no player is chosen. When two players share "Last, First", First
-        ' below loads the earlier one.
+        ' An empty Text means no player is chosen. Players sharing "Last, First" are told apart
+        ' by their order, so each can be loaded.
         If EditExistingPlayerComboBox.Text <> "" Then
             'Declare selected player
-            Dim selectedPlayer As Player = (From player In (From team In _manageLeague.Teams Where team.Name = _manageTeam Select team).Single.Players Where String.Format("{0}, {1}", player.LastName, player.FirstName) = EditExistingPlayerComboBox.Text Select player).First
+            Dim selectedPlayer As Player = (From player In (From team In _manageLeague.Teams Where team.Name = _manageTeam Select team).Single.Players Where String.Format("{0}, {1}", player.LastName, player.FirstName) = EditExistingPlayerComboBox.Text Select player).ElementAt(SameNameIndex(EditExistingPlayerComboBox))
             'If user does not specify a number, default number is loaded. This allows user to avoid having to enter 100 to specify a change
             If selectedPlayer.Number = "100" Then
                 ' This is the inverse of the "100" default on save. A stored "100" shows as a
@@ -535,7 +544,7 @@ PlayerReplaced:
             Case DialogResult.OK
                 'Got confirmation
                 'Find player
-                Dim deletePlayer As Player = (From player In _manageLeague.Teams.Find(AddressOf FindTeamPredicate).Players Where player.FirstName = EditExistingFirstNameTextBox.Text And player.LastName = EditExistingLastNameTextBox.Text Select player).Single
+                Dim deletePlayer As Player = (From player In _manageLeague.Teams.Find(AddressOf FindTeamPredicate).Players Where player.ID = EditExistingIDTextBox.Text Select player).First
                 'Delete player from team
                 _manageLeague.Teams.Find(AddressOf FindTeamPredicate).Players.Remove(deletePlayer)
                 'Declare update for LeagueUpdate list
@@ -615,13 +624,13 @@ PlayerReplaced:
         If saveFileDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
             Try
                 'Open filestream
-                Dim fileStream As New FileStream(saveFileDialog.FileName, FileMode.Create)
-                ' BinaryFormatter needs League and every object reachable from it to be marked
-                ' Serializable.
-                Dim binaryFormatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                'Serializes file
-                binaryFormatter.Serialize(fileStream, _manageLeague)
-                fileStream.Close()
+                Using fileStream As New FileStream(saveFileDialog.FileName, FileMode.Create)
+                    ' BinaryFormatter needs League and every object reachable from it to be marked
+                    ' Serializable.
+                    Dim binaryFormatter As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                    'Serializes file
+                    binaryFormatter.Serialize(fileStream, _manageLeague)
+                End Using
             Catch ex As Exception
                 LogMessage(33, ex.Message)
                 MessageBox.Show(String.Format("Error: Unable to export league file.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
