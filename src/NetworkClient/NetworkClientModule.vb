@@ -99,6 +99,9 @@ Module NetworkClientModule
             End SyncLock
 
         Catch ex As Exception
+            If _clientSocket IsNot Nothing Then
+                _clientSocket.Close()
+            End If
             SetToNothing()
             If isReconnect = True Then
                 If Application.OpenForms("ReconnectForm") IsNot Nothing Then
@@ -126,6 +129,7 @@ Module NetworkClientModule
                 MessageBox.Show("Error: Unable to connect to server." & vbNewLine & "5004: " & ex.Message, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
                 DisconnectFromServer(False)
+                Exit Sub
             End Try
 
             Try
@@ -140,6 +144,7 @@ Module NetworkClientModule
                 MessageBox.Show("Error: Unable to connect to server." & vbNewLine & "5005: " & ex.Message, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
                 DisconnectFromServer(False)
+                Exit Sub
             End Try
 
 
@@ -154,6 +159,7 @@ Module NetworkClientModule
                 MessageBox.Show("Error: Unable to connect to server." & vbNewLine & "5006: " & ex.Message, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
                 DisconnectFromServer(False)
+                Exit Sub
             End Try
 
 
@@ -175,6 +181,7 @@ Module NetworkClientModule
                 MessageBox.Show("Error: Unable to connect to server." & vbNewLine & "5007: " & ex.Message, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
                 DisconnectFromServer(False)
+                Exit Sub
             End Try
 
 
@@ -262,10 +269,10 @@ Module NetworkClientModule
 
                 'This error will surface when you close the connection and then
                 'try to re-open it.
-                If ex.Message.Contains("Conversion from string") = True Or _
-                    ex.Message.Contains("An established connection was aborted by the software in your host machine") = True Or _
-                    ex.Message.Contains("The operation is not allowed on non-connected sockets") = True Or _
-                    ex.Message.Contains("Object reference not set to an instance of an object") = True Then
+                If TypeOf ex Is InvalidCastException Or _
+                    TypeOf ex Is IOException Or _
+                    TypeOf ex Is InvalidOperationException Or _
+                    TypeOf ex Is NullReferenceException Then
                     _endThread = True
                 End If
             End Try

@@ -476,7 +476,7 @@ Module NetworkServerModule
                     End Select
                 Catch ex As Exception
                     LogModule.LogMessage(LogMessageType.ClientHandleMessage, ex.Message)
-                    If ex.Message.Contains("An established connection was aborted by the software in your host machine") Or ex.Message.Contains("The operation is not allowed on non-connected sockets") Or ex.Message.Contains("Unable to read data from the transport connection") Or ex.Message.Contains("Conversion from string") Then
+                    If TypeOf ex Is IOException Or TypeOf ex Is InvalidOperationException Or TypeOf ex Is InvalidCastException Then
                         ' Remove the client from the client table
                         _endThread = True
                     End If
