@@ -111,8 +111,13 @@ Module NetworkModule
         Else
             Try
                 Dim i As Integer = 0
+                Dim addresses As System.Net.IPAddress() = Dns.GetHostAddresses(My.Computer.Name)
                 Do
-                    IPAddress = Dns.GetHostAddresses(My.Computer.Name)(i).ToString
+                    If i >= addresses.Length Then
+                        IPAddress = ""
+                        Exit Do
+                    End If
+                    IPAddress = addresses(i).ToString
                     If IPAddress.IndexOf(":") >= 0 Then
                         i += 1
                     Else
