@@ -12,6 +12,11 @@ Public Class PlayerSettingsForm
     ''' </summary>
     Private _tempPlayer As MatchPlayerSettings
 
+    ''' <summary>
+    ''' True while the select player layout height is applied.
+    ''' </summary>
+    Private _selectLayoutApplied As Boolean
+
 #Region "Load Default Data"
     ''' <summary>
     ''' Loads all the select player info.
@@ -29,8 +34,11 @@ Public Class PlayerSettingsForm
         SelectPlayerPlayerComboBox.Items.Add("Select league")
 
         'change panel layout
-        Me.Height -= 28
-        Me.OkButton.Top -= 28
+        If Not _selectLayoutApplied Then
+            Me.Height -= 28
+            Me.OkButton.Top -= 28
+            _selectLayoutApplied = True
+        End If
     End Sub
 
     ''' <summary>
@@ -186,6 +194,7 @@ Public Class PlayerSettingsForm
         'change panel layout
         Me.Height += 28
         Me.OkButton.Top += 28
+        _selectLayoutApplied = False
     End Sub
 
 
@@ -410,10 +419,11 @@ Public Class PlayerSettingsForm
                 'Code for importing settings file.
                 Try
                     'read in state
-                    Dim f As New FileStream(.FileName, FileMode.Open)
-                    Dim b As New BinaryFormatter
-                    Dim psList As List(Of MatchPlayerSettings) = CType(b.Deserialize(f), List(Of MatchPlayerSettings))
-                    f.Close()
+                    Dim psList As List(Of MatchPlayerSettings)
+                    Using f As New FileStream(.FileName, FileMode.Open)
+                        Dim b As New BinaryFormatter
+                        psList = CType(b.Deserialize(f), List(Of MatchPlayerSettings))
+                    End Using
                     'update settings
                     PlayerSettings = psList
                     'resave to make sure settings files are updated.
@@ -443,10 +453,10 @@ Public Class PlayerSettingsForm
                 'Code for exporting settings file.
                 Try
                     'write out team/player/tag settings
-                    Dim f As New FileStream(.FileName, FileMode.Create)
-                    Dim b As New BinaryFormatter
-                    b.Serialize(f, PlayerSettings)
-                    f.Close()
+                    Using f As New FileStream(.FileName, FileMode.Create)
+                        Dim b As New BinaryFormatter
+                        b.Serialize(f, PlayerSettings)
+                    End Using
                 Catch ex As Exception
                     LogModule.LogMessage(44, ex.Message)
                     MessageBox.Show(String.Format("Error: Unable to export player settings.{0}{1}", vbNewLine, ex.Message),
