@@ -29,6 +29,7 @@ Module SaveModule
             Dim FTbf As New BinaryFormatter
             FTbf.Serialize(stream, GlobalCertificate)
         Catch ex As Exception
+            LogMessage(LogMessageType.ErrorCertificateSaveFailed, ex.Message)
         End Try
 
         stream.Close()
@@ -79,6 +80,7 @@ Module SaveModule
             Dim FTbf As New BinaryFormatter
             FTbf.Serialize(stream, GlobalSettings)
         Catch ex As Exception
+            LogMessage(LogMessageType.ErrorSettingsSaveFailed, ex.Message)
         End Try
 
         stream.Close()
@@ -108,6 +110,7 @@ Module SaveModule
             Dim FTbf As New BinaryFormatter
             FTbf.Serialize(stream, PlayerSettings)
         Catch ex As Exception
+            LogMessage(LogMessageType.ErrorPlayerSettingsSaveFailed, ex.Message)
         End Try
 
         stream.Close()
