@@ -105,7 +105,7 @@ Public Class SelectPlayersForm
             HomeListView.Items.Add(listItem)
         Next
         ' Checks come from the players already stored on the match, matched by ID. A refill after
-        ' sorting therefore shows the stored selection.
+        ' sorting is followed by restoring the ticks made on this form.
         For Each matchPlayer As MatchPlayer In GlobalMatch.HomeTeam.Players
             For i As Integer = 0 To HomeListView.Items.Count - 1
                 If HomeListView.Items.Item(i).Tag = matchPlayer.ID Then
@@ -149,7 +149,14 @@ Public Class SelectPlayersForm
             Case 1
                 _homePlayers.Sort()
         End Select
+        Dim checkedIDs As New List(Of Object)
+        For Each item As ListViewItem In HomeListView.CheckedItems
+            checkedIDs.Add(item.Tag)
+        Next
         FillHomePlayers()
+        For Each item As ListViewItem In HomeListView.Items
+            item.Checked = checkedIDs.Contains(item.Tag)
+        Next
     End Sub
 
     Private Sub HomeListView_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles HomeListView.ItemChecked
@@ -194,7 +201,14 @@ Public Class SelectPlayersForm
             Case 1
                 _awayPlayers.Sort()
         End Select
+        Dim checkedIDs As New List(Of Object)
+        For Each item As ListViewItem In AwayListView.CheckedItems
+            checkedIDs.Add(item.Tag)
+        Next
         FillAwayPlayers()
+        For Each item As ListViewItem In AwayListView.Items
+            item.Checked = checkedIDs.Contains(item.Tag)
+        Next
     End Sub
 
     Private Sub AwayListView_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles AwayListView.ItemChecked
@@ -228,9 +242,9 @@ Public Class SelectPlayersForm
 
 #Region "Ok Check"
     Sub OkCheck()
-        ' At least one home player is required. Away players are also required unless the away
-        ' list is hidden, as it is when the opposition is not recorded.
-        If HomeListView.CheckedItems.Count > 0 And (AwayListView.CheckedItems.Count > 0 Or AwayListView.Visible = False) Then
+        ' At least one home player is required. Away players are also required unless the
+        ' opposition is not recorded.
+        If HomeListView.CheckedItems.Count > 0 And (AwayListView.CheckedItems.Count > 0 Or Not (GlobalMatch.RecordOppositionStatistics Or GlobalMatch.RecordOppositionInterchange)) Then
             OkButton.Enabled = True
         Else
             OkButton.Enabled = False
