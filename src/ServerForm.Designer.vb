@@ -89,7 +89,7 @@ Partial Class ServerForm
         '
         Me.PortUpDown.Font = New System.Drawing.Font("Segoe UI", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.PortUpDown.Location = New System.Drawing.Point(115, 60)
-        Me.PortUpDown.Maximum = New Decimal(New Integer() {99999, 0, 0, 0})
+        Me.PortUpDown.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.PortUpDown.Minimum = New Decimal(New Integer() {80, 0, 0, 0})
         Me.PortUpDown.Name = "PortUpDown"
         Me.PortUpDown.Size = New System.Drawing.Size(60, 22)

@@ -1,6 +1,6 @@
 Public Class ServerForm
     ''' <summary>
-    ''' NumericUpDown throws if the stored port is outside the designer range of 80 to 99999, so
+    ''' NumericUpDown throws if the stored port is outside the designer range of 80 to 65535, so
     ''' saved values must stay within it.
     ''' </summary>
     Private Sub ServerForm_Load(sender As System.Object, e As System.EventArgs) Handles MyBase.Load
