@@ -132,9 +132,15 @@ Public NotInheritable Class SplashScreenForm
                                     'Add new players to existing teams
                                     For Each t As Team In NewLeague.Teams
                                         If t.Name = u.Team Then
-                                            ' Appended without checking whether the ID is already
-                                            ' in the roster.
-                                            t.Players.Add(u.Player)
+                                            ' Appended only when the ID is not already in the roster.
+                                            Dim PlayerExists As Boolean = False
+                                            For Each p As Player In t.Players
+                                                If p.ID = u.Player.ID Then
+                                                    PlayerExists = True
+                                                    Exit For
+                                                End If
+                                            Next
+                                            If Not PlayerExists Then t.Players.Add(u.Player)
                                             Exit For
                                         End If
                                     Next
