@@ -40,6 +40,7 @@ Module UpdateModule
                 MessageBox.Show(String.Format("Automatic Update Failed.{0}{1}", vbCrLf, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End If
 
+            System.IO.File.Delete(tempFile)
             Return
         End Try
 
@@ -47,6 +48,8 @@ Module UpdateModule
         Dim file As String = Trim(Replace(reader.ReadLine(), "FileName:", "", , , CompareMethod.Binary))
         Dim version As String = Trim(Replace(reader.ReadLine(), "Version:", "", , , CompareMethod.Binary))
         Dim message As String = Trim(Replace(reader.ReadLine(), "CustomMessage:", "", , , CompareMethod.Binary))
+        reader.Close()
+        System.IO.File.Delete(tempFile)
 
         If IsNewVersion(version) Then
             If message = String.Empty Then
@@ -54,7 +57,7 @@ Module UpdateModule
                     DownloadUpdate(file)
                 End If
             Else
-                If MessageBox.Show(String.Format(message & "{0}{0}Current Version: {1}{0}New Version: {2}{0}{0}Would you like to download and install now?", vbCrLf, My.Application.Info.Version.ToString, version), My.Resources.MessageBoxCaption, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
+                If MessageBox.Show(String.Format("{3}{0}{0}Current Version: {1}{0}New Version: {2}{0}{0}Would you like to download and install now?", vbCrLf, My.Application.Info.Version.ToString, version, message), My.Resources.MessageBoxCaption, MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.Yes Then
                     DownloadUpdate(file)
                 End If
             End If
@@ -69,7 +72,12 @@ Module UpdateModule
         Dim saveDialog As New SaveFileDialog With {.Title = "LanmeRel", .FileName = fileName, .DefaultExt = ".exe", .Filter = "Executable Files|*.exe"}
 
         If saveDialog.ShowDialog = DialogResult.OK Then
-            My.Computer.Network.DownloadFile(_serverPath & fileName, saveDialog.FileName, Nothing, Nothing, True, 5000, True)
+            Try
+                My.Computer.Network.DownloadFile(_serverPath & fileName, saveDialog.FileName, Nothing, Nothing, True, 5000, True)
+            Catch ex As Exception
+                MessageBox.Show(String.Format("Error: The update failed to download.{0}{1}", vbCrLf, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Return
+            End Try
 
             Try
                 Process.Start(saveDialog.FileName)
@@ -85,9 +93,11 @@ Module UpdateModule
         Dim tempCur As String() = Split(My.Application.Info.Version.ToString, ".")
 
         For i As Integer = 0 To 3
-            If CInt(tempLat(i)) < CInt(tempCur(i)) Then
+            Dim lat As Integer
+            If i >= tempLat.Length OrElse Not Integer.TryParse(tempLat(i), lat) Then Return False
+            If lat < CInt(tempCur(i)) Then
                 Return False
-            ElseIf CInt(tempLat(i)) > CInt(tempCur(i)) Then
+            ElseIf lat > CInt(tempCur(i)) Then
                 Return True
             End If
         Next
