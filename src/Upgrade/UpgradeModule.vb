@@ -40,14 +40,16 @@ Module UpgradeModule
         ' Saves only if an upgrade step raised the version read at the start.
         If matchItem.UpgradeVersion > matchFileVersion Then
 
-            ' FileMode.Create overwrites the match file in place.
-            Dim _FileStream As New System.IO.FileStream(filePath, System.IO.FileMode.Create)
+            ' The match is serialized in memory first and the match file is overwritten only on success.
+            Dim _FileStream As New System.IO.MemoryStream()
 
             Try
 
                 Dim _BinaryFormatter As New BinaryFormatter
 
                 _BinaryFormatter.Serialize(_FileStream, matchItem)
+
+                System.IO.File.WriteAllBytes(filePath, _FileStream.ToArray())
 
             Catch _Exception As Exception
 
@@ -145,7 +147,8 @@ Module UpgradeModule
                     matchItem.Team(team).Quarter(q).Events.Last.Rotations = matchItem.Team(team).Quarter(q).Rotations
                     ' Rate is rotations per minute per bench player. For example, 12 rotations
                     ' over 1200 seconds with 4 on the bench gives 12 / 20 / 4 = 0.15.
-                    Dim rateValue As Decimal = ((matchItem.Team(team).Quarter(q).Events.Last.Rotations / (matchItem.Team(team).Quarter(q).Events.Last.Time / 60)) / totalBenchCount)
+                    Dim rateValue As Decimal = 0
+                    If totalBenchCount > 0 Then rateValue = ((matchItem.Team(team).Quarter(q).Events.Last.Rotations / (matchItem.Team(team).Quarter(q).Events.Last.Time / 60)) / totalBenchCount)
                     matchItem.Team(team).Quarter(q).Events.Last.Rate = rateValue
                 Else
                     Dim tempTime As Integer = 0 : Dim previousTempTime As Integer = 0
@@ -160,7 +163,8 @@ Module UpgradeModule
                             End If
                         Next
 
-                        Dim rateValue As Decimal = ((timelineEvent.Rotations / (timelineEvent.Time / 60)) / totalBenchCount)
+                        Dim rateValue As Decimal = 0
+                        If totalBenchCount > 0 Then rateValue = ((timelineEvent.Rotations / (timelineEvent.Time / 60)) / totalBenchCount)
                         timelineEvent.Rate = rateValue
 
                         ' After an injury at this event's end, the bench shrinks by one, so later
