@@ -144,9 +144,10 @@ Public Class CompareReportForm
             MainReport.LocalReport.Refresh()
 
         Catch ex As Exception
-            ' Only the message is logged. The viewer keeps whatever had been bound before the
-            ' failure.
+            ' The message is logged and shown. The viewer keeps whatever had been bound before
+            ' the failure.
             LogMessage(LogMessageType.Exception, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub

@@ -86,9 +86,10 @@ Public Class TeamReportForm
             MainReport.LocalReport.Refresh()
 
         Catch ex As Exception
-            ' Any failure, including a list view with fewer than two rows, is only logged and the
-            ' viewer stays cleared.
+            ' Any failure, including a list view with fewer than two rows, is logged and shown,
+            ' and the viewer stays cleared.
             LogMessage(LogMessageType.ErrorMessage, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 

@@ -72,9 +72,10 @@ Public Class DetailedMatchReportForm
             MainReport.RefreshReport()
 
         Catch e As Exception
-            ' Errors are logged and not rethrown, so a failed refresh leaves the viewer with
-            ' whatever was bound before the failure.
+            ' Errors are logged and shown, not rethrown, so a failed refresh leaves the viewer
+            ' with whatever was bound before the failure.
             LogModule.LogMessage(250, e.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, e.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
 
     End Sub

@@ -51,8 +51,8 @@ Public Class MatchReportForm
             MainReport.Refresh()
             MainReport.LocalReport.Refresh()
         Catch ex As Exception
-            ' Failures are only logged; the user sees no message.
             LogModule.LogMessage(252, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 

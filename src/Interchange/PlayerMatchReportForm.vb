@@ -84,9 +84,10 @@ Public Class PlayerMatchReportForm
       MainReport.LocalReport.DisplayName = "Player Match Report - LanmeRel"
       MainReport.RefreshReport()
     Catch _ex As Exception
-      ' Any failure is logged with code 253 and not rethrown, so the form still opens with
-      ' whatever was bound before the error.
+      ' Any failure is logged with code 253 and shown, not rethrown, so the form still opens
+      ' with whatever was bound before the error.
       LogMessage(253, _ex.Message)
+      MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, _ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
     End Try
   End Sub
 

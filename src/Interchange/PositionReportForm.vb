@@ -96,6 +96,7 @@ Public Class PositionReportForm
 
             'Log the error
             LogMessage(LogMessageType.Error_, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
 

@@ -101,6 +101,7 @@ Public Class ProjectionsReportForm
         Catch ex As Exception
 
             LogMessage(LogMessageType.Fatal, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
 

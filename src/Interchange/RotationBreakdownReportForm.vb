@@ -71,9 +71,10 @@ Public Class RotationBreakdownReportForm
 			RotationBreakdownReportBindingSource.DataSource = _rotation
 			MainReport.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
 			MainReport.LocalReport.DisplayName = "Rotation Breakdown - LanmeRel"
-			MainReport.Refresh()
+			MainReport.RefreshReport()
 		Catch ex As Exception
 			LogMessage(LogMessageType.REPORT_ERROR, ex.Message)
+			MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 		End Try
 	End Sub
 
