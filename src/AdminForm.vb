@@ -277,10 +277,10 @@ Public Class AdminForm
             If .ShowDialog = DialogResult.OK Then
                 Try
                     LogFileTextBox.Text = .FileName
-                    Dim fs As New IO.FileStream(.FileName, IO.FileMode.Open)
-                    Dim bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
-                    _selectedLog = bf.Deserialize(fs)
-                    fs.Close()
+                    Using fs As New IO.FileStream(.FileName, IO.FileMode.Open)
+                        Dim bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                        _selectedLog = bf.Deserialize(fs)
+                    End Using
 
                     LogListView.Items.Clear()
                     For Each log In _selectedLog

@@ -297,11 +297,11 @@ Module GlobalModule
                 Next
 
                 ' FileMode.Create replaces any existing file with the same name.
-                Dim myFileStream As New FileStream(Path.Combine(GlobalSettings.LeagueFileDirectory, myLeague.Name & My.Resources.DataFileExtension), FileMode.Create)
-                Dim myFormatter As New BinaryFormatter
+                Using myFileStream As New FileStream(Path.Combine(GlobalSettings.LeagueFileDirectory, myLeague.Name & My.Resources.DataFileExtension), FileMode.Create)
+                    Dim myFormatter As New BinaryFormatter
 
-                myFormatter.Serialize(myFileStream, myLeague)
-                myFileStream.Close()
+                    myFormatter.Serialize(myFileStream, myLeague)
+                End Using
 
                 MessageBox.Show(String.Format("The {0} league file was imported successfully.", myLeague.Name), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
 

@@ -202,7 +202,6 @@ Partial Public Class SettingsForm
         Dim formatBuild As BinaryFormatter
         Dim LeagueFileDirectory, matchFileDirectory As String
         Dim FootyStatSettings As FTLibrary.FootyStat.Settings
-        Dim fs As FileStream
 
         'Create file dialog box
         With fd
@@ -220,10 +219,10 @@ Partial Public Class SettingsForm
                 matchFileDirectory = GlobalSettings.MatchFileDirectory
 
                 'Get the file and populate the FootyStat settings object
-                fs = New FileStream(fd.FileName, FileMode.Open)
-                formatBuild = New BinaryFormatter()
-                FootyStatSettings = formatBuild.Deserialize(fs)
-                fs.Close()
+                Using fs As New FileStream(fd.FileName, FileMode.Open)
+                    formatBuild = New BinaryFormatter()
+                    FootyStatSettings = formatBuild.Deserialize(fs)
+                End Using
 
                 'If we get to this point then the object was successfully read, therefore copy it to the global object
                 GlobalSettings.FootyStat = FootyStatSettings
@@ -253,7 +252,6 @@ Partial Public Class SettingsForm
         'Dimension local variables
         Dim fd As New SaveFileDialog
         Dim formatBuild As BinaryFormatter
-        Dim fs As FileStream
 
         'Create file dialog box
         With fd
@@ -269,10 +267,10 @@ Partial Public Class SettingsForm
             Try
 
                 'Create the file object and save data
-                fs = New FileStream(fd.FileName, FileMode.Create)
-                formatBuild = New BinaryFormatter()
-                formatBuild.Serialize(fs, GlobalSettings.FootyStat)
-                fs.Close()
+                Using fs As New FileStream(fd.FileName, FileMode.Create)
+                    formatBuild = New BinaryFormatter()
+                    formatBuild.Serialize(fs, GlobalSettings.FootyStat)
+                End Using
 
             Catch ex As Exception
 
