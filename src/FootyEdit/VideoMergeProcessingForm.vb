@@ -74,11 +74,12 @@ Public Class VideoMergeProcessingForm
         p.CreateNoWindow = True
         p.WindowStyle = ProcessWindowStyle.Hidden
 
-        Dim x = Process.Start(p)
-        ' This blocks the worker thread, not the UI, until the converter exits.
-        x.WaitForExit()
+        Using x = Process.Start(p)
+            ' This blocks the worker thread, not the UI, until the converter exits.
+            x.WaitForExit()
 
-        If x.ExitCode <> 0 Then Return String.Format("Error: Unable to merge the video files (ffmpeg exit code {0}).", x.ExitCode)
+            If x.ExitCode <> 0 Then Return String.Format("Error: Unable to merge the video files (ffmpeg exit code {0}).", x.ExitCode)
+        End Using
         Return "Success"
     End Function
 
