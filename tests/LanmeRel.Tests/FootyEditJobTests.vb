@@ -284,6 +284,16 @@ Public Class FootyEditJobTests
         Assert.Equal(1, form.VideoTagListView.Items.Count)
         Assert.False(form.DataTagExportButton.Enabled)
         Assert.False(form.VideoTagExportButton.Enabled)
+
+        ' A quoted name keeps its comma; a row that cannot be read is reported, not called imported.
+        form.MainTabControl.SelectedTab = form.DataTagTabPage
+        ChooseFile(TagFile("2,""Kick, left foot"",5,6,1,1"))
+        form.DataTagImportButton.PerformClick()
+        Assert.Equal("Kick, left foot", GlobalMatch.Quarter(2).DataTags.Single().Name)
+        ChooseFile(TagFile("2,Kick"))
+        form.DataTagImportButton.PerformClick()
+        Assert.Contains(Answered, Function(text) text.Contains("Unable to import selected DataTag CSV."))
+        Assert.Equal(2, Answered.Where(Function(text) text.EndsWith("DataTag CSV imported successfully.")).Count())
     End Sub
 
     ''' <summary>Stats as FootyStat records them: a home player's stat, a home goal, an away stat and a kick-in.</summary>

@@ -89,6 +89,8 @@ Public Class FootyStatJobTests
         Assert.Equal(23, form.HomePlayersGroupBox.Controls(0).Controls.Count)
         Assert.Equal(23, form.AwayPlayersGroupBox.Controls(0).Controls.Count)
         Assert.Equal(GlobalSettings.FootyStat.StatCollection.Select(Function(s) s.Name), form.StatisticsGroupBox.Controls(0).Controls.Cast(Of Control).Select(Function(b) b.Text))
+        Dim stats = CType(form.StatisticsGroupBox.Controls(0), TableLayoutPanel)
+        Assert.All(stats.Controls.Cast(Of Control), Sub(button) Assert.InRange(stats.GetColumn(button), 0, stats.ColumnCount - 1))
         For Each grid In {form.HomeCompareListView, form.AwayCompareListView, form.HomeTeamListView, form.HomePercenterListView}
             Assert.Equal(24, grid.Items.Count)
         Next

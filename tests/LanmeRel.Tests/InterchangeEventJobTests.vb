@@ -251,6 +251,13 @@ Public Class InterchangeEventJobTests
         Next
         Press(seasonPlayer, "GenerateButton")
         Assert.Equal(2, ReportRows(Of Interchange.SeasonPlayerReportForm)()("PlayerSeasonMatchReport").Rows.Count)
+        ' A match with the player on the away side has its row too.
+        Dim player = GlobalMatch.HomeTeam.Players.Single(Function(p) p.LastName = "4")
+        GlobalMatch = New Match With {.League = "AFL", .MatchDate = GlobalMatch.MatchDate, .Title = "Away"}
+        GlobalMatch.AwayTeam.Players.Add(player)
+        SaveMatch()
+        Press(seasonPlayer, "GenerateButton")
+        Assert.Equal(3, ReportRows(Of Interchange.SeasonPlayerReportForm)()("PlayerSeasonMatchReport").Rows.Count)
     End Sub
     <Fact>
     Public Sub InjuryFlagsStartATeamEventOnlyAcrossInjuredAndUndoFoldsOnlyThose()
@@ -311,6 +318,15 @@ Public Class InterchangeEventJobTests
         ChooseFromMenu(form, 2, "InterchangeContextItem")
         Assert.Equal({MatchPlayer.MatchPlayerStatus.Field, MatchPlayer.MatchPlayerStatus.Bench}, {GlobalMatch.HomeTeam.Players(20).Status, GlobalMatch.HomeTeam.Players(2).Status})
         Assert.Equal(18, GlobalMatch.HomeTeam.Players.Where(Function(player) player.Status = MatchPlayer.MatchPlayerStatus.Field).Count)
+
+        ' With 12 on the bench no starter joins them, but one of them can still go on.
+        For Each player In {0, 1, 3, 4, 5, 6, 7, 8}
+            ChooseFromMenu(form, player, "InterchangeContextItem")
+        Next
+        ChooseFromMenu(form, 9, "InterchangeContextItem")
+        ChooseFromMenu(form, 0, "InterchangeContextItem")
+        Assert.Equal({MatchPlayer.MatchPlayerStatus.Field, MatchPlayer.MatchPlayerStatus.Field}, {GlobalMatch.HomeTeam.Players(9).Status, GlobalMatch.HomeTeam.Players(0).Status})
+        Assert.Single(Answered, Function(a) a.Contains("Maximum bench players (12) reached"))
     End Sub
 
     <Fact>

@@ -311,6 +311,16 @@ Public Class InterchangeMatchTests
         ' 6 in 10 minutes shared by the 3 fit bench players is 0.2 a minute; 0.2 × 50 minutes × 4
         ' bench players is 40, plus the 6 made, halved for a 30-minute quarter: 23.
         Assert.Equal(23D, CalcRotationsSpeed("Home"))
+        ' Three 5-minute stretches with 6, 0 and 0 rotations, each worked out while it is the last:
+        ' 6 in 15 minutes shared by 3 is 2/15 a minute, so (6 + 2/15 × 45 minutes × 4) / 2 = 15.
+        GlobalMatch.HomeTeam.Quarter(1).Events.Clear()
+        GlobalMatch.Quarter(1).Time = 0
+        For Each rotations In {6, 0, 0}
+            GlobalMatch.HomeTeam.Quarter(1).Events.Add(New MatchTeamEvent With {.Time = 300, .Rotations = rotations})
+            GlobalMatch.Quarter(1).Time += 300
+            GlobalMatch.HomeTeam.Quarter(1).RotationSpeed = CalcRotationsSpeed("Home")
+        Next
+        Assert.Equal(15D, GlobalMatch.HomeTeam.Quarter(1).RotationSpeed)
 
         Assert.Equal({"34%", "66%", "1%", "0%"}, {CalcPercent(1, 3), CalcPercent(2, 3), CalcPercent(1, 1000), CalcPercent(5, 0)})
         Assert.Equal({"62:05", "", "00:00"}, {CalcMinutes(3725), CalcMinutes(0), CalcMinutes(0, False)})

@@ -178,6 +178,9 @@ Public Class MatchListJobTests
                                                             Member(Of Object)(form, "HomeListView").Items(i).Checked = True
                                                             Member(Of Object)(form, "AwayListView").Items(i + 1).Checked = True
                                                         Next
+                                                        ' Sorting by name and back by number keeps the ticks.
+                                                        Handle(form, "HomeListView_ColumnClick", {Nothing, New ColumnClickEventArgs(1)})
+                                                        Handle(form, "HomeListView_ColumnClick", {Nothing, New ColumnClickEventArgs(0)})
                                                     End Sub)
 
         Assert.True(IO.File.Exists(file), file)
@@ -357,6 +360,27 @@ Public Class MatchListJobTests
         Assert.Contains("Renamed Player", names())
         Assert.DoesNotContain("New Player", names())
         Assert.DoesNotContain("Player 1", names())
+
+        ' Of two players with one name, the second in the list is the second one loaded.
+        Forms.MatchListForm.Show()
+        Member(Of Object)(Forms.MatchListForm, "ListManagementMenuItem").PerformClick()
+        form = Forms.ListManagementForm
+        Member(Of Object)(form, "SelectTeamLeagueComboBox").SelectedItem = "AFL"
+        Member(Of Object)(form, "SelectTeamTeamComboBox").SelectedItem = "Adelaide"
+        Member(Of Object)(form, "SelectTeamOkButton").PerformClick()
+        Member(Of Object)(form, "ManageTypeCreateNewButton").PerformClick()
+        Member(Of Object)(form, "CreateNewFirstNameTextBox").Text = "Renamed"
+        Member(Of Object)(form, "CreateNewLastNameTextBox").Text = "Player"
+        Member(Of Object)(form, "CreateNewNumberTextBox").Text = "7"
+        Handle(form, "CreateNewLastNameTextBox_KeyUp", {Nothing, New KeyEventArgs(Keys.R)})
+        Member(Of Object)(form, "CreateNewOkButton").PerformClick()
+        Member(Of Object)(form, "ManageTypeEditExistingButton").PerformClick()
+        Dim players As ComboBox = Member(Of ComboBox)(form, "EditExistingPlayerComboBox"), loaded As New List(Of String)
+        For Each index In {players.Items.IndexOf("Player, Renamed"), players.Items.IndexOf("Player, Renamed") + 1}
+            players.SelectedIndex = index
+            loaded.Add(Member(Of TextBox)(form, "EditExistingIDTextBox").Text)
+        Next
+        Assert.Equal(LoadLeague("AFL").Teams.Single(Function(team) team.Name = "Adelaide").Players.Where(Function(player) player.ToString() = "Renamed Player").Select(Function(player) CStr(player.ID)), loaded)
     End Sub
 
     <Fact>
@@ -556,6 +580,9 @@ Public Class MatchListJobTests
         Dim file As String = Path.Combine(_folder, "log.dat")
         Dim form As Form = Forms.ExportLogsForm
         form.Show()
+        ' The file is there already, and the dialog's question whether to replace it is answered Yes.
+        IO.File.WriteAllText(file, "")
+        Answer(DialogResult.Yes)
         AnswerFile(file)
         Member(Of Object)(form, "OkButton").PerformClick()
         Member(Of Object)(form, "DateComboBox").Value = Now.AddDays(-3)
