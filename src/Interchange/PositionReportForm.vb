@@ -90,12 +90,13 @@ Public Class PositionReportForm
             MainReport.LocalReport.DisplayName = "Position Report - LanmeRel"
 
             'Forces the report to update and render
-            MainReport.Refresh()
+            MainReport.RefreshReport()
 
         Catch ex As Exception
 
             'Log the error
             LogMessage(LogMessageType.Error_, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
 

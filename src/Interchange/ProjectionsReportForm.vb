@@ -96,11 +96,12 @@ Public Class ProjectionsReportForm
             MainReport.LocalReport.DisplayName = "Projections Report - LanmeRel"
 
             ' Re-renders the report with the data sources just replaced.
-            MainReport.Refresh()
+            MainReport.RefreshReport()
 
         Catch ex As Exception
 
             LogMessage(LogMessageType.Fatal, ex.Message)
+            MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 
         End Try
 
