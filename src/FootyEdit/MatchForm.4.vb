@@ -87,15 +87,15 @@ Partial Public Class MatchForm
         selectedTagList.Add(quarter3)
         selectedTagList.Add(quarter4)
 
-        Dim Compile As New SaveFileDialog With {.FileName = "", .Filter = String.Format("MP4 Files|*{0}", My.Resources.VideoFileExtension), .DefaultExt = My.Resources.VideoFileExtension, .AddExtension = True}
+        Dim saveDialog As New SaveFileDialog With {.FileName = "", .Filter = String.Format("MP4 Files|*{0}", My.Resources.VideoFileExtension), .DefaultExt = My.Resources.VideoFileExtension, .AddExtension = True}
 
         Try
-            If Compile.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            If saveDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ProcessingForm.QuarterList = selectedTagList
-                ProcessingForm.SaveLocation = Compile.FileName
+                ProcessingForm.SaveLocation = saveDialog.FileName
                 If ProcessingForm.ShowDialog() = Windows.Forms.DialogResult.OK Then
                     ' The finished file is opened only when the processing form reports OK.
-                    Process.Start(Compile.FileName)
+                    Process.Start(saveDialog.FileName)
                 End If
             End If
         Catch ex As Exception

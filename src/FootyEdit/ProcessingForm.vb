@@ -165,15 +165,15 @@ Public Class ProcessingForm
             Dim videoBase As String = Path.GetTempFileName
             quarter.VideoLocation = videoBase & ".mp4"
 
-            Dim p1 As New ProcessStartInfo
-            p1.FileName = ffmpegFile
+            Dim startInfo As New ProcessStartInfo
+            startInfo.FileName = ffmpegFile
             ' -y overwrites without prompting, since a hidden process could not answer a prompt.
-            p1.Arguments = "-i """ & scriptFile & """ -vcodec libxvid -qscale 3 -y """ & quarter.VideoLocation & """"
-            p1.WindowStyle = ProcessWindowStyle.Hidden
+            startInfo.Arguments = "-i """ & scriptFile & """ -vcodec libxvid -qscale 3 -y """ & quarter.VideoLocation & """"
+            startInfo.WindowStyle = ProcessWindowStyle.Hidden
             Dim exitCode As Integer
-            Using process1 As Process = Process.Start(p1)
-                process1.WaitForExit()
-                exitCode = process1.ExitCode
+            Using ffmpeg As Process = Process.Start(startInfo)
+                ffmpeg.WaitForExit()
+                exitCode = ffmpeg.ExitCode
             End Using
             Try
                 ' A script that cannot be deleted does not stop the quarter from counting as

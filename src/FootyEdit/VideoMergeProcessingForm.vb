@@ -48,7 +48,7 @@ Public Class VideoMergeProcessingForm
 
     Private Function MergeFiles(ByVal fps As Integer) As String
 
-        Dim _ffmpeg As String = Path.Combine(My.Application.Info.DirectoryPath, "ffmpeg.exe")
+        Dim ffmpegFile As String = Path.Combine(My.Application.Info.DirectoryPath, "ffmpeg.exe")
 
         Dim command As String = ""
 
@@ -66,19 +66,19 @@ Public Class VideoMergeProcessingForm
         command += QuoteArgument(SaveLocation)
 
         'Run the converter
-        Dim p As New ProcessStartInfo()
-        p.FileName = _ffmpeg
-        p.Arguments = command.Trim()
+        Dim startInfo As New ProcessStartInfo()
+        startInfo.FileName = ffmpegFile
+        startInfo.Arguments = command.Trim()
         ' CreateNoWindow only takes effect when UseShellExecute is False.
-        p.UseShellExecute = False
-        p.CreateNoWindow = True
-        p.WindowStyle = ProcessWindowStyle.Hidden
+        startInfo.UseShellExecute = False
+        startInfo.CreateNoWindow = True
+        startInfo.WindowStyle = ProcessWindowStyle.Hidden
 
-        Using x = Process.Start(p)
+        Using ffmpeg = Process.Start(startInfo)
             ' This blocks the worker thread, not the UI, until the converter exits.
-            x.WaitForExit()
+            ffmpeg.WaitForExit()
 
-            If x.ExitCode <> 0 Then Return String.Format("Error: Unable to merge the video files (ffmpeg exit code {0}).", x.ExitCode)
+            If ffmpeg.ExitCode <> 0 Then Return String.Format("Error: Unable to merge the video files (ffmpeg exit code {0}).", ffmpeg.ExitCode)
         End Using
         Return "Success"
     End Function

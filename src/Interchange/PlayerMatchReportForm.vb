@@ -83,11 +83,11 @@ Public Class PlayerMatchReportForm
       MainReport.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
       MainReport.LocalReport.DisplayName = "Player Match Report - LanmeRel"
       MainReport.RefreshReport()
-    Catch _ex As Exception
+    Catch ex As Exception
       ' Any failure is logged with code 253 and shown, not rethrown, so the form still opens
       ' with whatever was bound before the error.
-      LogMessage(253, _ex.Message)
-      MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, _ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+      LogMessage(253, ex.Message)
+      MessageBox.Show(String.Format("Error: Unable to generate report.{0}{1}", vbNewLine, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
     End Try
   End Sub
 

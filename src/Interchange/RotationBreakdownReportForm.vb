@@ -15,51 +15,50 @@ Public Class RotationBreakdownReportForm
 		End Set
 	End Property
 	Sub CreateReport()
-		Const CONTEXT As String = "RotationBreakdownReportForm.CreateReport"
 		Try
-			Dim _rotation As New List(Of FTReports.RotationBreakdownReport)
+			Dim rows As New List(Of FTReports.RotationBreakdownReport)
 
-			For Each _player As MatchPlayer In GlobalMatch.Team(_teamType).Players
-				If GlobalMatch.InProgress Then UpdatePlayerTimeline(_player)
+			For Each player As MatchPlayer In GlobalMatch.Team(_teamType).Players
+				If GlobalMatch.InProgress Then UpdatePlayerTimeline(player)
 				For q As Integer = 1 To 4
-					For Each _entry As MatchPlayerTimeline In _player.Quarter(q).Timeline
-						If _rotation.Count = 0 Then
-							_rotation.Add(New FTReports.RotationBreakdownReport(_player, q, _entry.Status, _entry))
+					For Each entry As MatchPlayerTimeline In player.Quarter(q).Timeline
+						If rows.Count = 0 Then
+							rows.Add(New FTReports.RotationBreakdownReport(player, q, entry.Status, entry))
 						Else
 							' Consecutive entries of the same player and quarter merge into the
 							' last row; a new player or quarter always starts a new row.
-							If _rotation(_rotation.Count - 1).ID = _player.ID And _rotation(_rotation.Count - 1).Quarter = q Then
-								Dim _curStatus As Integer
-								With _entry
+							If rows(rows.Count - 1).ID = player.ID And rows(rows.Count - 1).Quarter = q Then
+								Dim spellStatus As Integer
+								With entry
 									Select Case .Type
 										Case TimelineEventValue.StartOnBench, TimelineEventValue.StartAsSubstitute,
 										   TimelineEventValue.Assessing, TimelineEventValue.Injured,
 										   TimelineEventValue.Iced
-											_curStatus = .Status
+											spellStatus = .Status
 										' Other entry types swap the status: in play becomes on
 										' the bench, on the bench becomes in play, in the stands
 										' becomes on the bench.
 										Case Else
-											If _entry.Status = MatchPlayer.MatchPlayerStatus.Field Then
-												_curStatus = MatchPlayer.MatchPlayerStatus.Bench
-											ElseIf _entry.Status = MatchPlayer.MatchPlayerStatus.Bench Then
-												_curStatus = MatchPlayer.MatchPlayerStatus.Field
-											ElseIf _entry.Status = MatchPlayer.MatchPlayerStatus.Substitute Then
-												_curStatus = MatchPlayer.MatchPlayerStatus.Bench
+											If entry.Status = MatchPlayer.MatchPlayerStatus.Field Then
+												spellStatus = MatchPlayer.MatchPlayerStatus.Bench
+											ElseIf entry.Status = MatchPlayer.MatchPlayerStatus.Bench Then
+												spellStatus = MatchPlayer.MatchPlayerStatus.Field
+											ElseIf entry.Status = MatchPlayer.MatchPlayerStatus.Substitute Then
+												spellStatus = MatchPlayer.MatchPlayerStatus.Bench
 											End If
 									End Select
 								End With
 								' A matching status extends the last row, e.g. lengths 4 and 6
 								' become one row of 10.
-								If _rotation(_rotation.Count - 1).Status = _curStatus Then
-									_rotation(_rotation.Count - 1).Rotation.Length += _entry.Length
+								If rows(rows.Count - 1).Status = spellStatus Then
+									rows(rows.Count - 1).Rotation.Length += entry.Length
 								Else
-									_rotation.Add(New FTReports.RotationBreakdownReport(_player, q, _curStatus, _entry))
+									rows.Add(New FTReports.RotationBreakdownReport(player, q, spellStatus, entry))
 								End If
 							Else
 								' The first entry of a player's quarter keeps its own status,
 								' unswapped.
-								_rotation.Add(New FTReports.RotationBreakdownReport(_player, q, _entry.Status, _entry))
+								rows.Add(New FTReports.RotationBreakdownReport(player, q, entry.Status, entry))
 							End If
 						End If
 					Next
@@ -68,7 +67,7 @@ Public Class RotationBreakdownReportForm
 
 			LogoHeaderBindingSource.DataSource = New FTReports.LogoHeader(GlobalMatch.Team(_teamType).Name)
 			MatchHeaderBindingSource.DataSource = New FTReports.MatchHeader(GlobalMatch)
-			RotationBreakdownReportBindingSource.DataSource = _rotation
+			RotationBreakdownReportBindingSource.DataSource = rows
 			MainReport.SetDisplayMode(Microsoft.Reporting.WinForms.DisplayMode.PrintLayout)
 			MainReport.LocalReport.DisplayName = "Rotation Breakdown - LanmeRel"
 			MainReport.RefreshReport()

@@ -41,23 +41,23 @@ Module UpgradeModule
         If matchItem.UpgradeVersion > matchFileVersion Then
 
             ' The match is serialized in memory first and the match file is overwritten only on success.
-            Dim _FileStream As New System.IO.MemoryStream()
+            Dim buffer As New System.IO.MemoryStream()
 
             Try
 
-                Dim _BinaryFormatter As New BinaryFormatter
+                Dim formatter As New BinaryFormatter
 
-                _BinaryFormatter.Serialize(_FileStream, matchItem)
+                formatter.Serialize(buffer, matchItem)
 
-                System.IO.File.WriteAllBytes(filePath, _FileStream.ToArray())
+                System.IO.File.WriteAllBytes(filePath, buffer.ToArray())
 
-            Catch _Exception As Exception
+            Catch ex As Exception
 
                 ' Error
 
             End Try
 
-            _FileStream.Close()
+            buffer.Close()
 
         End If
 
