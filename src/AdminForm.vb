@@ -46,7 +46,7 @@ Public Class AdminForm
         IPAddressTextBox.Text = LocalIPAddress()
         DisplayResolutionTextBox.Text = My.Computer.Screen.Bounds.Width & " x " & My.Computer.Screen.Bounds.Height
         IsAdministratorTextBox.Text = IsLocalAdministrator()
-        RegionCodeTextBox.Text = System.Threading.Thread.CurrentThread.CurrentCulture.Name.ToString
+        RegionCodeTextBox.Text = System.Threading.Thread.CurrentThread.CurrentCulture.Name
     End Sub
     ''' <summary>
     ''' Returns if current user is an administrator.

@@ -6,12 +6,12 @@ Module CalculationsModule
   Public Function CalcMinutes(ByVal seconds As Integer, Optional ByVal showBlank As Boolean = True) As String
     If seconds = 0 And showBlank = True Then Return String.Empty
     Dim timespan As TimeSpan = New TimeSpan(0, 0, seconds)
-    Return String.Format("{0:00}:{1:00}", CType((timespan.Hours * 60) + timespan.Minutes, Integer), timespan.Seconds)
+    Return String.Format("{0:00}:{1:00}", (timespan.Hours * 60) + timespan.Minutes, timespan.Seconds)
   End Function
 
   Public Function TimeToTicks(ByVal value As String) As Integer
     ' An empty part counts as 0, so ":30" gives 30. Text with no colon throws.
-    Return CType((If(Split(value, ":")(0) = "", 0, CType(Split(value, ":")(0), Integer)) * 60) + If(Split(value, ":")(1) = "", 0, CType(Split(value, ":")(1), Integer)), Integer)
+    Return (If(Split(value, ":")(0) = "", 0, CType(Split(value, ":")(0), Integer)) * 60) + If(Split(value, ":")(1) = "", 0, CType(Split(value, ":")(1), Integer))
   End Function
 
 
@@ -47,7 +47,7 @@ Module CalculationsModule
   Public Function CalcRotationsRate(ByVal time As Integer, ByVal rotations As Integer, Optional ByVal showString As Boolean = True) As String
     Dim rate As String = "0.00"
     ' 5 rotations in 600 s gives "0.50". A zero time or zero rotations gives "0.00".
-    If time <> 0 And rotations <> 0 Then rate = Math.Round(CType(rotations / (time / 60.0), Double), 2).ToString("N2")
+    If time <> 0 And rotations <> 0 Then rate = Math.Round(rotations / (time / 60.0), 2).ToString("N2")
     If showString Then rate += " / Minute"
     Return rate
   End Function

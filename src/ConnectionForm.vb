@@ -11,7 +11,7 @@ Public Class ConnectionForm
                 ConnectionListView.Items.Add(New ListViewItem(New String() {savedConnection.Name, savedConnection.IPAddress, savedConnection.PortNumber}))
             Next
         Catch ex As Exception
-            MessageBox.Show("Error: Unable to load connections." & vbCrLf & ex.Message.ToString, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
+            MessageBox.Show("Error: Unable to load connections." & vbCrLf & ex.Message, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
     Private Sub ResetNewConnectionFields()

@@ -91,7 +91,7 @@ Public Class MatchListForm
                         MatchTabControl.TabPages.Add(newTabPage)
                     End With
                 Catch ex As Exception
-                    MessageBox.Show("Error: Unable to create tab - " & season.Year & "." & ControlChars.NewLine & ex.Message.ToString & ControlChars.NewLine & _seasonList.Count & "/" & _matchListViews.Count)
+                    MessageBox.Show("Error: Unable to create tab - " & season.Year & "." & ControlChars.NewLine & ex.Message & ControlChars.NewLine & _seasonList.Count & "/" & _matchListViews.Count)
                 End Try
             End If
         Next
@@ -124,7 +124,7 @@ Public Class MatchListForm
                 Dim newLVI As New ListViewItem(New String() {currentItem.League, _
                                                              currentItem.MatchDate, _
                                                              currentItem.Round, _
-                                                             CType(currentItem.HomeTeam, Team).Name & " vs. " & CType(currentItem.AwayTeam, Team).Name, _
+                                                             currentItem.HomeTeam.Name & " vs. " & currentItem.AwayTeam.Name, _
                                                              currentItem.ListStatus})
                 newLVI.Tag = _seasonList(index).Matches(i).Venue
                 With newLVI
@@ -139,7 +139,7 @@ Public Class MatchListForm
                 currentItem = Nothing
             Next
         Catch ex As Exception
-            MessageBox.Show("Error: Unable to load matches - " & index & "." & ControlChars.NewLine & ex.Message.ToString & ControlChars.NewLine & _seasonList.Count & "/" & _matchListViews.Count)
+            MessageBox.Show("Error: Unable to load matches - " & index & "." & ControlChars.NewLine & ex.Message & ControlChars.NewLine & _seasonList.Count & "/" & _matchListViews.Count)
         End Try
     End Sub
 
@@ -227,8 +227,8 @@ Public Class MatchListForm
                                     Where season.Year = GlobalMatch.Year _
                                     Select season.Matches).Single
                 If _match.League = GlobalMatch.League And _
-                    CType(_match.HomeTeam, Team).Name = CType(GlobalMatch.HomeTeam, Team).Name And _
-                    CType(_match.AwayTeam, Team).Name = CType(GlobalMatch.AwayTeam, Team).Name And _
+                    _match.HomeTeam.Name = GlobalMatch.HomeTeam.Name And _
+                    _match.AwayTeam.Name = GlobalMatch.AwayTeam.Name And _
                     _match.Round = GlobalMatch.Round And _
                     _match.MatchDate = GlobalMatch.MatchDate Then
                     MessageBox.Show("Match already exists in the list.", My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Information, MessageBoxDefaultButton.Button1)
@@ -342,7 +342,7 @@ Public Class MatchListForm
         Try
             ConnectionForm.Show()
         Catch ex As Exception
-            MessageBox.Show("Error: Unable to load connection form." & ControlChars.NewLine & ex.Message.ToString, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+            MessageBox.Show("Error: Unable to load connection form." & ControlChars.NewLine & ex.Message, My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 

@@ -206,7 +206,7 @@ Public Class PlayerSettingsForm
         MatchSettingsAlertsYesRadioButton.Checked = Not (_managePlayer.DisableAlerts) And (GlobalCertificate.TrialFlag Or GlobalCertificate.InterchangeType > 1)
         MatchSettingsAlertsNoRadioButton.Checked = (_managePlayer.DisableAlerts) And (GlobalCertificate.TrialFlag Or GlobalCertificate.InterchangeType > 1)
 
-        Dim TempColour As String = _managePlayer.RotationColour.Name.ToString()
+        Dim TempColour As String = _managePlayer.RotationColour.Name
         If _managePlayer.RotationColour = Color.Transparent Then
             TempColour = "None"
         End If

@@ -92,11 +92,9 @@ Public Class SelectPlayersForm
 
     Private Sub FillHomePlayers()
         HomeListView.Items.Clear()
-        Dim listItem As ListViewItem
         For Each player As Player In _homePlayers
             Dim values() As String = {player.Number, String.Format("{0}, {1}", player.LastName, player.FirstName)}
-            Dim listViewItem As New ListViewItem(values) With {.Tag = player.ID}
-            listItem = listViewItem
+            Dim listItem As New ListViewItem(values) With {.Tag = player.ID}
             ' The count before Add is this row's index, so odd rows are shaded. ItemChecked uses
             ' the same rule when restoring an unchecked row.
             If HomeListView.Items.Count Mod 2 <> 0 Then
@@ -119,11 +117,9 @@ Public Class SelectPlayersForm
 
     Private Sub FillAwayPlayers()
         AwayListView.Items.Clear()
-        Dim listItem As ListViewItem
         For Each player As Player In _awayPlayers
             Dim values() As String = {player.Number, String.Format("{0}, {1}", player.LastName, player.FirstName)}
-            Dim listViewItem As New ListViewItem(values) With {.Tag = player.ID}
-            listItem = listViewItem
+            Dim listItem As New ListViewItem(values) With {.Tag = player.ID}
             If AwayListView.Items.Count Mod 2 <> 0 Then
                 listItem.BackColor = Color.AliceBlue
             End If

@@ -17,12 +17,12 @@ Partial Public Class MatchForm
     ''' NullReferenceException. The kick-in names are copied once, so renaming a team later does not
     ''' change these strings.
     ''' </summary>
-    Private _regionFilter As List(Of String) = New List(Of String)(New String() {"Field", "Centre Bounce", "Around Ground Bounce", "Boundary Throw In", CType(GlobalMatch.HomeTeam, Team).Name & " Kick In", CType(GlobalMatch.AwayTeam, Team).Name & " Kick In"})
+    Private _regionFilter As List(Of String) = New List(Of String)(New String() {"Field", "Centre Bounce", "Around Ground Bounce", "Boundary Throw In", GlobalMatch.HomeTeam.Name & " Kick In", GlobalMatch.AwayTeam.Name & " Kick In"})
     ''' <summary>
     ''' The zones run from the away 50 through Midfield to the home 50. Like the regions, the team
     ''' names are fixed here when the form is built.
     ''' </summary>
-    Private _zoneFilter As List(Of String) = New List(Of String)(New String() {CType(GlobalMatch.AwayTeam, Team).Name & " 50", "Midfield", CType(GlobalMatch.HomeTeam, Team).Name & " 50"})
+    Private _zoneFilter As List(Of String) = New List(Of String)(New String() {GlobalMatch.AwayTeam.Name & " 50", "Midfield", GlobalMatch.HomeTeam.Name & " 50"})
     ''' <summary>
     ''' These filters start empty, unlike the quarter, region and zone lists, which start with every
     ''' option.

@@ -163,7 +163,7 @@ Public Class EditStatForm
         ElseIf TypeComboBox.Text = "Stoppage" And StatComboBox.Text = FootyStatFormThread.HomeKickInButton.Text Then
             ZoneComboBox.Text = FootyStatFormThread.ZoneBackButton.Text
             ZoneComboBox.Enabled = False
-            RegionComboBox.Text = CStr(FootyStatFormThread.HomeKickInButton.Text)
+            RegionComboBox.Text = FootyStatFormThread.HomeKickInButton.Text
             RegionComboBox.Enabled = False
         ElseIf TypeComboBox.Text = "Stoppage" And StatComboBox.Text = FootyStatFormThread.AwayKickInButton.Text Then
             ZoneComboBox.Text = FootyStatFormThread.ZoneForwardButton.Text

@@ -106,7 +106,7 @@ Public Class GoalReportForm
                                 ' The player is looked up by MatchID in the reported team's
                                 ' roster, so a goal player missing from that roster fails the
                                 ' whole report.
-                                .FieldName = CType(GlobalMatch.Team(_teamType).Players.Item(goalPlayers.Item(j).MatchID), FTLibrary.Player).FullName(GlobalSettings.PlayerNameDisplayMode, True)
+                                .FieldName = GlobalMatch.Team(_teamType).Players.Item(goalPlayers.Item(j).MatchID).FullName(GlobalSettings.PlayerNameDisplayMode, True)
                                 ' Takes the text between " [" and "]" in the colour's string form,
                                 ' so "Color [Red]" gives "Red". A string without " [" throws here,
                                 ' and the whole report is abandoned to the log.
@@ -125,7 +125,7 @@ Public Class GoalReportForm
                                 End If
 
                                 If benchPlayers.Count - 1 >= j Then
-                                    .BenchName = CType(GlobalMatch.Team(_teamType).Players.Item(benchPlayers.Item(j).MatchID), FTLibrary.Player).FullName(GlobalSettings.PlayerNameDisplayMode, True)
+                                    .BenchName = GlobalMatch.Team(_teamType).Players.Item(benchPlayers.Item(j).MatchID).FullName(GlobalSettings.PlayerNameDisplayMode, True)
                                     .BenchBackColour = Split(Split(benchPlayers.Item(j).RotationColour.ToString, " [")(1), "]")(0)
                                 End If
 
@@ -157,7 +157,7 @@ Public Class GoalReportForm
                                 ' On-court names run out before bench names in this branch, so the
                                 ' later rows leave the field columns empty.
                                 If goalPlayers.Count - 1 >= j Then
-                                    .FieldName = CType(GlobalMatch.Team(_teamType).Players.Item(goalPlayers.Item(j).MatchID), FTLibrary.Player).FullName(GlobalSettings.PlayerNameDisplayMode, True)
+                                    .FieldName = GlobalMatch.Team(_teamType).Players.Item(goalPlayers.Item(j).MatchID).FullName(GlobalSettings.PlayerNameDisplayMode, True)
                                     .FieldBackColour = Split(Split(goalPlayers.Item(j).RotationColour.ToString, " [")(1), "]")(0)
                                 End If
                             End With
@@ -172,7 +172,7 @@ Public Class GoalReportForm
                                 End If
 
                                 If benchPlayers.Count - 1 >= j Then
-                                    .BenchName = CType(GlobalMatch.Team(_teamType).Players.Item(benchPlayers.Item(j).MatchID), FTLibrary.Player).FullName(GlobalSettings.PlayerNameDisplayMode, True)
+                                    .BenchName = GlobalMatch.Team(_teamType).Players.Item(benchPlayers.Item(j).MatchID).FullName(GlobalSettings.PlayerNameDisplayMode, True)
                                     .BenchBackColour = Split(Split(benchPlayers.Item(j).RotationColour.ToString, " [")(1), "]")(0)
                                 End If
 
@@ -194,7 +194,7 @@ Public Class GoalReportForm
             Next  'i
 
             '=== Feed the structures containing report data to the underlying report and display it (Refresh statement required before any changes appear to report) ===
-            LogoHeaderBindingSource.DataSource = New FTReports.LogoHeader(CType(GlobalMatch.Team(_teamType), FTLibrary.Team).Name)
+            LogoHeaderBindingSource.DataSource = New FTReports.LogoHeader(GlobalMatch.Team(_teamType).Name)
             ' Both header sources hold a single object, not a list.
             MatchHeaderBindingSource.DataSource = New FTReports.MatchHeader(GlobalMatch)
             GoalSummaryReportBindingSource.DataSource = goalSummary

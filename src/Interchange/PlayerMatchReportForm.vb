@@ -66,7 +66,7 @@ Public Class PlayerMatchReportForm
         Next
       Next
 
-      LogoHeaderBindingSource.DataSource = New FTReports.LogoHeader(CType(GlobalMatch.Team(_teamType), FTLibrary.Team).Name)
+      LogoHeaderBindingSource.DataSource = New FTReports.LogoHeader(GlobalMatch.Team(_teamType).Name)
       PlayerMatchReportBindingSource.DataSource = New FTReports.PlayerMatchReport(GlobalMatch.Team(_teamType).Players(_playerID), GlobalMatch)
       PlayerQ1TimelineBindingSource.DataSource = New FTReports.PlayerQ1Timeline(GlobalMatch.Team(_teamType).Players(_playerID).Quarter(1).Timeline)
       PlayerQ2TimelineBindingSource.DataSource = New FTReports.PlayerQ2Timeline(GlobalMatch.Team(_teamType).Players(_playerID).Quarter(2).Timeline)

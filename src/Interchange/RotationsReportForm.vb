@@ -92,7 +92,7 @@ Public Class RotationsReportForm
                     End Select
                 Next
             Next
-            Me.LogoHeaderBindingSource.DataSource = New LogoHeader(CType(GlobalMatch.Team(_teamType), Team).Name)
+            Me.LogoHeaderBindingSource.DataSource = New LogoHeader(GlobalMatch.Team(_teamType).Name)
             Me.MatchHeaderBindingSource.DataSource = New MatchHeader(GlobalMatch)
             Me.RotationsHeaderBindingSource.DataSource = New RotationsHeader(GlobalMatch, _teamType)
             Me.BenchFooterBindingSource.DataSource = New BenchFooter(GlobalMatch, _teamType)

@@ -161,19 +161,19 @@ Public Class SeasonPlayerReportForm
                         currentMatchReport.Round = currentMatch.Round
                         currentMatchReport.Opposition = currentMatch.AwayTeam.Name
 
-                        'Session totals
+                        'Season totals
                         totalGames += 1
-                        totalRotations = totalRotations + CType(currentPlayer, FTLibrary.MatchPlayer).MatchRotations
+                        totalRotations = totalRotations + currentPlayer.MatchRotations
 
                         'Add quarter data
                         For i As Integer = 1 To 4
-                            currentMatchReport.QuarterTime(i) = CType(currentPlayer.Quarter(i), FTLibrary.Quarter).Time
-                            currentMatchReport.MatchQuarterTime(i) = CType(currentMatch.Quarter(i), FTLibrary.Quarter).Time
+                            currentMatchReport.QuarterTime(i) = currentPlayer.Quarter(i).Time
+                            currentMatchReport.MatchQuarterTime(i) = currentMatch.Quarter(i).Time
                             ' The player's time and the whole match's time are summed side by
                             ' side, so each quarter can be compared against the time available in
                             ' it.
-                            totalQuarterTime(i - 1) = totalQuarterTime(i - 1) + CType(currentPlayer.Quarter(i), FTLibrary.Quarter).Time
-                            quarterTime(i - 1) = quarterTime(i - 1) + CType(currentMatch.Quarter(i), FTLibrary.Quarter).Time
+                            totalQuarterTime(i - 1) = totalQuarterTime(i - 1) + currentPlayer.Quarter(i).Time
+                            quarterTime(i - 1) = quarterTime(i - 1) + currentMatch.Quarter(i).Time
                         Next
 
                         'Calculate highest match time
@@ -208,16 +208,16 @@ Public Class SeasonPlayerReportForm
                         currentMatchReport.Round = currentMatch.Round
                         currentMatchReport.Opposition = currentMatch.HomeTeam.Name
 
-                        'Session totals
+                        'Season totals
                         totalGames += 1
-                        totalRotations = totalRotations + CType(currentPlayer, FTLibrary.MatchPlayer).MatchRotations
+                        totalRotations = totalRotations + currentPlayer.MatchRotations
 
                         'Add quarter data
                         For i As Integer = 1 To 4
-                            currentMatchReport.QuarterTime(i) = CType(currentPlayer.Quarter(i), FTLibrary.Quarter).Time
-                            currentMatchReport.MatchQuarterTime(i) = CType(currentMatch.Quarter(i), FTLibrary.Quarter).Time
-                            totalQuarterTime(i - 1) = totalQuarterTime(i - 1) + CType(currentPlayer.Quarter(i), FTLibrary.Quarter).Time
-                            quarterTime(i - 1) = quarterTime(i - 1) + CType(currentMatch.Quarter(i), FTLibrary.Quarter).Time
+                            currentMatchReport.QuarterTime(i) = currentPlayer.Quarter(i).Time
+                            currentMatchReport.MatchQuarterTime(i) = currentMatch.Quarter(i).Time
+                            totalQuarterTime(i - 1) = totalQuarterTime(i - 1) + currentPlayer.Quarter(i).Time
+                            quarterTime(i - 1) = quarterTime(i - 1) + currentMatch.Quarter(i).Time
                         Next
 
                         'Calculate highest match time
