@@ -34,8 +34,8 @@ Partial Public Class MatchForm
             Try
 
                 ' add table layout panel into column design form
-                Dim TableLayoutPanel7 As New TableLayoutPanel
-                With TableLayoutPanel7
+                Dim playerListLayout As New TableLayoutPanel
+                With playerListLayout
                     .ColumnCount = 2
                     .RowCount = 16
                     .Dock = DockStyle.Fill
@@ -44,13 +44,13 @@ Partial Public Class MatchForm
 
 
                 ' assign the column and row styles
-                With TableLayoutPanel7
+                With playerListLayout
                     .ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
                     .ColumnStyles.Add(New ColumnStyle(SizeType.Percent, 100))
                 End With
 
                 ' add the table layout panel to the form
-                HomeTableLayoutPanel2.Controls.Add(TableLayoutPanel7, 0, 0)
+                HomeTableLayoutPanel2.Controls.Add(playerListLayout, 0, 0)
 
                 ' MatchID numbering starts at 0, the Integer default, and follows the order of
                 ' HomeTeam.Players. It indexes all three button arrays and is stored in each
@@ -141,17 +141,17 @@ Partial Public Class MatchForm
                         ' The test uses floating division, so one row style is added per
                         ' first-column player, which is ceil(Count/2) rows in all. The second
                         ' column shares those rows.
-                        TableLayoutPanel7.RowStyles.Add(New RowStyle(SizeType.Percent, 100))
+                        playerListLayout.RowStyles.Add(New RowStyle(SizeType.Percent, 100))
                     End If
 
                     ' add each button to the match panel layout
                     If player.MatchID < (GlobalMatch.HomeTeam.Players.Count / 2) Then
-                        TableLayoutPanel7.Controls.Add(homePlayerButton(player.MatchID), 0, player.MatchID)
+                        playerListLayout.Controls.Add(homePlayerButton(player.MatchID), 0, player.MatchID)
                     Else
                         ' Players from index ceil(Count/2) fill the second column starting at row
                         ' 0. With 15 players Count/2 is 7.5, so MatchIDs 0-7 go to column 0 and
                         ' 8-14 go to column 1, rows 0-6. With 16 players each column gets 8.
-                        TableLayoutPanel7.Controls.Add(homePlayerButton(player.MatchID), 1, player.MatchID - Math.Ceiling(GlobalMatch.HomeTeam.Players.Count / 2))
+                        playerListLayout.Controls.Add(homePlayerButton(player.MatchID), 1, player.MatchID - Math.Ceiling(GlobalMatch.HomeTeam.Players.Count / 2))
                     End If
 
 

@@ -283,7 +283,7 @@ Partial Public Class MatchForm
             End If
 
             'Perform field switching
-            Dim switchPos As Integer = player1.Status
+            Dim previousStatus As Integer = player1.Status
             Dim playerPosition As String = player1.Settings.Position
             Dim playerRotationColour As Color = player1.Settings.RotationColour
 
@@ -293,7 +293,7 @@ Partial Public Class MatchForm
                 Case FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute : DoHomePlayerToSubstitute(player1)
             End Select
 
-            Select Case switchPos
+            Select Case previousStatus
                 Case FTLibrary.MatchPlayer.MatchPlayerStatus.Field : DoHomePlayerToField(player2)
                 Case FTLibrary.MatchPlayer.MatchPlayerStatus.Bench : DoHomePlayerToBench(player2)
                 Case FTLibrary.MatchPlayer.MatchPlayerStatus.Substitute : DoHomePlayerToSubstitute(player2)

@@ -170,21 +170,21 @@ Partial Public Class MatchForm
             Try
                 'We need to get all the players currently on the bench and create a new list for them.
                 If homeFieldPlayerButton(0) IsNot Nothing Then
-                    Dim tmpBenchList As New List(Of MatchPlayer)
-                    Dim tmpFieldList As New List(Of MatchPlayer)
-                    'We need to get all the players currently on the field and create a new list for them.
+                    Dim reservePlayers As New List(Of MatchPlayer)
+                    Dim benchPlayers As New List(Of MatchPlayer)
+                    'We need to get all the players currently off the field and create a new list for them.
                     For Each player In GlobalMatch.HomeTeam.Players
                         ' Status 2 players and injured Status 1 players (InjuryStatus 2 or 3) go
-                        ' to tmpBenchList. Other Status 1 players go to tmpFieldList. Status 0
+                        ' to reservePlayers. Other Status 1 players go to benchPlayers. Status 0
                         ' players are not repositioned here.
                         If player.Status = 2 Or (player.Status = 1 And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
-                            tmpBenchList.Add(player)
+                            reservePlayers.Add(player)
                         ElseIf player.Status = 1 Then
-                            tmpFieldList.Add(player)
+                            benchPlayers.Add(player)
                         End If
                     Next
                     'Now sort the players in the list based on their current time on the bench.
-                    Dim maxI As Long = tmpFieldList.Count - 1
+                    Dim maxI As Long = benchPlayers.Count - 1
                     Dim i As Long
                     Dim j As Long
                     Dim tempPlayer As MatchPlayer
@@ -193,16 +193,16 @@ Partial Public Class MatchForm
                     ' team order. With zero or one player maxI is -1 or 0, so neither loop runs.
                     For i = 0 To maxI - 1
                         For j = 0 To maxI - i - 1
-                            If tmpFieldList(j).CurrentTime < tmpFieldList(j + 1).CurrentTime Then
-                                tempPlayer = tmpFieldList(j)
-                                tmpFieldList(j) = tmpFieldList(j + 1)
-                                tmpFieldList(j + 1) = tempPlayer
+                            If benchPlayers(j).CurrentTime < benchPlayers(j + 1).CurrentTime Then
+                                tempPlayer = benchPlayers(j)
+                                benchPlayers(j) = benchPlayers(j + 1)
+                                benchPlayers(j + 1) = tempPlayer
                             End If
                         Next
                     Next
                     Dim fieldTop As Integer = 3
 
-                    For Each player In tmpFieldList
+                    For Each player In benchPlayers
                         For Each tmpPlayer In GlobalMatch.HomeTeam.Players
                             If player.MatchID = tmpPlayer.MatchID Then
                                 tmpPlayer.FieldLocation = New Point(4, fieldTop)
@@ -217,7 +217,7 @@ Partial Public Class MatchForm
                     'When then loop through the list and set the new location of them to the buttons.
                     Dim benchTop As Integer = HomeFieldRotationsListView.Top - 3
 
-                    For Each player In tmpBenchList
+                    For Each player In reservePlayers
                         ' Height is subtracted before placing, so the list stacks upward and the
                         ' lowest button ends 3 px above HomeFieldRotationsListView. With that list
                         ' at top 500 and 44 px buttons, tops are 453, 409.

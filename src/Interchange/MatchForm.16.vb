@@ -102,9 +102,9 @@ Partial Public Class MatchForm
             ' Player1 is moved first using player2's still-unchanged status, which overwrites
             ' player1.Status. The old values are kept so that player2 can be moved to player1's
             ' former place.
-            Dim _previousStatus As Integer = player1.Status
-            Dim _previousPosition As String = player1.Settings.Position
-            Dim _previousColour As Color = player1.Settings.RotationColour
+            Dim previousStatus As Integer = player1.Status
+            Dim previousPosition As String = player1.Settings.Position
+            Dim previousColour As Color = player1.Settings.RotationColour
 
             Select Case player2.Status
 
@@ -117,7 +117,7 @@ Partial Public Class MatchForm
 
             End Select
 
-            Select Case _previousStatus
+            Select Case previousStatus
 
                 Case 0
                     DoAwayPlayerToField(player2)
@@ -129,12 +129,12 @@ Partial Public Class MatchForm
             End Select
 
             player1.Settings.Position = player2.Settings.Position
-            player2.Settings.Position = _previousPosition
+            player2.Settings.Position = previousPosition
             ' Positions always swap, but rotation colours swap only when RotationSwitchSystem is
             ' on.
             If GlobalSettings.Interchange.RotationSwitchSystem = True Then
                 player1.Settings.RotationColour = player2.Settings.RotationColour
-                player2.Settings.RotationColour = _previousColour
+                player2.Settings.RotationColour = previousColour
             End If
 
             ' The statuses read here are already the post-swap values. A field-to-field swap
@@ -142,9 +142,9 @@ Partial Public Class MatchForm
             ' field, PlayerOff is written twice and keeps player2's ID.
             If GlobalMatch.InProgress And (player1.Status > 0 Or player2.Status > 0) Then
 
-                Dim gr As New MatchTeamGoalRotation
+                Dim goalRotation As New MatchTeamGoalRotation
 
-                With gr
+                With goalRotation
 
                     .Time = GlobalMatch.CurrentTime
 
@@ -170,7 +170,7 @@ Partial Public Class MatchForm
 
                 End With
 
-                _awayGoalRotationList.Add(gr)
+                _awayGoalRotationList.Add(goalRotation)
 
             End If
 
@@ -243,12 +243,12 @@ Partial Public Class MatchForm
 
                 ' Player1's location is saved before it is overwritten, so that player2 can take
                 ' it.
-                Dim _previousLocation As Point = player1.FieldLocation
+                Dim previousLocation As Point = player1.FieldLocation
 
                 player1.FieldLocation = player2.FieldLocation
                 SetAwayPlayerControlLocation(player1)
 
-                player2.FieldLocation = _previousLocation
+                player2.FieldLocation = previousLocation
                 SetAwayPlayerControlLocation(player2)
 
             Catch ex As Exception
@@ -275,7 +275,7 @@ Partial Public Class MatchForm
 
                 ' This counts players whose on-field state differs between the snapshot and now.
                 ' One team timeline entry is removed per counted player after the loop.
-                Dim _rotationCount As Integer = 0
+                Dim rotationCount As Integer = 0
 
                 For Each p As UndoPlayer In undoItem.Players
 
@@ -284,7 +284,7 @@ Partial Public Class MatchForm
                     If p.Status = 0 And GlobalMatch.AwayTeam.Players(p.MatchID).Status > 0 _
                     Or p.Status > 0 And GlobalMatch.AwayTeam.Players(p.MatchID).Status = 0 Then
 
-                        _rotationCount += 1
+                        rotationCount += 1
                         ' Time elapsed since the snapshot is credited back. For example, a
                         ' snapshot CurrentTime of 120, taken at 600 with the clock now at 645,
                         ' restores 165.
@@ -355,7 +355,7 @@ Partial Public Class MatchForm
 
                 Next
 
-                For i As Integer = 0 To _rotationCount - 1
+                For i As Integer = 0 To rotationCount - 1
 
                     GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline.RemoveAt(GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).Timeline.Count - 1)
 

@@ -416,10 +416,10 @@ Partial Public Class MatchForm
                 If awayFieldPlayerButton(0) IsNot Nothing Then
 
                     ' Declare the temporary variables
-                    Dim activePlayers As New List(Of MatchPlayer)
-                    Dim inactivePlayers As New List(Of MatchPlayer)
-                    Dim activePlayer As MatchPlayer
-                    Dim inactivePlayer As MatchPlayer
+                    Dim reservePlayers As New List(Of MatchPlayer)
+                    Dim benchPlayers As New List(Of MatchPlayer)
+                    Dim reservePlayer As MatchPlayer
+                    Dim benchPlayer As MatchPlayer
                     Dim i As Long
                     Dim j As Long
                     Dim k As Long
@@ -430,31 +430,31 @@ Partial Public Class MatchForm
                     For Each player In GlobalMatch.AwayTeam.Players
 
                         ' Players with Status 2 and bench players flagged by InjuryStatus go to
-                        ' the active list, stacked from the bottom of the bench panel; other bench
-                        ' players go to the inactive list, stacked from the top; players matching
+                        ' the reserve list, stacked from the bottom of the bench panel; other bench
+                        ' players go to the bench list, stacked from the top; players matching
                         ' neither test are not moved here.
                         If player.Status = 2 Or (player.Status = 1 And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
 
-                            activePlayers.Add(player)
+                            reservePlayers.Add(player)
 
                         ElseIf player.Status = 1 Then
 
-                            inactivePlayers.Add(player)
+                            benchPlayers.Add(player)
 
                         End If
 
                     Next player
 
-                    ' Sort the inactive players by last time subbed out (desc)
-                    k = inactivePlayers.Count - 1
+                    ' Sort the bench players by last time subbed out (desc)
+                    k = benchPlayers.Count - 1
                     ' Descending bubble sort on CurrentTime. For example, times 5, 9, 2 become 9,
                     ' 5, 2. With zero or one player, k - 1 is below 0 and neither loop runs.
                     For i = 0 To k - 1
                         For j = 0 To k - i - 1
-                            If inactivePlayers(j).CurrentTime < inactivePlayers(j + 1).CurrentTime Then
-                                placeHolder = inactivePlayers(j)
-                                inactivePlayers(j) = inactivePlayers(j + 1)
-                                inactivePlayers(j + 1) = placeHolder
+                            If benchPlayers(j).CurrentTime < benchPlayers(j + 1).CurrentTime Then
+                                placeHolder = benchPlayers(j)
+                                benchPlayers(j) = benchPlayers(j + 1)
+                                benchPlayers(j + 1) = placeHolder
                             End If
                         Next j
                     Next i
@@ -464,27 +464,27 @@ Partial Public Class MatchForm
                     ' Buttons stack downward from y 3, each placed one button height below the
                     ' previous one. FieldLocation is set on the team list entry whose MatchID
                     ' matches.
-                    For Each inactivePlayer In inactivePlayers
+                    For Each benchPlayer In benchPlayers
                         For Each player In GlobalMatch.AwayTeam.Players
-                            If player.MatchID = inactivePlayer.MatchID Then
+                            If player.MatchID = benchPlayer.MatchID Then
                                 player.FieldLocation = New Point(4, topLoc)
                                 Me.SetAwayPlayerControlLocation(player)
-                                topLoc += Me.awayFieldPlayerButton(inactivePlayer.MatchID).Height
+                                topLoc += Me.awayFieldPlayerButton(benchPlayer.MatchID).Height
                                 Exit For
                             End If
                         Next player
-                    Next inactivePlayer
+                    Next benchPlayer
 
                     ' Verify Off Field Player Button Location
                     topLoc = Me.AwayFieldRotationsListView.Top - 3
                     ' Buttons stack upward from 3 px above AwayFieldRotationsListView, in team
-                    ' order, so the first active player sits lowest. For example, with Top at 400
+                    ' order, so the first reserve player sits lowest. For example, with Top at 400
                     ' and 30 px buttons, the first goes to y 367 and the second to y 337.
-                    For Each activePlayer In activePlayers
-                        topLoc -= Me.awayFieldPlayerButton(activePlayer.MatchID).Height
-                        activePlayer.FieldLocation = New Point(4, topLoc)
-                        Me.SetAwayPlayerControlLocation(activePlayer)
-                    Next activePlayer
+                    For Each reservePlayer In reservePlayers
+                        topLoc -= Me.awayFieldPlayerButton(reservePlayer.MatchID).Height
+                        reservePlayer.FieldLocation = New Point(4, topLoc)
+                        Me.SetAwayPlayerControlLocation(reservePlayer)
+                    Next reservePlayer
 
 
                 End If

@@ -148,11 +148,11 @@ Partial Public Class MatchForm
 
                         _selectedContextID = CInt(receivedMessage.ToString.Substring(7, 2))
 
-                        Dim injuredPlayerInjuryStatus As Integer = CInt(receivedMessage.ToString.Substring(9, 1))
+                        Dim newInjuryStatus As Integer = CInt(receivedMessage.ToString.Substring(9, 1))
 
                         ' This is read before SetPlayerInjuryStatus runs, so the old and new
                         ' status can be compared below.
-                        Dim tmpInjuryStatus As Integer = GlobalMatch.Team(_selectedContextType).Players(_selectedContextID).InjuryStatus
+                        Dim oldInjuryStatus As Integer = GlobalMatch.Team(_selectedContextType).Players(_selectedContextID).InjuryStatus
 
                         ' A status of 2 or more adds an injury record stamped with the current
                         ' quarter and time.
@@ -162,7 +162,7 @@ Partial Public Class MatchForm
                             GlobalMatch.Team(_selectedContextType).Injuries.Last.Quarter = GlobalMatch.CurrentQuarter
                             GlobalMatch.Team(_selectedContextType).Injuries.Last.QuarterTime = GlobalMatch.CurrentTime
 
-                            GlobalMatch.Team(_selectedContextType).Injuries.Last.Player.InjuryStatus = injuredPlayerInjuryStatus
+                            GlobalMatch.Team(_selectedContextType).Injuries.Last.Player.InjuryStatus = newInjuryStatus
                         End If
 
                         ' This is called while the player still holds the old status.
@@ -172,11 +172,11 @@ Partial Public Class MatchForm
                         ' and the 2-and-above band, in either direction. It is also only added
                         ' while the match is in progress or paused. For example, a change from 1
                         ' to 3 adds one event, while a change from 2 to 3 adds none.
-                        If (((injuredPlayerInjuryStatus >= 2 And tmpInjuryStatus <= 1) Or (injuredPlayerInjuryStatus <= 1 And tmpInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused)) Then
+                        If (((newInjuryStatus >= 2 And oldInjuryStatus <= 1) Or (newInjuryStatus <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused)) Then
                             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent())
                         End If
 
-                        SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, injuredPlayerInjuryStatus)
+                        SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, newInjuryStatus)
                     Case 416
                         ' Commands 416-418, 421, 422, 424 and 425 share this layout. Digit 6 is
                         ' the team (1 Home, 2 Away; other values do nothing) and digits 7-8 are

@@ -538,7 +538,7 @@ Namespace Interchange
 		End Sub
 
 		''' <summary>
-		''' Shared by all three status boxes. SelectedIndex is treated directly as a PlayerStatus
+		''' Shared by all three status boxes. SelectedIndex is treated directly as a MatchPlayerInjuryStatus
 		''' value, so it only means something while the item order built in ShowPlayerPanel matches
 		''' the status values. Changes made while no player panel is visible are ignored.
 		''' </summary>
@@ -547,43 +547,43 @@ Namespace Interchange
 
 			If HomePlayerPanel.Visible Or HomePositionPlayerPanel.Visible Or FieldPlayerPanel.Visible Then
 
-				Dim sel As Integer = CType(sender, ComboBox).SelectedIndex
-				Dim sta As Integer = GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).InjuryStatus
+				Dim newInjuryStatus As Integer = CType(sender, ComboBox).SelectedIndex
+				Dim oldInjuryStatus As Integer = GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).InjuryStatus
 
 				' This also absorbs every programmatic reset below: restoring the old index on
 				' Cancel and the resync at the end both land here and stop.
-				If sel = sta Then
+				If newInjuryStatus = oldInjuryStatus Then
 					' Do nothing (triggered manually).
 					Exit Sub
-				ElseIf sel = MatchPlayerInjuryStatus.Injured Then
+				ElseIf newInjuryStatus = MatchPlayerInjuryStatus.Injured Then
 					' Checks run in this order, so a move from Injured straight to Iced shows only
 					' the Iced question. Button2 makes Cancel the default, so pressing Enter keeps
 					' the old status.
 					If MessageBox.Show("This will flag [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "] as injured." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
-						CType(sender, ComboBox).SelectedIndex = sta
+						CType(sender, ComboBox).SelectedIndex = oldInjuryStatus
 						Exit Sub
 					End If
-				ElseIf sel = MatchPlayerInjuryStatus.Iced Then
+				ElseIf newInjuryStatus = MatchPlayerInjuryStatus.Iced Then
 					If MessageBox.Show("This will flag [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "] as iced/limit reached." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
-						CType(sender, ComboBox).SelectedIndex = sta
+						CType(sender, ComboBox).SelectedIndex = oldInjuryStatus
 						Exit Sub
 					End If
-				ElseIf sta = MatchPlayerInjuryStatus.Injured Then
+				ElseIf oldInjuryStatus = MatchPlayerInjuryStatus.Injured Then
 					If MessageBox.Show("The injury flag will be removed from [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "]." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
-						CType(sender, ComboBox).SelectedIndex = sta
+						CType(sender, ComboBox).SelectedIndex = oldInjuryStatus
 						Exit Sub
 					End If
-				ElseIf sta = MatchPlayerInjuryStatus.Iced Then
+				ElseIf oldInjuryStatus = MatchPlayerInjuryStatus.Iced Then
 					If MessageBox.Show("The iced/limit reached flag will be removed from [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "]." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
-						CType(sender, ComboBox).SelectedIndex = sta
+						CType(sender, ComboBox).SelectedIndex = oldInjuryStatus
 						Exit Sub
 					End If
 				End If
@@ -591,14 +591,14 @@ Namespace Interchange
 				' A new injury record is added on every change into Injured, Iced or any higher
 				' value, including Injured to Iced. It stores the quarter and clock at the moment
 				' of the change.
-				If sel >= MatchPlayerInjuryStatus.Injured Then
+				If newInjuryStatus >= MatchPlayerInjuryStatus.Injured Then
 
 					GlobalMatch.HomeTeam.Injuries.Add(New MatchPlayerInjury())
 					GlobalMatch.HomeTeam.Injuries(GlobalMatch.HomeTeam.Injuries.Count - 1).Player = _
 						GetMatchPlayerExtended(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)))
 					GlobalMatch.HomeTeam.Injuries(GlobalMatch.HomeTeam.Injuries.Count - 1).Quarter = GlobalMatch.CurrentQuarter
 					GlobalMatch.HomeTeam.Injuries(GlobalMatch.HomeTeam.Injuries.Count - 1).QuarterTime = GlobalMatch.CurrentTime
-					GlobalMatch.HomeTeam.Injuries(GlobalMatch.HomeTeam.Injuries.Count - 1).Player.InjuryStatus = sel
+					GlobalMatch.HomeTeam.Injuries(GlobalMatch.HomeTeam.Injuries.Count - 1).Player.InjuryStatus = newInjuryStatus
 
 				End If
 
@@ -611,8 +611,8 @@ Namespace Interchange
 				' Register a change event for the injury status. This propagates updates to rosters and
 				' lineup reports, works with round robins and tracks changes in the eventlogs for in game substitutions.
 
-				If (((sel >= MatchPlayerInjuryStatus.Injured And sta < MatchPlayerInjuryStatus.Injured) Or _
-					(sel < MatchPlayerInjuryStatus.Injured And sta >= MatchPlayerInjuryStatus.Injured)) And _
+				If (((newInjuryStatus >= MatchPlayerInjuryStatus.Injured And oldInjuryStatus < MatchPlayerInjuryStatus.Injured) Or _
+					(newInjuryStatus < MatchPlayerInjuryStatus.Injured And oldInjuryStatus >= MatchPlayerInjuryStatus.Injured)) And _
 					(GlobalMatch.InProgress Or GlobalMatch.IsPaused)) Then _
 					GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent())
 
@@ -621,9 +621,9 @@ Namespace Interchange
 
 				SendNetworkMessage(NetworkMessage.MatchPlayerInjuryStatus, CType(1, Byte) _
 								   & Format(_homeFieldSwitchList(0), "00") _
-								   & CType(sel, Byte))
+								   & CType(newInjuryStatus, Byte))
 
-				SetPlayerInjuryStatus("Home", _homeFieldSwitchList(0), sel)
+				SetPlayerInjuryStatus("Home", _homeFieldSwitchList(0), newInjuryStatus)
 
 				' Each assignment raises SelectedIndexChanged again; those calls stop at the
 				' equality check once InjuryStatus holds the new value.

@@ -17,66 +17,66 @@ Partial Public Class MatchForm
 
 		' Skips the work when no player panel is showing.
 		If HomePlayerPanel.Visible = True Or HomePositionPlayerPanel.Visible = True Or FieldPlayerPanel.Visible = True Then
-			Dim Selection As Color = Color.Transparent
-			Dim SelectionEnum As Integer = 0
+			Dim selectedColour As Color = Color.Transparent
+			Dim colourCode As Integer = 0
 
-			' Any text that matches no case, such as "None", leaves Selection as Transparent,
+			' Any text that matches no case, such as "None", leaves selectedColour as Transparent,
 			' which maps to code 0.
 			Select Case CType(sender, ComboBox).Text
 				Case "Blue"
-					Selection = Color.Blue
+					selectedColour = Color.Blue
 				Case "Green"
-					Selection = Color.LawnGreen
+					selectedColour = Color.LawnGreen
 				Case "Orange"
-					Selection = Color.Orange
+					selectedColour = Color.Orange
 				Case "Pink"
-					Selection = Color.DeepPink
+					selectedColour = Color.DeepPink
 				Case "Purple"
-					Selection = Color.Purple
+					selectedColour = Color.Purple
 				Case "Red"
-					Selection = Color.Red
+					selectedColour = Color.Red
 				Case "Yellow"
-					Selection = Color.Yellow
+					selectedColour = Color.Yellow
 			End Select
 
 			' Setting the three combo boxes' Text further down can raise this handler again for
 			' the other boxes. This check ends those re-entries once the stored colour already
 			' matches, so message 421 is sent once per real change.
-			If GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).Settings.RotationColour = Selection Then
+			If GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).Settings.RotationColour = selectedColour Then
 				Exit Sub
 			End If
 
 			' The numeric codes 0 to 7 follow the colour order of the first Select and are what
 			' message 421 carries.
-			Select Case Selection
+			Select Case selectedColour
 				Case Color.Transparent
-					SelectionEnum = 0
+					colourCode = 0
 				Case Color.Blue
-					SelectionEnum = 1
+					colourCode = 1
 				Case Color.LawnGreen
-					SelectionEnum = 2
+					colourCode = 2
 				Case Color.Orange
-					SelectionEnum = 3
+					colourCode = 3
 				Case Color.DeepPink
-					SelectionEnum = 4
+					colourCode = 4
 				Case Color.Purple
-					SelectionEnum = 5
+					colourCode = 5
 				Case Color.Red
-					SelectionEnum = 6
+					colourCode = 6
 				Case Color.Yellow
-					SelectionEnum = 7
+					colourCode = 7
 			End Select
 
 			' Payload is a literal "1", then the player index padded to two digits, then the
 			' colour code. Example: player 7 set to Orange sends "1073". An index of 100 or more
 			' gives three digits and lengthens the payload.
-			SendNetworkMessage(421, "1" & Format(_homeFieldSwitchList(0), "00") & SelectionEnum)
+			SendNetworkMessage(421, "1" & Format(_homeFieldSwitchList(0), "00") & colourCode)
 
-			SetPlayerRotationColour("Home", _homeFieldSwitchList(0), Selection)
+			SetPlayerRotationColour("Home", _homeFieldSwitchList(0), selectedColour)
 
 			SortHomeRotationListView()
 
-			' Reads back the stored colour rather than Selection, so all three panels show the
+			' Reads back the stored colour rather than selectedColour, so all three panels show the
 			' value actually held for the player.
 			Select Case GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).Settings.RotationColour
 				Case Color.Transparent
@@ -366,12 +366,12 @@ Partial Public Class MatchForm
 
 						' Red pen, 10 px wide. The arrowhead is at p2, the later entry in the
 						' list.
-						Dim BlackPen As New System.Drawing.Pen(Brushes.Red, 10)
-						BlackPen.StartCap = Drawing2D.LineCap.Flat
-						BlackPen.EndCap = Drawing2D.LineCap.ArrowAnchor
+						Dim arrowPen As New System.Drawing.Pen(Brushes.Red, 10)
+						arrowPen.StartCap = Drawing2D.LineCap.Flat
+						arrowPen.EndCap = Drawing2D.LineCap.ArrowAnchor
 
-						g.DrawLine(BlackPen, p1, p2)
-						BlackPen.Dispose()
+						g.DrawLine(arrowPen, p1, p2)
+						arrowPen.Dispose()
 						g.Dispose()
 					Next
 				End If

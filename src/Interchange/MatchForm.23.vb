@@ -220,17 +220,17 @@ Partial Public Class MatchForm
 
                         ' Drawing done through CreateGraphics is not kept. The next repaint of the
                         ' panel, such as after Invalidate, erases it.
-                        Dim egr As Graphics = FieldFieldPanel.CreateGraphics
-                        egr.SmoothingMode = SmoothingMode.AntiAlias
-                        Dim myPen As Pen
-                        myPen = New Pen(Brushes.Yellow, 10)
-                        myPen.StartCap = LineCap.Flat
+                        Dim g As Graphics = FieldFieldPanel.CreateGraphics
+                        g.SmoothingMode = SmoothingMode.AntiAlias
+                        Dim arrowPen As Pen
+                        arrowPen = New Pen(Brushes.Yellow, 10)
+                        arrowPen.StartCap = LineCap.Flat
                         ' The arrowhead sits on the next player in the chain, whose place this
                         ' player takes.
-                        myPen.EndCap = LineCap.ArrowAnchor
-                        egr.DrawLine(myPen, pointA, pointB)
-                        myPen.Dispose()
-                        egr.Dispose()
+                        arrowPen.EndCap = LineCap.ArrowAnchor
+                        g.DrawLine(arrowPen, pointA, pointB)
+                        arrowPen.Dispose()
+                        g.Dispose()
                     Next
                 End If
             Catch ex As Exception

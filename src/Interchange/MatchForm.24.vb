@@ -45,7 +45,7 @@ Partial Public Class MatchForm
                 ' The home rotation list is rebuilt only when opposition interchange is not being
                 ' recorded.
                 If GlobalMatch.RecordOppositionInterchange = False Then
-                    Dim x As New List(Of MatchPlayer)
+                    Dim fieldPlayers As New List(Of MatchPlayer)
                     For Each p As MatchPlayer In GlobalMatch.HomeTeam.Players
                         If p.Status = MatchPlayer.MatchPlayerStatus.Field Then
                             ' apply weighting
@@ -74,28 +74,28 @@ Partial Public Class MatchForm
                             ' CurrentTime 300 gives 20000 - 300 = 19700. Bands stay apart only
                             ' while CurrentTime is below 10000.
                             p.RotationID -= p.CurrentTime ' sort by time on
-                            x.Add(p)
+                            fieldPlayers.Add(p)
                         End If
                     Next
                     ' sort list
-                    Dim iCount As Long = x.Count - 1
+                    Dim lastIndex As Long = fieldPlayers.Count - 1
                     ' Bubble sort, ascending by RotationID. An empty or one-item list skips both
                     ' loops.
-                    For i As Long = 0 To iCount - 1
-                        For j As Long = 0 To iCount - i - 1
+                    For i As Long = 0 To lastIndex - 1
+                        For j As Long = 0 To lastIndex - i - 1
                             ' Equal IDs are swapped too, so players with the same weight have no
                             ' fixed order.
-                            If x(j).RotationID >= x(j + 1).RotationID Then
+                            If fieldPlayers(j).RotationID >= fieldPlayers(j + 1).RotationID Then
                                 ' swap variables
-                                Dim temp As MatchPlayer = x(j)
-                                x(j) = x(j + 1)
-                                x(j + 1) = temp
+                                Dim temp As MatchPlayer = fieldPlayers(j)
+                                fieldPlayers(j) = fieldPlayers(j + 1)
+                                fieldPlayers(j + 1) = temp
                             End If
                         Next
                     Next
                     ' add players to listview
                     HomeRotationListView.Items.Clear()
-                    For Each p As MatchPlayer In x
+                    For Each p As MatchPlayer In fieldPlayers
                         Dim lvItem As New ListViewItem(New String() {p.Number, p.FullName(GlobalSettings.PlayerNameDisplayMode, False), CalcMinutes(p.CurrentTime, False)})
                         If p.Settings.RotationColour <> Color.Transparent Then
                             lvItem.BackColor = p.Settings.RotationColour

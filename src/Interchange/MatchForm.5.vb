@@ -292,21 +292,21 @@ Partial Public Class MatchForm
                 End If
 
                 If GlobalSettings.Interchange.GoalCheckSystem = True Then
-                    Dim PopR As Boolean
+                    Dim removed As Boolean
                     ' Entries are removed once they are at least GoalCheckLength old. With a
                     ' length of 60, a rotation at 100 goes on the tick where the time reaches 160.
                     ' The For Each is left after each removal and restarted, because changing the
                     ' collection mid-enumeration would break the loop.
                     Do
-                        PopR = False
+                        removed = False
                         For Each r As MatchTeamGoalRotation In _homeGoalRotationList
                             If GlobalMatch.CurrentTime - r.Time >= GlobalSettings.Interchange.GoalCheckLength Then
                                 _homeGoalRotationList.Remove(r)
-                                PopR = True
+                                removed = True
                                 Exit For
                             End If
                         Next
-                    Loop While PopR = True
+                    Loop While removed = True
                 End If
             End With
 

@@ -248,10 +248,10 @@ Partial Public Class MatchForm
     Private Sub AssessingContextItem_Click(ByVal sender As Object, ByVal e As EventArgs) Handles AssessingContextItem.Click
 
         ' Starts as Available, so unchecking the item clears any injury status.
-        Dim status As Integer = MatchPlayerInjuryStatus.Unassigned
+        Dim newInjuryStatus As Integer = MatchPlayerInjuryStatus.Unassigned
         Dim oldInjuryStatus As Integer = GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID).InjuryStatus
 
-        If AssessingContextItem.Checked = True Then status = MatchPlayerInjuryStatus.Assessing
+        If AssessingContextItem.Checked = True Then newInjuryStatus = MatchPlayerInjuryStatus.Assessing
 
         ' Called before SetPlayerInjuryStatus, so the player passed in still holds the old injury
         ' status.
@@ -259,15 +259,15 @@ Partial Public Class MatchForm
 
         'Game time timeline calculations
         'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
-        If ((status >= 2 And oldInjuryStatus <= 1) Or (status <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        If ((newInjuryStatus >= 2 And oldInjuryStatus <= 1) Or (newInjuryStatus <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 
-        ' The status integer is appended as-is. For example, home index 5 set to Assessing gives
+        ' The newInjuryStatus integer is appended as-is. For example, home index 5 set to Assessing gives
         ' "105" followed by that value.
-        SendNetworkMessage(NetworkModule.NetworkMessage.MatchPlayerInjuryStatus, If(_selectedContextType = "Away", "2", "1") & Format$(_selectedContextID, "00") & status)
+        SendNetworkMessage(NetworkModule.NetworkMessage.MatchPlayerInjuryStatus, If(_selectedContextType = "Away", "2", "1") & Format$(_selectedContextID, "00") & newInjuryStatus)
 
-        SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, status)
+        SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, newInjuryStatus)
 
     End Sub
 
@@ -286,10 +286,10 @@ Partial Public Class MatchForm
             End If
         End If
 
-        Dim status As Integer = MatchPlayerInjuryStatus.Unassigned
+        Dim newInjuryStatus As Integer = MatchPlayerInjuryStatus.Unassigned
         Dim oldInjuryStatus As Integer = GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID).InjuryStatus
         If InjuredContextItem.Checked = True Then
-            status = MatchPlayerInjuryStatus.Injured
+            newInjuryStatus = MatchPlayerInjuryStatus.Injured
 
             ' An injury record is created only when the flag is set. Clearing the flag adds no
             ' record.
@@ -301,7 +301,7 @@ Partial Public Class MatchForm
 
             ' The record's player is given the new status here because the team player's
             ' InjuryStatus is changed only later, by SetPlayerInjuryStatus.
-            GlobalMatch.Team(_selectedContextType).Injuries(GlobalMatch.Team(_selectedContextType).Injuries.Count - 1).Player.InjuryStatus = status
+            GlobalMatch.Team(_selectedContextType).Injuries(GlobalMatch.Team(_selectedContextType).Injuries.Count - 1).Player.InjuryStatus = newInjuryStatus
         End If
 
         ' Called before SetPlayerInjuryStatus, so the player passed in still holds the old injury
@@ -310,13 +310,13 @@ Partial Public Class MatchForm
 
         'Game time timeline calculations
         'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
-        If ((status >= 2 And oldInjuryStatus <= 1) Or (status <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        If ((newInjuryStatus >= 2 And oldInjuryStatus <= 1) Or (newInjuryStatus <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 
-        SendNetworkMessage(NetworkModule.NetworkMessage.MatchPlayerInjuryStatus, If(_selectedContextType = "Away", "2", "1") & Format$(_selectedContextID, "00") & status)
+        SendNetworkMessage(NetworkModule.NetworkMessage.MatchPlayerInjuryStatus, If(_selectedContextType = "Away", "2", "1") & Format$(_selectedContextID, "00") & newInjuryStatus)
 
-        SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, status)
+        SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, newInjuryStatus)
 
     End Sub
 
@@ -333,11 +333,11 @@ Partial Public Class MatchForm
             End If
         End If
 
-        Dim status As Integer = MatchPlayerInjuryStatus.Unassigned
+        Dim newInjuryStatus As Integer = MatchPlayerInjuryStatus.Unassigned
         Dim oldInjuryStatus As Integer = GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID).InjuryStatus
         ' Same sequence as the injured handler, with IcedUp as the status recorded.
         If IcedUpContextItem.Checked = True Then
-            status = MatchPlayerInjuryStatus.Iced
+            newInjuryStatus = MatchPlayerInjuryStatus.Iced
 
             Dim tmpMatchPlayerInjury As New MatchPlayerInjury
             tmpMatchPlayerInjury.Player = PlayerMatchModule.GetMatchPlayerExtended(GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID))
@@ -345,20 +345,20 @@ Partial Public Class MatchForm
             tmpMatchPlayerInjury.QuarterTime = GlobalMatch.CurrentTime
             GlobalMatch.Team(_selectedContextType).Injuries.Add(tmpMatchPlayerInjury)
 
-            GlobalMatch.Team(_selectedContextType).Injuries(GlobalMatch.Team(_selectedContextType).Injuries.Count - 1).Player.InjuryStatus = status
+            GlobalMatch.Team(_selectedContextType).Injuries(GlobalMatch.Team(_selectedContextType).Injuries.Count - 1).Player.InjuryStatus = newInjuryStatus
         End If
 
         AddUndoInjury(_selectedContextType, GlobalMatch.Team(_selectedContextType).Players.Item(_selectedContextID))
 
         'Game time timeline calculations
         'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
-        If ((status >= 2 And oldInjuryStatus <= 1) Or (status <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        If ((newInjuryStatus >= 2 And oldInjuryStatus <= 1) Or (newInjuryStatus <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 
-        SendNetworkMessage(NetworkModule.NetworkMessage.MatchPlayerInjuryStatus, If(_selectedContextType = "Away", "2", "1") & Format$(_selectedContextID, "00") & status)
+        SendNetworkMessage(NetworkModule.NetworkMessage.MatchPlayerInjuryStatus, If(_selectedContextType = "Away", "2", "1") & Format$(_selectedContextID, "00") & newInjuryStatus)
 
-        SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, status)
+        SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, newInjuryStatus)
 
     End Sub
 
