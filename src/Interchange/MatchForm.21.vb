@@ -559,28 +559,28 @@ Namespace Interchange
 					' Checks run in this order, so a move from Injured straight to Iced shows only
 					' the Iced question. Button2 makes Cancel the default, so pressing Enter keeps
 					' the old status.
-					If MessageBox.Show("This will flag [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "] as injured." & vbNewLine & _
+					If MessageBox.Show("This will flag [" & GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).ToString & "] as injured." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
 						CType(sender, ComboBox).SelectedIndex = oldInjuryStatus
 						Exit Sub
 					End If
 				ElseIf newInjuryStatus = MatchPlayerInjuryStatus.Iced Then
-					If MessageBox.Show("This will flag [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "] as iced/limit reached." & vbNewLine & _
+					If MessageBox.Show("This will flag [" & GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).ToString & "] as iced/limit reached." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
 						CType(sender, ComboBox).SelectedIndex = oldInjuryStatus
 						Exit Sub
 					End If
 				ElseIf oldInjuryStatus = MatchPlayerInjuryStatus.Injured Then
-					If MessageBox.Show("The injury flag will be removed from [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "]." & vbNewLine & _
+					If MessageBox.Show("The injury flag will be removed from [" & GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).ToString & "]." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
 						CType(sender, ComboBox).SelectedIndex = oldInjuryStatus
 						Exit Sub
 					End If
 				ElseIf oldInjuryStatus = MatchPlayerInjuryStatus.Iced Then
-					If MessageBox.Show("The iced/limit reached flag will be removed from [" & CType(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)), Player).ToString & "]." & vbNewLine & _
+					If MessageBox.Show("The iced/limit reached flag will be removed from [" & GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).ToString & "]." & vbNewLine & _
 						   My.Resources.MessageBoxQuestionContinue, My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, _
 						   MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.Cancel Then
 						CType(sender, ComboBox).SelectedIndex = oldInjuryStatus
@@ -619,7 +619,7 @@ Namespace Interchange
 
 				' Inform opposition if any and update home players.
 
-				SendNetworkMessage(NetworkMessage.MatchPlayerInjuryStatus, CType(1, Byte) _
+				SendNetworkMessage(NetworkMessage.MatchPlayerInjuryStatus, "1" _
 								   & Format(_homeFieldSwitchList(0), "00") _
 								   & CType(newInjuryStatus, Byte))
 

@@ -25,7 +25,7 @@ Partial Public Class MatchForm
                                 ' wrapping to the last entry when the substitute is first, because
                                 ' that player takes the substitute spot. Button2 is Cancel, so
                                 ' pressing Enter cancels.
-                                Dim response As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted.{1}Do you want to continue?", If(switchIndex = 0, DirectCast(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(_homeFieldSwitchList.Count - 1)), Player).ToString, DirectCast(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex - 1)), Player).ToString), vbCrLf), My.Resources.MessageBoxCaption, System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button2)
+                                Dim response As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted.{1}Do you want to continue?", If(switchIndex = 0, GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(_homeFieldSwitchList.Count - 1)).ToString, GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex - 1)).ToString), vbCrLf), My.Resources.MessageBoxCaption, System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button2)
                                 ' Cancel returns before the network message is sent and before any
                                 ' player is changed, so the chain stays selected.
                                 If response = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
@@ -251,7 +251,7 @@ Partial Public Class MatchForm
                     If GlobalMatch.CurrentQuarter > 0 Then
                         For switchIndex As Integer = 0 To _awayFieldSwitchList.Count - 1
                             If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).Status = MatchPlayer.MatchPlayerStatus.Substitute Then
-                                Dim response As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted.{1}Do you want to continue?", If(switchIndex = 0, DirectCast(GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(_awayFieldSwitchList.Count - 1)), Player).ToString, DirectCast(GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex - 1)), Player).ToString), vbCrLf), My.Resources.MessageBoxCaption, System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button2)
+                                Dim response As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted.{1}Do you want to continue?", If(switchIndex = 0, GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(_awayFieldSwitchList.Count - 1)).ToString, GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex - 1)).ToString), vbCrLf), My.Resources.MessageBoxCaption, System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button2)
                                 If response = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
                             End If
                         Next
