@@ -156,7 +156,7 @@ Partial Public Class MatchForm
 
                         ' A status of 2 or more adds an injury record stamped with the current
                         ' quarter and time.
-                        If CInt(receivedMessage.ToString.Substring(9, 1)) >= 2 Then
+                        If newInjuryStatus >= 2 Then
                             GlobalMatch.Team(_selectedContextType).Injuries.Add(New MatchPlayerInjury())
                             GlobalMatch.Team(_selectedContextType).Injuries.Last.Player = CType(GetMatchPlayerExtended(GlobalMatch.Team(_selectedContextType).Players(_selectedContextID)), MatchPlayerExtended)
                             GlobalMatch.Team(_selectedContextType).Injuries.Last.Quarter = GlobalMatch.CurrentQuarter
