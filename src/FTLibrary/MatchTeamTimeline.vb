@@ -9,8 +9,7 @@ Namespace FTLibrary
     Public Class MatchTeamTimeline
 
         ''' <summary>
-        ''' The move recorded. The Interchange forms pass the plain numbers 1, 3 and 4 for
-        ''' ReplaceOut, InjuryOut and SubRecall.
+        ''' The move recorded.
         ''' </summary>
         Public Enum TimelineTypes
             ''' <summary>Onto the field from the bench.</summary>

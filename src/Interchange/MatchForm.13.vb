@@ -531,7 +531,7 @@ Partial Public Class MatchForm
                 UpdateHomeTimeline(player)
 
                 'Create player current timeline
-                CreatePlayerTimeline(player, 3)
+                CreatePlayerTimeline(player, TimelineEventValue.OnField)
 
                 'Create team current timeline
                 CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.ReplaceIn)
@@ -573,7 +573,7 @@ Partial Public Class MatchForm
                 UpdateHomeTimeline(player)
 
                 'Create player current timeline
-                CreatePlayerTimeline(player, 3)
+                CreatePlayerTimeline(player, TimelineEventValue.OnField)
 
                 'Create team current timeline
                 CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryIn)

@@ -180,8 +180,8 @@ Partial Public Class MatchForm
                     HomeMatchModule.UpdateHomeTimeline(player)
                     
                     ' Create the player's next timeline
-                    PlayerMatchModule.CreatePlayerTimeline(player, 4)
-                    HomeMatchModule.CreateHomeTimeline(player, 1)
+                    PlayerMatchModule.CreatePlayerTimeline(player, TimelineEventValue.OnBench)
+                    HomeMatchModule.CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.ReplaceOut)
                     
                     ' Reset the substitution time
                     player.CurrentTime = 0
@@ -278,8 +278,8 @@ Partial Public Class MatchForm
                 HomeMatchModule.UpdateHomeTimeline(player)
                 
                 ' Create the player's next timeline
-                PlayerMatchModule.CreatePlayerTimeline(player, 4)
-                HomeMatchModule.CreateHomeTimeline(player, 4)
+                PlayerMatchModule.CreatePlayerTimeline(player, TimelineEventValue.OnBench)
+                HomeMatchModule.CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.SubRecall)
                 
                 ' Reset the current stopwatch
                 player.StatusTime = 0

@@ -29,8 +29,8 @@ Partial Public Class MatchForm
                     ' so they still see the times from before the change.
                     UpdatePlayerTimeline(player)
                     UpdateHomeTimeline(player)
-                    CreatePlayerTimeline(player, 5)
-                    CreateHomeTimeline(player, 3)
+                    CreatePlayerTimeline(player, TimelineEventValue.OnSubstitute)
+                    CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryOut)
                     'Then we have to deduct the total time played before being subbed off. Set the time back to 0.
                     player.CurrentTime = 0
                     player.StatusTime = 0
@@ -104,8 +104,8 @@ Partial Public Class MatchForm
                 UpdatePlayerTimeline(player)
                 UpdateHomeTimeline(player)
                 'Create a new current time negative of quarter.
-                CreatePlayerTimeline(player, 5)
-                CreateHomeTimeline(player, 3)
+                CreatePlayerTimeline(player, TimelineEventValue.OnSubstitute)
+                CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryOut)
                 'This statement remains the same no matter if being subbed off the bench or not.
                 player.StatusTime = 0
             End If

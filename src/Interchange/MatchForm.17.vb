@@ -46,10 +46,10 @@ Partial Public Class MatchForm
                     UpdateAwayTimeline(player)
 
                     ' Create the new player's timeline
-                    CreatePlayerTimeline(player, 4)
+                    CreatePlayerTimeline(player, TimelineEventValue.OnBench)
                     ' The Update calls run before CurrentTime and StatusTime are reset below, so
                     ' they still see the player's elapsed times.
-                    CreateAwayTimeline(player, 1)
+                    CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.ReplaceOut)
 
                     ' Set Current Time
                     player.CurrentTime = 0
@@ -119,8 +119,8 @@ Partial Public Class MatchForm
                 UpdateAwayTimeline(player)
 
                 ' Create the new player's timeline
-                CreatePlayerTimeline(player, 4)
-                CreateAwayTimeline(player, 4)
+                CreatePlayerTimeline(player, TimelineEventValue.OnBench)
+                CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.SubRecall)
 
                 ' Set Status Time
                 player.StatusTime = 0
@@ -262,10 +262,10 @@ Partial Public Class MatchForm
                     UpdateAwayTimeline(player)
 
                     ' Create the new player's timeline
-                    CreatePlayerTimeline(player, 5)
+                    CreatePlayerTimeline(player, TimelineEventValue.OnSubstitute)
                     ' Unlike the move to the bench, this leaves IsSubstituted alone and counts no
                     ' position rotation.
-                    CreateAwayTimeline(player, 3)
+                    CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryOut)
 
                     ' Set Current Time
                     player.CurrentTime = 0
@@ -320,8 +320,8 @@ Partial Public Class MatchForm
                 UpdateAwayTimeline(player)
 
                 ' Create the new player's timeline
-                CreatePlayerTimeline(player, 5)
-                CreateAwayTimeline(player, 3)
+                CreatePlayerTimeline(player, TimelineEventValue.OnSubstitute)
+                CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryOut)
 
                 ' Set Status Time
                 player.StatusTime = 0
