@@ -143,16 +143,16 @@ Partial Public Class MatchForm
 				' Status 0 players have a row in the field list. Statuses 1 and 2 have a row in
 				' the bench list.
 				Select Case HomePlayer.Status
-					Case 0
+					Case MatchPlayer.MatchPlayerStatus.Field
 						HomeFieldListView.Items.Item(HomePlayer.FieldListID).SubItems(HomeFieldNameColumn.Index).Text = HomePlayer.FullName(nameDisplay, False)
-					Case 1, 2
+					Case MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute
 						HomeBenchListView.Items.Item(HomePlayer.BenchListID).SubItems(HomeBenchNameColumn.Index).Text = HomePlayer.FullName(nameDisplay, False)
 				End Select
 
 				If HomePlayer.IsMonitored Then HomeMonitorListView.Items.Item(HomePlayer.MonitorListID).SubItems(HomeMonitorNameColumn.Index).Text = HomePlayer.FullName(nameDisplay, False)
 
 				' The rotation list is only filled when opposition interchange is not recorded.
-				If Not GlobalMatch.RecordOppositionInterchange And HomePlayer.Status = 0 Then HomeRotationListView.Items.Item(HomePlayer.RotationListID).SubItems(HomeRotationPlayerColumn.Index).Text = HomePlayer.FullName(nameDisplay, False)
+				If Not GlobalMatch.RecordOppositionInterchange And HomePlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then HomeRotationListView.Items.Item(HomePlayer.RotationListID).SubItems(HomeRotationPlayerColumn.Index).Text = HomePlayer.FullName(nameDisplay, False)
 
 				If GlobalMatch.RecordOppositionInterchange Then
 					HomePlayerMatchReportMenuItem.DropDownItems.Item(HomePlayer.MatchID).Text = HomePlayer.FullName(nameDisplay, DisplayNumberMenuItem.Checked)
@@ -175,9 +175,9 @@ Partial Public Class MatchForm
 				awayFieldPlayerButton(AwayPlayer.MatchID).Text = PlayerFieldButtonText(AwayPlayer, DisplayNumberMenuItem.Checked)
 
 				Select Case AwayPlayer.Status
-					Case 0
+					Case MatchPlayer.MatchPlayerStatus.Field
 						AwayFieldListView.Items.Item(AwayPlayer.FieldListID).SubItems(AwayFieldNameColumn.Index).Text = AwayPlayer.FullName(nameDisplay, False)
-					Case 1, 2
+					Case MatchPlayer.MatchPlayerStatus.Bench, MatchPlayer.MatchPlayerStatus.Substitute
 						AwayBenchListView.Items.Item(AwayPlayer.BenchListID).SubItems(AwayBenchNameColumn.Index).Text = AwayPlayer.FullName(nameDisplay, False)
 				End Select
 
@@ -222,9 +222,9 @@ Partial Public Class MatchForm
 		Select Case player.InjuryStatus
 			Case 0
 				Select Case player.Status
-					Case 1
+					Case MatchPlayer.MatchPlayerStatus.Bench
 						playerBackColour = BenchColour
-					Case 2
+					Case MatchPlayer.MatchPlayerStatus.Substitute
 						If player.IsSubstituted Then
 							playerBackColour = SubstitutedColour
 							playerForeColor = Color.White
@@ -314,7 +314,7 @@ Partial Public Class MatchForm
 
 		For Each thisPlayer As MatchPlayerExtended In thisGoal.Players
 			Try
-				If thisPlayer.Status = 0 Then
+				If thisPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
 
 					If thisGoal.GoalFor = True Then
 						' Players.Item(MatchID) relies on MatchID being the player's position in
@@ -372,7 +372,7 @@ Partial Public Class MatchForm
 
 			For Each thisPlayer As MatchPlayerExtended In thisGoal.Players
 				Try
-					If thisPlayer.Status = 0 Then
+					If thisPlayer.Status = MatchPlayer.MatchPlayerStatus.Field Then
 
 						If thisGoal.GoalFor = True Then
 							GlobalMatch.AwayTeam.Players.Item(thisPlayer.MatchID).Quarter(GlobalMatch.CurrentQuarter).GoalsFor += 1

@@ -143,14 +143,14 @@ Partial Public Class MatchForm
         Try
             
             Select Case player.Status
-                Case 0 ' From Field
+                Case MatchPlayer.MatchPlayerStatus.Field ' From Field
                     Me.DoHomePlayerToBenchFromField(player)
-                Case 1 ' At Bench
+                Case MatchPlayer.MatchPlayerStatus.Bench ' At Bench
                     ' No need to update the player on the field, however timing updating will be updated for quarterly and match totals
-                Case 2 ' From Substitute
+                Case MatchPlayer.MatchPlayerStatus.Substitute ' From Substitute
                     Me.DoHomePlayerToBenchFromSubstitute(player)
             End Select
-            player.Status = 1
+            player.Status = MatchPlayer.MatchPlayerStatus.Bench
             
         Catch ex As Exception
             LogModule.LogMessage(138, ex.Message)
@@ -302,14 +302,14 @@ Partial Public Class MatchForm
         Try
             
             Select Case player.Status
-                Case 0 ' From Field
+                Case MatchPlayer.MatchPlayerStatus.Field ' From Field
                     UndoHomePlayerToBenchFromField(player)
-                Case 1 ' At Bench
+                Case MatchPlayer.MatchPlayerStatus.Bench ' At Bench
                     ' No need to update the player on the field, however timing updating will be updated for quarterly and match totals
-                Case 2 ' From Substitute
+                Case MatchPlayer.MatchPlayerStatus.Substitute ' From Substitute
                     UndoHomePlayerToBenchFromSubstitute(player)
             End Select
-            player.Status = 1
+            player.Status = MatchPlayer.MatchPlayerStatus.Bench
 
         Catch ex As Exception
             LogModule.LogMessage(142, ex.Message)
@@ -372,14 +372,14 @@ Partial Public Class MatchForm
             Try
                 
                 Select Case player.Status
-                    Case 0 ' From Field
+                    Case MatchPlayer.MatchPlayerStatus.Field ' From Field
                         Me.DoHomePlayerToSubstituteFromField(player)
-                    Case 1 ' From Bench
+                    Case MatchPlayer.MatchPlayerStatus.Bench ' From Bench
                         Me.DoHomePlayerToSubstituteFromBench(player)
-                    Case 2 ' Already a Substitute? THIS SHOULD NEVER HAPPEN!
+                    Case MatchPlayer.MatchPlayerStatus.Substitute ' Already a Substitute? THIS SHOULD NEVER HAPPEN!
                         ' No need to update the player on the field, however timing updating will be updated for quarterly and match totals
                 End Select
-                player.Status = 2
+                player.Status = MatchPlayer.MatchPlayerStatus.Substitute
                 ' Before the first quarter, the player still becomes status 2 but is not flagged
                 ' as substituted, and the bench column keeps its minutes.
                 If GlobalModule.GlobalMatch.CurrentQuarter > 0 Then

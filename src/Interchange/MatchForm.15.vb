@@ -122,15 +122,15 @@ Partial Public Class MatchForm
             Try
                 ' Status 0 returns the button to the bench panel. Status 1 and 2 move no controls.
                 Select Case player.Status
-                    Case 0
+                    Case MatchPlayer.MatchPlayerStatus.Field
                         UndoHomePlayerToSubstituteFromField(player)
-                    Case 1
+                    Case MatchPlayer.MatchPlayerStatus.Bench
                         UndoHomePlayerToSubstituteFromBench(player)
-                    Case 2
+                    Case MatchPlayer.MatchPlayerStatus.Substitute
                 End Select
                 ' Every undo ends with the player at Status 2 and not substituted. Rotation counts
                 ' and timelines are left as they are.
-                player.Status = 2
+                player.Status = MatchPlayer.MatchPlayerStatus.Substitute
                 player.IsSubstituted = False
                 HomeBenchListView.Items(player.BenchListID).SubItems(HomeBenchCurrentColumn.Index).Text = CalculationsModule.CalcMinutes(player.CurrentTime)
             Catch ex As Exception
@@ -177,9 +177,9 @@ Partial Public Class MatchForm
                         ' Status 2 players and injured Status 1 players (InjuryStatus 2 or 3) go
                         ' to reservePlayers. Other Status 1 players go to benchPlayers. Status 0
                         ' players are not repositioned here.
-                        If player.Status = 2 Or (player.Status = 1 And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status = MatchPlayer.MatchPlayerStatus.Bench And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
                             reservePlayers.Add(player)
-                        ElseIf player.Status = 1 Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
                             benchPlayers.Add(player)
                         End If
                     Next
@@ -282,7 +282,7 @@ Partial Public Class MatchForm
                         ' A Status 0 button is taken as clicked only if it still sits at
                         ' _playerFieldStart. If it has moved, the mouse-up ends a drag and does
                         ' not select. Other statuses, or LockFieldDrag, always select.
-                        If GlobalMatch.AwayTeam.Players(sender.Tag).Status > 0 Or GlobalSettings.Interchange.LockFieldDrag Or (_playerFieldStart.X = GlobalMatch.AwayTeam.Players(sender.Tag).FieldLocation.X And _playerFieldStart.Y = GlobalMatch.AwayTeam.Players(sender.Tag).FieldLocation.Y) Then
+                        If GlobalMatch.AwayTeam.Players(sender.Tag).Status > MatchPlayer.MatchPlayerStatus.Field Or GlobalSettings.Interchange.LockFieldDrag Or (_playerFieldStart.X = GlobalMatch.AwayTeam.Players(sender.Tag).FieldLocation.X And _playerFieldStart.Y = GlobalMatch.AwayTeam.Players(sender.Tag).FieldLocation.Y) Then
                             SendNetworkMessage(406, Format(sender.Tag, "00"))
                             DoAwayPlayerField(GlobalMatch.AwayTeam.Players(sender.Tag), False)
                         End If
@@ -314,7 +314,7 @@ Partial Public Class MatchForm
             ElseIf GlobalMatch.AwayTeam.FieldSwitchID = player.MatchID Then
                 GlobalMatch.AwayTeam.FieldSwitchID = -1
                 SetAwayPlayerColours(player, True)
-            ElseIf player.Status > 0 And player.Status = GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID).Status Then
+            ElseIf player.Status > MatchPlayer.MatchPlayerStatus.Field And player.Status = GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID).Status Then
                 Dim tmpSwitchid As Integer = GlobalMatch.AwayTeam.FieldSwitchID
                 GlobalMatch.AwayTeam.FieldSwitchID = -1
                 SetAwayPlayerColours(player, True)
@@ -324,7 +324,7 @@ Partial Public Class MatchForm
                 ' When the action arrives by network message after the first quarter and either
                 ' player has Status 2, nothing happens. FieldSwitchID stays set and
                 ' ClearAwayFieldRotations is not reached.
-                If networkMessage And GlobalMatch.CurrentQuarter > 0 And (player.Status = 2 Or GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID).Status = 2) Then
+                If networkMessage And GlobalMatch.CurrentQuarter > 0 And (player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID).Status = MatchPlayer.MatchPlayerStatus.Substitute) Then
                     Exit Sub
                 Else
                     DoAwayPlayerSwitch(player, GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID), False)

@@ -34,7 +34,7 @@ Partial Public Class MatchForm
                 ' The prompt appears only after the match has started (CurrentQuarter > 0) and
                 ' when one side of the swap is a substitute. When ignoreSubstitutePrompt is True,
                 ' no prompt is shown and no network message is sent.
-                If GlobalMatch.CurrentQuarter > 0 And player1.Status = 2 Then
+                If GlobalMatch.CurrentQuarter > 0 And player1.Status = MatchPlayer.MatchPlayerStatus.Substitute Then
 
                     If MessageBox.Show(String.Format("[{0}] will be substituted with [{1}]" & vbCrLf & "Do you want to continue?", player2.ToString, player1.ToString), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
 
@@ -49,7 +49,7 @@ Partial Public Class MatchForm
 
                     End If
 
-                ElseIf GlobalMatch.CurrentQuarter > 0 And player2.Status = 2 Then
+                ElseIf GlobalMatch.CurrentQuarter > 0 And player2.Status = MatchPlayer.MatchPlayerStatus.Substitute Then
 
                     If MessageBox.Show(String.Format("[{0}] will be substituted with [{1}]" & vbCrLf & "Do you want to continue?", player1.ToString, player2.ToString), My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = Windows.Forms.DialogResult.OK Then
 
@@ -77,7 +77,7 @@ Partial Public Class MatchForm
             ' Only one injured player is cleared here, and only the one about to take a field
             ' spot. Each clearance appends exactly one team event, which the undo path later
             ' merges back into the event before it.
-            If player2.Status = 0 And player1.InjuryStatus >= 2 Then
+            If player2.Status = MatchPlayer.MatchPlayerStatus.Field And player1.InjuryStatus >= 2 Then
 
                 player1.InjuryStatus = 0
 
@@ -87,7 +87,7 @@ Partial Public Class MatchForm
 
                 End If
 
-            ElseIf player1.Status = 0 And player2.InjuryStatus >= 2 Then
+            ElseIf player1.Status = MatchPlayer.MatchPlayerStatus.Field And player2.InjuryStatus >= 2 Then
 
                 player2.InjuryStatus = 0
 
@@ -108,22 +108,22 @@ Partial Public Class MatchForm
 
             Select Case player2.Status
 
-                Case 0
+                Case MatchPlayer.MatchPlayerStatus.Field
                     DoAwayPlayerToField(player1)
-                Case 1
+                Case MatchPlayer.MatchPlayerStatus.Bench
                     DoAwayPlayerToBench(player1)
-                Case 2
+                Case MatchPlayer.MatchPlayerStatus.Substitute
                     DoAwayPlayerToSubstitute(player1)
 
             End Select
 
             Select Case previousStatus
 
-                Case 0
+                Case MatchPlayer.MatchPlayerStatus.Field
                     DoAwayPlayerToField(player2)
-                Case 1
+                Case MatchPlayer.MatchPlayerStatus.Bench
                     DoAwayPlayerToBench(player2)
-                Case 2
+                Case MatchPlayer.MatchPlayerStatus.Substitute
                     DoAwayPlayerToSubstitute(player2)
 
             End Select
@@ -140,7 +140,7 @@ Partial Public Class MatchForm
             ' The statuses read here are already the post-swap values. A field-to-field swap
             ' records nothing, and nothing is recorded while paused. If neither player ends on the
             ' field, PlayerOff is written twice and keeps player2's ID.
-            If GlobalMatch.InProgress And (player1.Status > 0 Or player2.Status > 0) Then
+            If GlobalMatch.InProgress And (player1.Status > MatchPlayer.MatchPlayerStatus.Field Or player2.Status > MatchPlayer.MatchPlayerStatus.Field) Then
 
                 Dim goalRotation As New MatchTeamGoalRotation
 
@@ -148,7 +148,7 @@ Partial Public Class MatchForm
 
                     .Time = GlobalMatch.CurrentTime
 
-                    If player1.Status = 0 Then
+                    If player1.Status = MatchPlayer.MatchPlayerStatus.Field Then
 
                         .PlayerOn = player1.MatchID
 
@@ -158,7 +158,7 @@ Partial Public Class MatchForm
 
                     End If
 
-                    If player2.Status = 0 Then
+                    If player2.Status = MatchPlayer.MatchPlayerStatus.Field Then
 
                         .PlayerOn = player2.MatchID
 
@@ -176,7 +176,7 @@ Partial Public Class MatchForm
 
 
             ' This re-checks injuries after the move, using the new statuses.
-            If player1.Status = 0 And player1.InjuryStatus >= 2 Then
+            If player1.Status = MatchPlayer.MatchPlayerStatus.Field And player1.InjuryStatus >= 2 Then
 
                 player1.InjuryStatus = 0
 
@@ -186,7 +186,7 @@ Partial Public Class MatchForm
 
                 End If
 
-            ElseIf player2.Status = 0 And player2.InjuryStatus >= 2 Then
+            ElseIf player2.Status = MatchPlayer.MatchPlayerStatus.Field And player2.InjuryStatus >= 2 Then
 
                 player2.InjuryStatus = 0
 
@@ -281,8 +281,8 @@ Partial Public Class MatchForm
 
                     ' This comparison and the timing fixes below read the live Status before the
                     ' Undo*To* calls change it, so they must stay ahead of the Select Case.
-                    If p.Status = 0 And GlobalMatch.AwayTeam.Players(p.MatchID).Status > 0 _
-                    Or p.Status > 0 And GlobalMatch.AwayTeam.Players(p.MatchID).Status = 0 Then
+                    If p.Status = MatchPlayer.MatchPlayerStatus.Field And GlobalMatch.AwayTeam.Players(p.MatchID).Status > MatchPlayer.MatchPlayerStatus.Field _
+                    Or p.Status > MatchPlayer.MatchPlayerStatus.Field And GlobalMatch.AwayTeam.Players(p.MatchID).Status = MatchPlayer.MatchPlayerStatus.Field Then
 
                         rotationCount += 1
                         ' Time elapsed since the snapshot is credited back. For example, a
@@ -293,7 +293,7 @@ Partial Public Class MatchForm
 
                         ' Quarter and position time keep accruing only for a player who was on the
                         ' field at the snapshot.
-                        If p.Status = 0 Then
+                        If p.Status = MatchPlayer.MatchPlayerStatus.Field Then
 
                             GlobalMatch.AwayTeam.Players(p.MatchID).Quarter(GlobalMatch.CurrentQuarter).Time += GlobalMatch.CurrentTime - undoItem.CurrentTime
                             GlobalMatch.AwayTeam.Players(p.MatchID).Quarter(GlobalMatch.CurrentQuarter).Position(p.Position).Time += GlobalMatch.CurrentTime - undoItem.CurrentTime
@@ -316,13 +316,13 @@ Partial Public Class MatchForm
 
                     Select Case p.Status
 
-                        Case 0
+                        Case MatchPlayer.MatchPlayerStatus.Field
                             UndoAwayPlayerToField(GlobalMatch.AwayTeam.Players(p.MatchID))
 
-                        Case 1
+                        Case MatchPlayer.MatchPlayerStatus.Bench
                             UndoAwayPlayerToBench(GlobalMatch.AwayTeam.Players(p.MatchID))
 
-                        Case 2
+                        Case MatchPlayer.MatchPlayerStatus.Substitute
                             UndoAwayPlayerToSubstitute(GlobalMatch.AwayTeam.Players(p.MatchID))
 
                     End Select
@@ -377,7 +377,7 @@ Partial Public Class MatchForm
 
 
     ''' <summary>
-    ''' Case 0 does nothing. The helpers catch their own exceptions, so Status becomes 0 even if the
+    ''' Case Field does nothing. The helpers catch their own exceptions, so Status becomes 0 even if the
     ''' move failed part way.
     ''' </summary>
     Private Sub DoAwayPlayerToField(ByRef player As MatchPlayer)
@@ -386,19 +386,19 @@ Partial Public Class MatchForm
 
             Select Case player.Status
 
-                Case 0
+                Case MatchPlayer.MatchPlayerStatus.Field
 
-                Case 1
+                Case MatchPlayer.MatchPlayerStatus.Bench
 
                     DoAwayPlayerToFieldFromBench(player)
 
-                Case 2
+                Case MatchPlayer.MatchPlayerStatus.Substitute
 
                     DoAwayPlayerToFieldFromSubstitute(player)
 
             End Select
 
-            player.Status = 0
+            player.Status = MatchPlayer.MatchPlayerStatus.Field
 
         Catch ex As Exception
 
@@ -503,19 +503,19 @@ Partial Public Class MatchForm
 
             Select Case player.Status
 
-                Case 0
+                Case MatchPlayer.MatchPlayerStatus.Field
 
-                Case 1
+                Case MatchPlayer.MatchPlayerStatus.Bench
 
                     UndoAwayPlayerToFieldFromBench(player)
 
-                Case 2
+                Case MatchPlayer.MatchPlayerStatus.Substitute
 
                     UndoAwayPlayerToFieldFromSubstitute(player)
 
             End Select
 
-            player.Status = 0
+            player.Status = MatchPlayer.MatchPlayerStatus.Field
 
         Catch ex As Exception
 
@@ -642,7 +642,7 @@ Partial Public Class MatchForm
 
 
     ''' <summary>
-    ''' Case 1 does nothing. Status becomes 1 regardless of the previous state.
+    ''' Case Bench does nothing. Status becomes 1 regardless of the previous state.
     ''' </summary>
     Private Sub DoAwayPlayerToBench(ByRef player As MatchPlayer)
 
@@ -650,19 +650,19 @@ Partial Public Class MatchForm
 
             Select Case player.Status
 
-                Case 0
+                Case MatchPlayer.MatchPlayerStatus.Field
 
                     DoAwayPlayerToBenchFromField(player)
 
-                Case 1
+                Case MatchPlayer.MatchPlayerStatus.Bench
 
-                Case 2
+                Case MatchPlayer.MatchPlayerStatus.Substitute
 
                     DoAwayPlayerToBenchFromSubstitute(player)
 
             End Select
 
-            player.Status = 1
+            player.Status = MatchPlayer.MatchPlayerStatus.Bench
 
         Catch ex As Exception
 

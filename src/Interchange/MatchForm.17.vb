@@ -146,18 +146,18 @@ Partial Public Class MatchForm
             ' Undo the current status
             Select Case player.Status
                 ' Status codes: 0 is field, 1 is bench and 2 is substitute.
-                Case 0 ' Field
+                Case MatchPlayer.MatchPlayerStatus.Field ' Field
                     UndoAwayPlayerToBenchFromField(player)
-                Case 1 ' Bench
+                Case MatchPlayer.MatchPlayerStatus.Bench ' Bench
                     ' No changes needed
-                Case 2 ' Substitute
+                Case MatchPlayer.MatchPlayerStatus.Substitute ' Substitute
                     ' The callees do their own Invoke, so this sub needs none.
                     UndoAwayPlayerToBenchFromSubstitute(player)
             End Select
 
             ' Set after the dispatch so the Undo subs see the old status. It is skipped if an
             ' exception reaches the catch here.
-            player.Status = 1
+            player.Status = MatchPlayer.MatchPlayerStatus.Bench
 
         Catch ex As Exception
             LogModule.LogMessage(178, ex.Message)
@@ -214,16 +214,16 @@ Partial Public Class MatchForm
                 Select Case player.Status
                     ' The dispatch reads the previous Status before it is overwritten with 2
                     ' below. A player already at 2 still gets the quarter check below.
-                    Case 0 ' Field
+                    Case MatchPlayer.MatchPlayerStatus.Field ' Field
                         DoAwayPlayerToSubstituteFromField(player)
-                    Case 1 ' Bench
+                    Case MatchPlayer.MatchPlayerStatus.Bench ' Bench
                         DoAwayPlayerToSubstituteFromBench(player)
-                    Case 2 ' Substitute
+                    Case MatchPlayer.MatchPlayerStatus.Substitute ' Substitute
                         ' Do Nothing
                 End Select
 
                 ' Update Settings
-                player.Status = 2
+                player.Status = MatchPlayer.MatchPlayerStatus.Substitute
                 ' Do not SubOut Players before first bounce.
                 If GlobalMatch.CurrentQuarter > 0 Then
                     ' Before the first bounce (quarter 0) the status still becomes 2, but
@@ -344,16 +344,16 @@ Partial Public Class MatchForm
 
                 ' Undo the current status
                 Select Case player.Status
-                    Case 0 ' Field
+                    Case MatchPlayer.MatchPlayerStatus.Field ' Field
                         UndoAwayPlayerToSubstituteFromField(player)
-                    Case 1 ' Bench
+                    Case MatchPlayer.MatchPlayerStatus.Bench ' Bench
                         UndoAwayPlayerToSubstituteFromBench(player)
-                    Case 2 ' Substitute
+                    Case MatchPlayer.MatchPlayerStatus.Substitute ' Substitute
                         ' No changes needed
                 End Select
 
                 ' Update Settings
-                player.Status = 2
+                player.Status = MatchPlayer.MatchPlayerStatus.Substitute
                 ' Clears the flag and the "-" that DoAwayPlayerToSubstitute sets once a quarter
                 ' has started.
                 player.IsSubstituted = False
@@ -433,11 +433,11 @@ Partial Public Class MatchForm
                         ' the reserve list, stacked from the bottom of the bench panel; other bench
                         ' players go to the bench list, stacked from the top; players matching
                         ' neither test are not moved here.
-                        If player.Status = 2 Or (player.Status = 1 And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status = MatchPlayer.MatchPlayerStatus.Bench And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
 
                             reservePlayers.Add(player)
 
-                        ElseIf player.Status = 1 Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
 
                             benchPlayers.Add(player)
 

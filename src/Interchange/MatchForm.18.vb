@@ -328,27 +328,27 @@ Partial Public Class MatchForm
                         ' and 1-or-more. Going from 1 or more to 0 adds one, going from 0 to 1 or
                         ' more subtracts one, and any other change leaves it alone.
                         If GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.GoalFor = False Then
-                            If ((CInt(receivedMessage.ToString.Substring(8, 1)) = 0) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status >= 1) Then
+                            If ((CInt(receivedMessage.ToString.Substring(8, 1)) = MatchPlayer.MatchPlayerStatus.Field) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status >= MatchPlayer.MatchPlayerStatus.Bench) Then
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsAgainst += 1
-                            ElseIf ((CInt(receivedMessage.ToString.Substring(8, 1)) >= 1) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status = 0) Then
+                            ElseIf ((CInt(receivedMessage.ToString.Substring(8, 1)) >= MatchPlayer.MatchPlayerStatus.Bench) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status = MatchPlayer.MatchPlayerStatus.Field) Then
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsAgainst -= 1
                             End If
 
-                            If ((CInt(receivedMessage.ToString.Substring(11, 1)) = 0) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status >= 1) Then
+                            If ((CInt(receivedMessage.ToString.Substring(11, 1)) = MatchPlayer.MatchPlayerStatus.Field) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status >= MatchPlayer.MatchPlayerStatus.Bench) Then
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsAgainst += 1
-                            ElseIf ((CInt(receivedMessage.ToString.Substring(11, 1)) >= 1) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status = 0) Then
+                            ElseIf ((CInt(receivedMessage.ToString.Substring(11, 1)) >= MatchPlayer.MatchPlayerStatus.Bench) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status = MatchPlayer.MatchPlayerStatus.Field) Then
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsAgainst -= 1
                             End If
                         ElseIf GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.GoalFor = True Then
-                            If ((CInt(receivedMessage.ToString.Substring(8, 1)) = 0) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status >= 1) Then
+                            If ((CInt(receivedMessage.ToString.Substring(8, 1)) = MatchPlayer.MatchPlayerStatus.Field) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status >= MatchPlayer.MatchPlayerStatus.Bench) Then
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsFor += 1
-                            ElseIf ((CInt(receivedMessage.ToString.Substring(8, 1)) >= 1) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status = 0) Then
+                            ElseIf ((CInt(receivedMessage.ToString.Substring(8, 1)) >= MatchPlayer.MatchPlayerStatus.Bench) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status = MatchPlayer.MatchPlayerStatus.Field) Then
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsFor -= 1
                             End If
 
-                            If ((CInt(receivedMessage.ToString.Substring(11, 1)) = 0) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status >= 1) Then
+                            If ((CInt(receivedMessage.ToString.Substring(11, 1)) = MatchPlayer.MatchPlayerStatus.Field) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status >= MatchPlayer.MatchPlayerStatus.Bench) Then
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsFor += 1
-                            ElseIf ((CInt(receivedMessage.ToString.Substring(11, 1)) >= 1) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status = 0) Then
+                            ElseIf ((CInt(receivedMessage.ToString.Substring(11, 1)) >= MatchPlayer.MatchPlayerStatus.Bench) And GlobalMatch.HomeTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status = MatchPlayer.MatchPlayerStatus.Field) Then
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsFor -= 1
                             End If
                         End If
@@ -360,27 +360,27 @@ Partial Public Class MatchForm
                     Case 431
                         ' Same rules as command 430, applied to the away team.
                         If GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.GoalFor = False Then
-                            If ((CInt(receivedMessage.ToString.Substring(8, 1)) = 0) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status >= 1) Then
+                            If ((CInt(receivedMessage.ToString.Substring(8, 1)) = MatchPlayer.MatchPlayerStatus.Field) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status >= MatchPlayer.MatchPlayerStatus.Bench) Then
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsAgainst += 1
-                            ElseIf ((CInt(receivedMessage.ToString.Substring(8, 1)) >= 1) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status = 0) Then
+                            ElseIf ((CInt(receivedMessage.ToString.Substring(8, 1)) >= MatchPlayer.MatchPlayerStatus.Bench) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status = MatchPlayer.MatchPlayerStatus.Field) Then
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsAgainst -= 1
                             End If
 
-                            If ((CInt(receivedMessage.ToString.Substring(11, 1)) = 0) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status >= 1) Then
+                            If ((CInt(receivedMessage.ToString.Substring(11, 1)) = MatchPlayer.MatchPlayerStatus.Field) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status >= MatchPlayer.MatchPlayerStatus.Bench) Then
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsAgainst += 1
-                            ElseIf ((CInt(receivedMessage.ToString.Substring(11, 1)) >= 1) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status = 0) Then
+                            ElseIf ((CInt(receivedMessage.ToString.Substring(11, 1)) >= MatchPlayer.MatchPlayerStatus.Bench) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status = MatchPlayer.MatchPlayerStatus.Field) Then
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsAgainst -= 1
                             End If
                         ElseIf GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.GoalFor Then
-                            If ((CInt(receivedMessage.ToString.Substring(8, 1)) = 0) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status >= 1) Then
+                            If ((CInt(receivedMessage.ToString.Substring(8, 1)) = MatchPlayer.MatchPlayerStatus.Field) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status >= MatchPlayer.MatchPlayerStatus.Bench) Then
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsFor += 1
-                            ElseIf ((CInt(receivedMessage.ToString.Substring(8, 1)) >= 1) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status = 0) Then
+                            ElseIf ((CInt(receivedMessage.ToString.Substring(8, 1)) >= MatchPlayer.MatchPlayerStatus.Bench) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Status = MatchPlayer.MatchPlayerStatus.Field) Then
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsFor -= 1
                             End If
 
-                            If ((CInt(receivedMessage.ToString.Substring(11, 1)) = 0) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status >= 1) Then
+                            If ((CInt(receivedMessage.ToString.Substring(11, 1)) = MatchPlayer.MatchPlayerStatus.Field) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status >= MatchPlayer.MatchPlayerStatus.Bench) Then
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsFor += 1
-                            ElseIf ((CInt(receivedMessage.ToString.Substring(11, 1)) >= 1) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status = 0) Then
+                            ElseIf ((CInt(receivedMessage.ToString.Substring(11, 1)) >= MatchPlayer.MatchPlayerStatus.Bench) And GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).GoalList.Last.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Status = MatchPlayer.MatchPlayerStatus.Field) Then
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))).Quarter(GlobalMatch.CurrentQuarter).GoalsFor -= 1
                             End If
                         End If

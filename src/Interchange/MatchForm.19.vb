@@ -246,11 +246,11 @@ Partial Public Class MatchForm
         For Each player As MatchPlayer In GlobalMatch.Team(teamType).Players
             Select Case listType
                 Case 0 'field player
-                    If player.Status = 0 Then
+                    If player.Status = MatchPlayer.MatchPlayerStatus.Field Then
                         playerCopy.Add(player)
                     End If
                 Case 1 'bench player
-                    If player.Status > 0 Then
+                    If player.Status > MatchPlayer.MatchPlayerStatus.Field Then
                         playerCopy.Add(player)
                     End If
                 Case 2 'monitor player

@@ -190,7 +190,7 @@ Namespace Interchange
 						HomePlayerPanelStatusComboBox.Items.Add("Assessing")
 						HomePositionPlayerPanelStatusComboBox.Items.Add("Assessing")
 						FieldPlayerPanelStatusComboBox.Items.Add("Assessing")
-						If GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).Status >= 1 Then
+						If GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(0)).Status >= MatchPlayer.MatchPlayerStatus.Bench Then
 							HomePlayerPanelStatusComboBox.Items.Add("Injured")
 							HomePositionPlayerPanelStatusComboBox.Items.Add("Injured")
 							FieldPlayerPanelStatusComboBox.Items.Add("Injured")

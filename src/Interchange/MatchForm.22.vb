@@ -348,12 +348,12 @@ Partial Public Class MatchForm
 
 						' When a player's Status is above zero, that end of the arrow moves to the
 						' panel's left edge, 21 px below the button's top.
-						If GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(i)).Status > 0 Then
+						If GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(i)).Status > MatchPlayer.MatchPlayerStatus.Field Then
 							p1.X = 0
 							p1.Y = homeFieldPlayerButton(_homeFieldSwitchList(i)).Top + 21
 						End If
 
-						If GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(i + 1)).Status > 0 Then
+						If GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(i + 1)).Status > MatchPlayer.MatchPlayerStatus.Field Then
 							p2.X = 0
 							p2.Y = homeFieldPlayerButton(_homeFieldSwitchList(i + 1)).Top + 21
 						End If

@@ -209,11 +209,11 @@ Partial Public Class MatchForm
                         End If
                         ' Players not on Field (status above 0) are drawn from the right edge of
                         ' the panel, 21 pixels below the button top.
-                        If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).Status > 0 Then
+                        If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).Status > MatchPlayer.MatchPlayerStatus.Field Then
                             pointA.X = FieldFieldPanel.Width
                             pointA.Y = awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Top + 21
                         End If
-                        If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex + 1)).Status > 0 Then
+                        If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex + 1)).Status > MatchPlayer.MatchPlayerStatus.Field Then
                             pointB.X = FieldFieldPanel.Width
                             pointB.Y = awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Top + 21
                         End If

@@ -351,7 +351,7 @@ Partial Public Class MatchForm
     Private Function GetFieldRealLocation(ByVal playerItem As MatchPlayer, ByVal fieldSize As Size) As Point
         Dim fieldLocation As Point
         fieldLocation = playerItem.FieldLocation
-        If playerItem.Status = 0 Then
+        If playerItem.Status = MatchPlayer.MatchPlayerStatus.Field Then
             'Player is on-field
             fieldLocation.X = CInt(670 * (playerItem.FieldLocation.X / fieldSize.Width))
             fieldLocation.Y = CInt(649 * (playerItem.FieldLocation.Y / fieldSize.Height))
@@ -368,7 +368,7 @@ Partial Public Class MatchForm
     Private Function GetFieldScreenLocation(ByVal playerItem As MatchPlayer) As Point
         Dim fieldLocation As Point
         fieldLocation = playerItem.FieldLocation
-        If playerItem.Status = 0 Then
+        If playerItem.Status = MatchPlayer.MatchPlayerStatus.Field Then
             'Player is on-field
             fieldLocation.X = CInt(FieldFieldPanel.Width * (playerItem.FieldLocation.X / 670))
             fieldLocation.Y = CInt(FieldFieldPanel.Height * (playerItem.FieldLocation.Y / 649))

@@ -23,7 +23,7 @@ Partial Public Class MatchForm
                     GlobalMatch.HomeTeam.Players(matchID).Settings.RotationColour = rotationColour
                     ' The list row is only recoloured while the home rotation list is in use and
                     ' the player's Status is 0; the player colours below are refreshed either way.
-                    If Not GlobalMatch.RecordOppositionInterchange And GlobalMatch.HomeTeam.Players(matchID).Status = 0 Then
+                    If Not GlobalMatch.RecordOppositionInterchange And GlobalMatch.HomeTeam.Players(matchID).Status = MatchPlayer.MatchPlayerStatus.Field Then
                         ' Transparent means no warning colour, so the row goes back to plain black
                         ' on white.
                         If rotationColour = Color.Transparent Then

@@ -123,7 +123,7 @@ Partial Public Class MatchForm
                     UpdatePlayerTimeline(awayPlayer)
                     SetAwayPlayerColours(awayPlayer)
                     ' Players with a non-zero status are recorded as the ending bench.
-                    If awayPlayer.Status > 0 Then GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).EndingBench.Add(GetMatchPlayerExtended(awayPlayer))
+                    If awayPlayer.Status > MatchPlayer.MatchPlayerStatus.Field Then GlobalMatch.AwayTeam.Quarter(GlobalMatch.CurrentQuarter).EndingBench.Add(GetMatchPlayerExtended(awayPlayer))
                 Next
 
                 GlobalMatch.AwayTeam.FieldSwitchList.Clear()
