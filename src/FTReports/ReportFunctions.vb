@@ -81,11 +81,11 @@ Namespace FTReports
         Friend Function StatusColours(ByVal player As MatchPlayer, ByVal showAlerts As Boolean) As String()
             If showAlerts And player.AlertStatus = 1 Then Return {"Red", "White"}
             Select Case player.InjuryStatus
-                Case 1
+                Case MatchPlayerInjuryStatus.Assessing
                     Return {"Yellow", "Black"}
-                Case 2
+                Case MatchPlayerInjuryStatus.Injured
                     Return {"#641E1E", "White"}
-                Case 3
+                Case MatchPlayerInjuryStatus.Iced
                     Return {"MidnightBlue", "White"}
             End Select
             Select Case player.Status

@@ -20,7 +20,7 @@ Namespace FTReports
         Public Sub New(ByVal player As MatchPlayer, ByVal match As Match)
             Me.New(player, CStr(match.Round))
             Percentage = Percent(player.MatchTime, match.MatchTime, False)
-            If player.InjuryStatus > 1 Then BackColour = "LightGray"
+            If player.InjuryStatus > MatchPlayerInjuryStatus.Assessing Then BackColour = "LightGray"
         End Sub
 
         Public Sub New(ByVal player As Player, ByVal round As String)

@@ -220,7 +220,7 @@ Partial Public Class MatchForm
 		' Any injury state overrides the bench or substitute colour. The dark injury colours use
 		' white text.
 		Select Case player.InjuryStatus
-			Case 0
+			Case MatchPlayerInjuryStatus.Unassigned
 				Select Case player.Status
 					Case MatchPlayer.MatchPlayerStatus.Bench
 						playerBackColour = BenchColour
@@ -232,12 +232,12 @@ Partial Public Class MatchForm
 							playerBackColour = SubstituteColour
 						End If
 				End Select
-			Case 1
+			Case MatchPlayerInjuryStatus.Assessing
 				playerBackColour = AssessingColour
-			Case 2
+			Case MatchPlayerInjuryStatus.Injured
 				playerBackColour = InjuryColour
 				playerForeColor = Color.White
-			Case 3
+			Case MatchPlayerInjuryStatus.Iced
 				playerBackColour = IcedColour
 				playerForeColor = Color.White
 		End Select

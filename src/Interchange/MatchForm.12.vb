@@ -31,7 +31,7 @@ Partial Class MatchForm
                     ' injured player still gets the icon.
                     backColour = ColourModule.SwitchColour
                     foreColour = ColourModule.SwitchForeColour
-                    If homePlayer.InjuryStatus > 0 Then
+                    If homePlayer.InjuryStatus > MatchPlayerInjuryStatus.Unassigned Then
                         playerImage = My.Resources.InjuredIcon
                     End If
                 Else
@@ -187,7 +187,7 @@ Partial Class MatchForm
                 ' reserve row count will not match the buttons placed there. It relies on the
                 ' numeric order of the enums: every status from Bench upward with an InjuryStatus
                 ' of 2 or more counts as a reserve.
-                If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status >= MatchPlayer.MatchPlayerStatus.Bench And player.InjuryStatus >= 2) Then
+                If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status >= MatchPlayer.MatchPlayerStatus.Bench And player.InjuryStatus >= MatchPlayerInjuryStatus.Injured) Then
                     reserves += 1
                     Continue For
                 End If
@@ -297,7 +297,7 @@ Partial Class MatchForm
             Dim reserveVertCount As Integer = vertMaxField + vertMaxSub + 1
             For Each player As MatchPlayer In playerList
                 ' Same reserve test as in the counting loop above; the two must change together.
-                If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status >= MatchPlayer.MatchPlayerStatus.Bench And player.InjuryStatus >= 2) Then
+                If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status >= MatchPlayer.MatchPlayerStatus.Bench And player.InjuryStatus >= MatchPlayerInjuryStatus.Injured) Then
                     ' Reserves fill columns 0, 1 and 2 in turn, then wrap to the next row.
                     HomePositionLayoutPanel.SetCellPosition(homePositionPlayerButton(player.MatchID), New TableLayoutPanelCellPosition(reserveHorzCount, reserveVertCount))
                     If reserveHorzCount = 2 Then

@@ -177,7 +177,7 @@ Partial Public Class MatchForm
                         ' Status 2 players and injured Status 1 players (InjuryStatus 2 or 3) go
                         ' to reservePlayers. Other Status 1 players go to benchPlayers. Status 0
                         ' players are not repositioned here.
-                        If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status = MatchPlayer.MatchPlayerStatus.Bench And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status = MatchPlayer.MatchPlayerStatus.Bench And (player.InjuryStatus = MatchPlayerInjuryStatus.Injured Or player.InjuryStatus = MatchPlayerInjuryStatus.Iced)) Then
                             reservePlayers.Add(player)
                         ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
                             benchPlayers.Add(player)

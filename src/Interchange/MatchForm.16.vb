@@ -77,9 +77,9 @@ Partial Public Class MatchForm
             ' Only one injured player is cleared here, and only the one about to take a field
             ' spot. Each clearance appends exactly one team event, which the undo path later
             ' merges back into the event before it.
-            If player2.Status = MatchPlayer.MatchPlayerStatus.Field And player1.InjuryStatus >= 2 Then
+            If player2.Status = MatchPlayer.MatchPlayerStatus.Field And player1.InjuryStatus >= MatchPlayerInjuryStatus.Injured Then
 
-                player1.InjuryStatus = 0
+                player1.InjuryStatus = MatchPlayerInjuryStatus.Unassigned
 
                 If GlobalMatch.InProgress Or GlobalMatch.IsPaused Then
 
@@ -87,9 +87,9 @@ Partial Public Class MatchForm
 
                 End If
 
-            ElseIf player1.Status = MatchPlayer.MatchPlayerStatus.Field And player2.InjuryStatus >= 2 Then
+            ElseIf player1.Status = MatchPlayer.MatchPlayerStatus.Field And player2.InjuryStatus >= MatchPlayerInjuryStatus.Injured Then
 
-                player2.InjuryStatus = 0
+                player2.InjuryStatus = MatchPlayerInjuryStatus.Unassigned
 
                 If GlobalMatch.InProgress Or GlobalMatch.IsPaused Then
 
@@ -176,9 +176,9 @@ Partial Public Class MatchForm
 
 
             ' This re-checks injuries after the move, using the new statuses.
-            If player1.Status = MatchPlayer.MatchPlayerStatus.Field And player1.InjuryStatus >= 2 Then
+            If player1.Status = MatchPlayer.MatchPlayerStatus.Field And player1.InjuryStatus >= MatchPlayerInjuryStatus.Injured Then
 
-                player1.InjuryStatus = 0
+                player1.InjuryStatus = MatchPlayerInjuryStatus.Unassigned
 
                 If GlobalMatch.InProgress Or GlobalMatch.IsPaused Then
 
@@ -186,9 +186,9 @@ Partial Public Class MatchForm
 
                 End If
 
-            ElseIf player2.Status = MatchPlayer.MatchPlayerStatus.Field And player2.InjuryStatus >= 2 Then
+            ElseIf player2.Status = MatchPlayer.MatchPlayerStatus.Field And player2.InjuryStatus >= MatchPlayerInjuryStatus.Injured Then
 
-                player2.InjuryStatus = 0
+                player2.InjuryStatus = MatchPlayerInjuryStatus.Unassigned
 
                 If GlobalMatch.InProgress Or GlobalMatch.IsPaused Then
 

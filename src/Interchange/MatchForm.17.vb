@@ -433,7 +433,7 @@ Partial Public Class MatchForm
                         ' the reserve list, stacked from the bottom of the bench panel; other bench
                         ' players go to the bench list, stacked from the top; players matching
                         ' neither test are not moved here.
-                        If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status = MatchPlayer.MatchPlayerStatus.Bench And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status = MatchPlayer.MatchPlayerStatus.Bench And (player.InjuryStatus = MatchPlayerInjuryStatus.Injured Or player.InjuryStatus = MatchPlayerInjuryStatus.Iced)) Then
 
                             reservePlayers.Add(player)
 

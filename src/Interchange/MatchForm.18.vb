@@ -156,7 +156,7 @@ Partial Public Class MatchForm
 
                         ' A status of 2 or more adds an injury record stamped with the current
                         ' quarter and time.
-                        If newInjuryStatus >= 2 Then
+                        If newInjuryStatus >= MatchPlayerInjuryStatus.Injured Then
                             GlobalMatch.Team(_selectedContextType).Injuries.Add(New MatchPlayerInjury())
                             GlobalMatch.Team(_selectedContextType).Injuries.Last.Player = CType(GetMatchPlayerExtended(GlobalMatch.Team(_selectedContextType).Players(_selectedContextID)), MatchPlayerExtended)
                             GlobalMatch.Team(_selectedContextType).Injuries.Last.Quarter = GlobalMatch.CurrentQuarter
@@ -172,7 +172,7 @@ Partial Public Class MatchForm
                         ' and the 2-and-above band, in either direction. It is also only added
                         ' while the match is in progress or paused. For example, a change from 1
                         ' to 3 adds one event, while a change from 2 to 3 adds none.
-                        If (((newInjuryStatus >= 2 And oldInjuryStatus <= 1) Or (newInjuryStatus <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused)) Then
+                        If (((newInjuryStatus >= MatchPlayerInjuryStatus.Injured And oldInjuryStatus <= MatchPlayerInjuryStatus.Assessing) Or (newInjuryStatus <= MatchPlayerInjuryStatus.Assessing And oldInjuryStatus >= MatchPlayerInjuryStatus.Injured)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused)) Then
                             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New MatchTeamEvent())
                         End If
 

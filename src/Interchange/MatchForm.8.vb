@@ -224,7 +224,7 @@ Partial Public Class MatchForm
             ' opened.
             PlayerMatchModule.UpdatePlayerTimeline(GlobalMatch.Team(teamType).Players.Item(playerID))
             GlobalMatch.Team(teamType).Players.Item(playerID).StatusTime = 0
-            If injurystatus = 0 Then
+            If injurystatus = MatchPlayerInjuryStatus.Unassigned Then
                 ' Back to available, so the entry code comes from the playing status plus 3. An
                 ' injury status instead uses its value plus 5; for example, 2 gives 7.
                 PlayerMatchModule.CreatePlayerTimeline(GlobalMatch.Team(teamType).Players.Item(playerID), GlobalMatch.Team(teamType).Players.Item(playerID).Status + 3)
@@ -259,7 +259,7 @@ Partial Public Class MatchForm
 
         'Game time timeline calculations
         'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
-        If ((newInjuryStatus >= 2 And oldInjuryStatus <= 1) Or (newInjuryStatus <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        If ((newInjuryStatus >= MatchPlayerInjuryStatus.Injured And oldInjuryStatus <= MatchPlayerInjuryStatus.Assessing) Or (newInjuryStatus <= MatchPlayerInjuryStatus.Assessing And oldInjuryStatus >= MatchPlayerInjuryStatus.Injured)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 
@@ -310,7 +310,7 @@ Partial Public Class MatchForm
 
         'Game time timeline calculations
         'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
-        If ((newInjuryStatus >= 2 And oldInjuryStatus <= 1) Or (newInjuryStatus <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        If ((newInjuryStatus >= MatchPlayerInjuryStatus.Injured And oldInjuryStatus <= MatchPlayerInjuryStatus.Assessing) Or (newInjuryStatus <= MatchPlayerInjuryStatus.Assessing And oldInjuryStatus >= MatchPlayerInjuryStatus.Injured)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 
@@ -352,7 +352,7 @@ Partial Public Class MatchForm
 
         'Game time timeline calculations
         'If a player goes from available (normal or assessing) to injury/iced or from injury/iced to available
-        If ((newInjuryStatus >= 2 And oldInjuryStatus <= 1) Or (newInjuryStatus <= 1 And oldInjuryStatus >= 2)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
+        If ((newInjuryStatus >= MatchPlayerInjuryStatus.Injured And oldInjuryStatus <= MatchPlayerInjuryStatus.Assessing) Or (newInjuryStatus <= MatchPlayerInjuryStatus.Assessing And oldInjuryStatus >= MatchPlayerInjuryStatus.Injured)) And (GlobalMatch.InProgress Or GlobalMatch.IsPaused) Then
             GlobalMatch.Team(_selectedContextType).Quarter(GlobalMatch.CurrentQuarter).Events.Add(New FTLibrary.MatchTeamEvent)
         End If
 

@@ -148,7 +148,7 @@ Public Class SeasonTeamReportForm
                         If currentPlayer.ID = playerlist(p).ID Then
                             ' Only players with InjuryStatus 0 or 1 count towards the averages.
                             ' Higher values still get a row for the round.
-                            If currentPlayer.InjuryStatus <= 1 Then
+                            If currentPlayer.InjuryStatus <= MatchPlayerInjuryStatus.Assessing Then
                                 ' Adds the full match time, not the player's own time, so Av% is
                                 ' the player's time against the time of the matches they counted
                                 ' in.
