@@ -14,7 +14,7 @@ Namespace FTLibrary
 
     End Class
 
-    ''' <summary>The kinds of Undo; the Interchange form also writes them as 1, 2 and 100.</summary>
+    ''' <summary>The kinds of Undo.</summary>
     Public Enum UndoType
         Rotation = 1
         InjuryLimitIced = 2

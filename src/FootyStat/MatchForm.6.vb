@@ -314,7 +314,7 @@ Partial Public Class MatchForm
             AwayReportMenuItem.Text = GlobalMatch.AwayTeam.Name & "..."
 
             If IsNetworkClient() Then
-                UpdateNetworkControls(1)
+                UpdateNetworkControls(ControlMode.NetworkConnect)
             End If
         End If
     End Sub

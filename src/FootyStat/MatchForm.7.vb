@@ -406,7 +406,7 @@ Partial Public Class MatchForm
         MyNetworkID = 0
 
         'Updates the status bar on this form
-        UpdateNetworkControls(1)
+        UpdateNetworkControls(ControlMode.NetworkConnect)
     End Sub
 
     Public Sub Reconnect()
@@ -429,12 +429,12 @@ Partial Public Class MatchForm
         If IsNetworkClient Then
             'I'm a client
             Select Case status
-                Case 0 'Lost/disconnected connection
+                Case ControlMode.NetworkDisconnect 'Lost/disconnected connection
                     ConnectionLabel.ForeColor = Color.Red
                     ConnectionLabel.Image = My.Resources.DisconnectedIcon
                     ConnectionLabel.Text = "Disconnected"
                     RunServerMenuItem.Text = "Reconnect"
-                Case 1 'Connected
+                Case ControlMode.NetworkConnect 'Connected
                     ConnectionLabel.ForeColor = Color.Green
                     ConnectionLabel.Image = My.Resources.ConnectedIcon
                     ConnectionLabel.Text = String.Format("Connected to {0}, Port {1}", NetworkClient.ServerConnection.IPAddress, NetworkClient.ServerConnection.PortNumber)
@@ -443,7 +443,7 @@ Partial Public Class MatchForm
         Else
             'I'm the server
             Select Case status
-                Case 0 'Server not running
+                Case ControlMode.NetworkDisconnect 'Server not running
                     ConnectionLabel.ForeColor = Color.Red
                     ConnectionLabel.Image = My.Resources.DisconnectedIcon
                     ConnectionLabel.Text = "Server Stopped"
@@ -451,7 +451,7 @@ Partial Public Class MatchForm
                     ' Players can be changed only while the server is stopped and before the first
                     ' quarter starts (CurrentQuarter = 0).
                     ChangePlayersButton.Visible = GlobalMatch.CurrentQuarter = 0
-                Case 1 'Server running
+                Case ControlMode.NetworkConnect 'Server running
                     ConnectionLabel.ForeColor = Color.Green
                     ConnectionLabel.Image = My.Resources.ConnectedIcon
                     ConnectionLabel.Text = String.Format("Server Running - {0}, Port {1} ({2} Connected)", LocalIPAddress(), GlobalSettings.PortNumber, NetworkServer.ClientCount)

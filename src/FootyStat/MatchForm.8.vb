@@ -96,14 +96,14 @@ Partial Public Class MatchForm
                     ' still connected to receive it.
                     NetworkModule.SendNetworkMessage(102, "")
                     LanmeRel.NetworkServer.NetworkServerModule.StopServer()
-                    UpdateNetworkControls(0)
+                    UpdateNetworkControls(ControlMode.NetworkDisconnect)
                 End If
 
             Case "Disconnect"
                 If MessageBox.Show("Are you sure you want to disconnect?", My.Resources.MessageBoxCaption, MessageBoxButtons.OKCancel, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.OK Then
                     LogMessage(29, "Disconnect")
                     NetworkModule.Disconnect(True)
-                    UpdateNetworkControls(0)
+                    UpdateNetworkControls(ControlMode.NetworkDisconnect)
                 End If
 
             Case "Reconnect"

@@ -516,7 +516,7 @@ Partial Public Class MatchForm
         ServerThread = New Threading.Thread(AddressOf NetworkServerModule.StartServer)
         ServerThread.Start()
         MyNetworkID = 0
-        UpdateNetworkControls(1)
+        UpdateNetworkControls(ControlMode.NetworkConnect)
 
     End Sub
 
@@ -553,12 +553,12 @@ Partial Public Class MatchForm
             ' port and client count.
             If GlobalModule.IsNetworkClient() Then
                 Select Case status
-                    Case 0 ' Disconnected
+                    Case ControlMode.NetworkDisconnect ' Disconnected
                         Me.ConnectionLabel.ForeColor = System.Drawing.Color.Red
                         Me.ConnectionLabel.Image = My.Resources.DisconnectedIcon
                         Me.ConnectionLabel.Text = "Disconnected"
                         Me.RunServerMenuItem.Text = "Reconnect"
-                    Case 1 ' Connected
+                    Case ControlMode.NetworkConnect ' Connected
                         Me.ConnectionLabel.ForeColor = System.Drawing.Color.Green
                         Me.ConnectionLabel.Image = My.Resources.ConnectedIcon
                         Me.ConnectionLabel.Text = String.Format("Connected to {0}, Port {1}", NetworkClientModule.ServerConnection.IPAddress, NetworkClientModule.ServerConnection.PortNumber)
@@ -566,7 +566,7 @@ Partial Public Class MatchForm
                 End Select
             Else
                 Select Case status
-                    Case 0 ' Disconnected
+                    Case ControlMode.NetworkDisconnect ' Disconnected
                         Me.ConnectionLabel.ForeColor = System.Drawing.Color.Red
                         Me.ConnectionLabel.Image = My.Resources.DisconnectedIcon
                         Me.ConnectionLabel.Text = "Server Stopped"
@@ -575,7 +575,7 @@ Partial Public Class MatchForm
                         ' Change Players only before quarter 1. While it runs, both are hidden.
                         Me.ReplayQuarterButton.Visible = (GlobalMatch.Status = "FULL TIME")
                         Me.ChangePlayersButton.Visible = (GlobalMatch.CurrentQuarter = 0)
-                    Case 1 ' Connected
+                    Case ControlMode.NetworkConnect ' Connected
                         Me.ConnectionLabel.ForeColor = System.Drawing.Color.Green
                         Me.ConnectionLabel.Image = My.Resources.ConnectedIcon
                         ' ClientCount is read at call time, so the label changes only when this

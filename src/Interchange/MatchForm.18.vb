@@ -55,15 +55,15 @@ Partial Public Class MatchForm
                         CreateGoal("Home", True)
                     Case 402
                         CreateGoal("Away", True)
-                    Case 403
+                    Case NetworkMessage.HomePlayer
                         DoHomePlayer(GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))), True)
-                    Case 404
+                    Case NetworkMessage.HomePlayerField
                         DoHomePlayerField(GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))), True)
                     Case 405
                         DoAwayPlayer(GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))), True)
                     Case 406
                         DoAwayPlayerField(GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))), True)
-                    Case 407
+                    Case NetworkMessage.PlayerFieldLocation
                         ' X is in digits 8-11 and Y in digits 12-15, four digits each, so each
                         ' coordinate arrives in the range 0 to 9999.
                         Dim tmpLoc As New Point(CInt(receivedMessage.ToString.Substring(8, 4)), CInt(receivedMessage.ToString.Substring(12, 4)))
@@ -100,7 +100,7 @@ Partial Public Class MatchForm
                                 SortHomePositionPlayers()
                             End If
                         End If
-                    Case 408
+                    Case NetworkMessage.AwayFieldPlayerMove
                         Dim tmpLoc As New Point(CInt(receivedMessage.ToString.Substring(8, 4)), CInt(receivedMessage.ToString.Substring(12, 4)))
 
                         GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(6, 2))).FieldLocation = tmpLoc
@@ -129,13 +129,13 @@ Partial Public Class MatchForm
                         End If
                     Case 409
                         DoHomeFieldRotations(True)
-                    Case 410
+                    Case NetworkMessage.ClearHomeFieldPlayerSwitchList
                         ClearHomeFieldRotations()
                     Case 411
                         DoAwayFieldRotations(True)
                     Case 412
                         ClearAwayFieldRotations()
-                    Case 414
+                    Case NetworkMessage.MatchPlayerInjuryStatus
                         ' Digit 6 selects the team, with 1 for Home and 2 for Away. Any other
                         ' digit leaves _selectedContextType as it was from the previous message.
                         ' Digits 7-8 are the player index and digit 9 is the new injury status.
@@ -177,7 +177,7 @@ Partial Public Class MatchForm
                         End If
 
                         SetPlayerInjuryStatus(_selectedContextType, _selectedContextID, newInjuryStatus)
-                    Case 416
+                    Case NetworkMessage.ChangePlayerPositionToBack
                         ' Commands 416-418, 421, 422, 424 and 425 share this layout. Digit 6 is
                         ' the team (1 Home, 2 Away; other values do nothing) and digits 7-8 are
                         ' the player index.
@@ -187,21 +187,21 @@ Partial Public Class MatchForm
                             Case 2
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(7, 2))).Settings.Position = "Back"
                         End Select
-                    Case 417
+                    Case NetworkMessage.ChangePlayerPositionToForward
                         Select Case CInt(receivedMessage.ToString.Substring(6, 1))
                             Case 1
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(7, 2))).Settings.Position = "Forward"
                             Case 2
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(7, 2))).Settings.Position = "Forward"
                         End Select
-                    Case 418
+                    Case NetworkMessage.ChangePlayerPositionToMidfield
                         Select Case CInt(receivedMessage.ToString.Substring(6, 1))
                             Case 1
                                 GlobalMatch.HomeTeam.Players(CInt(receivedMessage.ToString.Substring(7, 2))).Settings.Position = "Midfield"
                             Case 2
                                 GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(7, 2))).Settings.Position = "Midfield"
                         End Select
-                    Case 421
+                    Case NetworkMessage.SetPlayerRotation
                         Dim colour As Color = Color.Transparent
 
                         ' Digit 9 picks the colour. Any value outside 1-7 leaves the colour
@@ -233,7 +233,7 @@ Partial Public Class MatchForm
                         If Not GlobalMatch.RecordOppositionInterchange Then
                             SortHomeRotationListView()
                         End If
-                    Case 422
+                    Case NetworkMessage.MatchPlayerFieldToBench
                         Select Case CInt(receivedMessage.ToString.Substring(6, 1))
                             Case 1
                                 ' Digit 9 selects the move: 0 sends the player to the bench and 1
@@ -272,7 +272,7 @@ Partial Public Class MatchForm
                                         SortAwayFieldBenchPlayers()
                                 End Select
                         End Select
-                    Case 424
+                    Case NetworkMessage.ManualAlertPlayer
                         Select Case CInt(receivedMessage.ToString.Substring(6, 1))
                             Case 1
                                 ' Digit 9 is taken as the alert status, so only values 0-9 can be
@@ -285,7 +285,7 @@ Partial Public Class MatchForm
 
                                 SetAwayPlayerColours(GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(7, 2))), True)
                         End Select
-                    Case 425
+                    Case NetworkMessage.MatchPlayerSwitch
                         Select Case CInt(receivedMessage.ToString.Substring(6, 1))
                             Case 1
                                 ' Digits 9-10 hold the second player's index.
@@ -293,7 +293,7 @@ Partial Public Class MatchForm
                             Case 2
                                 DoAwayPlayerSwitch(GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(7, 2))), GlobalMatch.AwayTeam.Players(CInt(receivedMessage.ToString.Substring(9, 2))), True)
                         End Select
-                    Case 426
+                    Case NetworkMessage.HomePositionSwitch
                         Dim position As String = ""
 
                         ' Digit 9 selects the position: 1 Midfield, 2 Back, 3 Forward. Other
@@ -316,7 +316,7 @@ Partial Public Class MatchForm
                             Case 2
 
                         End Select
-                    Case 427
+                    Case NetworkMessage.UndoLastEvent
                         UndoLastItem(True)
 
                     Case 430

@@ -449,7 +449,7 @@ Partial Public Class MatchForm
                     Exit Sub
                 End If
                 Dim currentItem As New Undo
-                currentItem.Type = 1
+                currentItem.Type = UndoType.Rotation
                 currentItem.Team = team
                 ' The match time is stored with the item so an undo can be matched to when the
                 ' action took place.
@@ -510,9 +510,9 @@ Partial Public Class MatchForm
                     Exit Sub
                 End If
                 Dim currentItem As New Undo
-                ' Type 2 marks an injury entry, and Type 1 marks a rotation entry. It holds only
+                ' Type InjuryLimitIced marks an injury entry, and Type Rotation marks a rotation entry. It holds only
                 ' the one player passed in.
-                currentItem.Type = 2
+                currentItem.Type = UndoType.InjuryLimitIced
                 currentItem.Team = team
                 currentItem.CurrentTime = GlobalMatch.CurrentTime()
                 currentItem.Players.Add(New UndoPlayer With {.MatchID = player.MatchID,

@@ -70,7 +70,7 @@ Partial Public Class MatchForm
 			' Payload is a literal "1", then the player index padded to two digits, then the
 			' colour code. Example: player 7 set to Orange sends "1073". An index of 100 or more
 			' gives three digits and lengthens the payload.
-			SendNetworkMessage(421, "1" & Format(_homeFieldSwitchList(0), "00") & colourCode)
+			SendNetworkMessage(NetworkMessage.SetPlayerRotation, "1" & Format(_homeFieldSwitchList(0), "00") & colourCode)
 
 			SetPlayerRotationColour("Home", _homeFieldSwitchList(0), selectedColour)
 

@@ -176,7 +176,7 @@ Partial Public Class MatchForm
     ''' </summary>
     Private Sub HomeRotationClearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomeRotationClearButton.Click
         ' *** NETWORK ***
-        SendNetworkMessage(410, "")
+        SendNetworkMessage(NetworkMessage.ClearHomeFieldPlayerSwitchList, "")
         ClearHomeFieldRotations()
     End Sub
 

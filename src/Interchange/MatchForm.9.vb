@@ -241,7 +241,7 @@ Partial Public Class MatchForm
             Next
         End If
         If IsNetworkClient() Then
-            UpdateNetworkControls(1)
+            UpdateNetworkControls(ControlMode.NetworkConnect)
         End If
         ' Field drag shows as on only when the setting is unlocked and the feature is enabled.
         FieldDragMenuItem.Checked = (Not GlobalSettings.Interchange.LockFieldDrag And (GlobalCertificate.TrialFlag Or GlobalCertificate.InterchangeType > 1))
@@ -333,9 +333,9 @@ Partial Public Class MatchForm
             CurrentTimeLabel.Text = String.Format("Current Time: 00:00 [Q{0}]", GlobalMatch.CurrentQuarter)
             ScoreboardMenuItem.Visible = True
             ToolStripSeparator6.Visible = True
-            ' Type 100 marks a quarter start for undo; replays add no such entry.
+            ' Type StartQuarter marks a quarter start for undo; replays add no such entry.
             If Not GlobalMatch.ReplayQuarter Then
-                _undoList.Add(New Undo() With {.Type = 100})
+                _undoList.Add(New Undo() With {.Type = UndoType.StartQuarter})
             End If
             ' InProgress is set before the toolbar refresh so it offers End Quarter and Pause.
             GlobalMatch.InProgress = True

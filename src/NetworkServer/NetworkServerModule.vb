@@ -90,11 +90,11 @@ Module NetworkServerModule
             Select Case MyNetworkType
                 Case Global.LanmeRel.NetworkType.Server
                     If Not FootyStatFormThread Is Nothing Then
-                        FootyStatFormThread.UpdateNetworkControls(1)
+                        FootyStatFormThread.UpdateNetworkControls(ControlMode.NetworkConnect)
                     End If
                 Case Global.LanmeRel.NetworkType.InterchangeServer
                     If Not InterchangeFormThread Is Nothing Then
-                        InterchangeFormThread.UpdateNetworkControls(1)
+                        InterchangeFormThread.UpdateNetworkControls(ControlMode.NetworkConnect)
                     End If
             End Select
             Select Case GetClientType(clientID)
@@ -147,11 +147,11 @@ Module NetworkServerModule
             Select Case MyNetworkType
                 Case Global.LanmeRel.NetworkType.Server
                     If Not FootyStatFormThread Is Nothing Then
-                        FootyStatFormThread.UpdateNetworkControls(0)
+                        FootyStatFormThread.UpdateNetworkControls(ControlMode.NetworkDisconnect)
                     End If
                 Case Global.LanmeRel.NetworkType.InterchangeServer
                     If Not InterchangeFormThread Is Nothing Then
-                        InterchangeFormThread.UpdateNetworkControls(0)
+                        InterchangeFormThread.UpdateNetworkControls(ControlMode.NetworkDisconnect)
                     End If
             End Select
 
@@ -243,11 +243,11 @@ Module NetworkServerModule
                 Select Case MyNetworkType
                     Case Global.LanmeRel.NetworkType.Server
                         If Not FootyStatFormThread Is Nothing Then
-                            FootyStatFormThread.UpdateNetworkControls(1)
+                            FootyStatFormThread.UpdateNetworkControls(ControlMode.NetworkConnect)
                         End If
                     Case Global.LanmeRel.NetworkType.InterchangeServer
                         If Not InterchangeFormThread Is Nothing Then
-                            InterchangeFormThread.UpdateNetworkControls(1)
+                            InterchangeFormThread.UpdateNetworkControls(ControlMode.NetworkConnect)
                         End If
                 End Select
             Catch ex As Exception
