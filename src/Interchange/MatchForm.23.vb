@@ -25,7 +25,7 @@ Partial Public Class MatchForm
                                 ' wrapping to the last entry when the substitute is first, because
                                 ' that player takes the substitute spot. Button2 is Cancel, so
                                 ' pressing Enter cancels.
-                                Dim response As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted.{1}Do you want to continue?", If(switchIndex = 0, DirectCast(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(_homeFieldSwitchList.Count - 1)), Player).ToString, DirectCast(GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex - 1)), Player).ToString), vbCrLf), My.Resources.MessageBoxCaption, System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button2)
+                                Dim response As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted.{1}Do you want to continue?", If(switchIndex = 0, GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(_homeFieldSwitchList.Count - 1)).ToString, GlobalMatch.HomeTeam.Players(_homeFieldSwitchList(switchIndex - 1)).ToString), vbCrLf), My.Resources.MessageBoxCaption, System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button2)
                                 ' Cancel returns before the network message is sent and before any
                                 ' player is changed, so the chain stays selected.
                                 If response = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
@@ -176,7 +176,7 @@ Partial Public Class MatchForm
     ''' </summary>
     Private Sub HomeRotationClearButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HomeRotationClearButton.Click
         ' *** NETWORK ***
-        SendNetworkMessage(410, "")
+        SendNetworkMessage(NetworkMessage.ClearHomeFieldPlayerSwitchList, "")
         ClearHomeFieldRotations()
     End Sub
 
@@ -209,28 +209,28 @@ Partial Public Class MatchForm
                         End If
                         ' Players not on Field (status above 0) are drawn from the right edge of
                         ' the panel, 21 pixels below the button top.
-                        If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).Status > 0 Then
+                        If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).Status > MatchPlayer.MatchPlayerStatus.Field Then
                             pointA.X = FieldFieldPanel.Width
                             pointA.Y = awayFieldPlayerButton(_awayFieldSwitchList(switchIndex)).Top + 21
                         End If
-                        If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex + 1)).Status > 0 Then
+                        If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex + 1)).Status > MatchPlayer.MatchPlayerStatus.Field Then
                             pointB.X = FieldFieldPanel.Width
                             pointB.Y = awayFieldPlayerButton(_awayFieldSwitchList(switchIndex + 1)).Top + 21
                         End If
 
                         ' Drawing done through CreateGraphics is not kept. The next repaint of the
                         ' panel, such as after Invalidate, erases it.
-                        Dim egr As Graphics = FieldFieldPanel.CreateGraphics
-                        egr.SmoothingMode = SmoothingMode.AntiAlias
-                        Dim myPen As Pen
-                        myPen = New Pen(Brushes.Yellow, 10)
-                        myPen.StartCap = LineCap.Flat
+                        Dim g As Graphics = FieldFieldPanel.CreateGraphics
+                        g.SmoothingMode = SmoothingMode.AntiAlias
+                        Dim arrowPen As Pen
+                        arrowPen = New Pen(Brushes.Yellow, 10)
+                        arrowPen.StartCap = LineCap.Flat
                         ' The arrowhead sits on the next player in the chain, whose place this
                         ' player takes.
-                        myPen.EndCap = LineCap.ArrowAnchor
-                        egr.DrawLine(myPen, pointA, pointB)
-                        myPen.Dispose()
-                        egr.Dispose()
+                        arrowPen.EndCap = LineCap.ArrowAnchor
+                        g.DrawLine(arrowPen, pointA, pointB)
+                        arrowPen.Dispose()
+                        g.Dispose()
                     Next
                 End If
             Catch ex As Exception
@@ -251,7 +251,7 @@ Partial Public Class MatchForm
                     If GlobalMatch.CurrentQuarter > 0 Then
                         For switchIndex As Integer = 0 To _awayFieldSwitchList.Count - 1
                             If GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex)).Status = MatchPlayer.MatchPlayerStatus.Substitute Then
-                                Dim response As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted.{1}Do you want to continue?", If(switchIndex = 0, DirectCast(GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(_awayFieldSwitchList.Count - 1)), Player).ToString, DirectCast(GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex - 1)), Player).ToString), vbCrLf), My.Resources.MessageBoxCaption, System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button2)
+                                Dim response As System.Windows.Forms.DialogResult = System.Windows.Forms.MessageBox.Show(String.Format("[{0}] will be substituted.{1}Do you want to continue?", If(switchIndex = 0, GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(_awayFieldSwitchList.Count - 1)).ToString, GlobalMatch.AwayTeam.Players(_awayFieldSwitchList(switchIndex - 1)).ToString), vbCrLf), My.Resources.MessageBoxCaption, System.Windows.Forms.MessageBoxButtons.OKCancel, System.Windows.Forms.MessageBoxIcon.Question, System.Windows.Forms.MessageBoxDefaultButton.Button2)
                                 If response = System.Windows.Forms.DialogResult.Cancel Then Exit Sub
                             End If
                         Next
