@@ -321,17 +321,23 @@ Public Class MatchListJobTests
 
     <Fact>
     Public Sub ListManagementChangesAreSavedAndReplayedOnNewerBundledLeague()
-        Forms.MatchListForm.Show()
-        Member(Of Object)(Forms.MatchListForm, "ListManagementMenuItem").PerformClick()
-        Dim form As Form = Forms.ListManagementForm
-        Member(Of Object)(form, "SelectTeamLeagueComboBox").SelectedItem = "AFL"
-        Member(Of Object)(form, "SelectTeamTeamComboBox").SelectedItem = "Adelaide"
-        Member(Of Object)(form, "SelectTeamOkButton").PerformClick()
-        Member(Of Object)(form, "ManageTypeCreateNewButton").PerformClick()
-        Member(Of Object)(form, "CreateNewFirstNameTextBox").Text = "New"
-        Member(Of Object)(form, "CreateNewLastNameTextBox").Text = "Player"
-        Handle(form, "CreateNewLastNameTextBox_KeyUp", {Nothing, New KeyEventArgs(Keys.R)})
-        Member(Of Object)(form, "CreateNewOkButton").PerformClick()
+        ' List Management of Adelaide, with a new player "<first> Player" created there.
+        Dim create = Function(first As String, number As String) As Form
+                         Forms.MatchListForm.Show()
+                         Member(Of Object)(Forms.MatchListForm, "ListManagementMenuItem").PerformClick()
+                         Dim manage As Form = Forms.ListManagementForm
+                         Member(Of Object)(manage, "SelectTeamLeagueComboBox").SelectedItem = "AFL"
+                         Member(Of Object)(manage, "SelectTeamTeamComboBox").SelectedItem = "Adelaide"
+                         Member(Of Object)(manage, "SelectTeamOkButton").PerformClick()
+                         Member(Of Object)(manage, "ManageTypeCreateNewButton").PerformClick()
+                         Member(Of Object)(manage, "CreateNewFirstNameTextBox").Text = first
+                         Member(Of Object)(manage, "CreateNewLastNameTextBox").Text = "Player"
+                         Member(Of Object)(manage, "CreateNewNumberTextBox").Text = number
+                         Handle(manage, "CreateNewLastNameTextBox_KeyUp", {Nothing, New KeyEventArgs(Keys.R)})
+                         Member(Of Object)(manage, "CreateNewOkButton").PerformClick()
+                         Return manage
+                     End Function
+        Dim form As Form = create("New", "")
         Member(Of Object)(form, "ManageTypeEditExistingButton").PerformClick()
         Member(Of Object)(form, "EditExistingPlayerComboBox").SelectedItem = "Player, New"
         Member(Of Object)(form, "EditExistingFirstNameTextBox").Text = "Renamed"
@@ -362,18 +368,7 @@ Public Class MatchListJobTests
         Assert.DoesNotContain("Player 1", names())
 
         ' Of two players with one name, the second in the list is the second one loaded.
-        Forms.MatchListForm.Show()
-        Member(Of Object)(Forms.MatchListForm, "ListManagementMenuItem").PerformClick()
-        form = Forms.ListManagementForm
-        Member(Of Object)(form, "SelectTeamLeagueComboBox").SelectedItem = "AFL"
-        Member(Of Object)(form, "SelectTeamTeamComboBox").SelectedItem = "Adelaide"
-        Member(Of Object)(form, "SelectTeamOkButton").PerformClick()
-        Member(Of Object)(form, "ManageTypeCreateNewButton").PerformClick()
-        Member(Of Object)(form, "CreateNewFirstNameTextBox").Text = "Renamed"
-        Member(Of Object)(form, "CreateNewLastNameTextBox").Text = "Player"
-        Member(Of Object)(form, "CreateNewNumberTextBox").Text = "7"
-        Handle(form, "CreateNewLastNameTextBox_KeyUp", {Nothing, New KeyEventArgs(Keys.R)})
-        Member(Of Object)(form, "CreateNewOkButton").PerformClick()
+        form = create("Renamed", "7")
         Member(Of Object)(form, "ManageTypeEditExistingButton").PerformClick()
         Dim players As ComboBox = Member(Of ComboBox)(form, "EditExistingPlayerComboBox"), loaded As New List(Of String)
         For Each index In {players.Items.IndexOf("Player, Renamed"), players.Items.IndexOf("Player, Renamed") + 1}
