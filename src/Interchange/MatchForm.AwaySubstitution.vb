@@ -46,10 +46,10 @@ Partial Public Class MatchForm
                     UpdateAwayTimeline(player)
 
                     ' Create the new player's timeline
-                    CreatePlayerTimeline(player, 4)
+                    CreatePlayerTimeline(player, TimelineEventValue.OnBench)
                     ' The Update calls run before CurrentTime and StatusTime are reset below, so
                     ' they still see the player's elapsed times.
-                    CreateAwayTimeline(player, 1)
+                    CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.ReplaceOut)
 
                     ' Set Current Time
                     player.CurrentTime = 0
@@ -119,8 +119,8 @@ Partial Public Class MatchForm
                 UpdateAwayTimeline(player)
 
                 ' Create the new player's timeline
-                CreatePlayerTimeline(player, 4)
-                CreateAwayTimeline(player, 4)
+                CreatePlayerTimeline(player, TimelineEventValue.OnBench)
+                CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.SubRecall)
 
                 ' Set Status Time
                 player.StatusTime = 0
@@ -146,18 +146,18 @@ Partial Public Class MatchForm
             ' Undo the current status
             Select Case player.Status
                 ' Status codes: 0 is field, 1 is bench and 2 is substitute.
-                Case 0 ' Field
+                Case MatchPlayer.MatchPlayerStatus.Field ' Field
                     UndoAwayPlayerToBenchFromField(player)
-                Case 1 ' Bench
+                Case MatchPlayer.MatchPlayerStatus.Bench ' Bench
                     ' No changes needed
-                Case 2 ' Substitute
+                Case MatchPlayer.MatchPlayerStatus.Substitute ' Substitute
                     ' The callees do their own Invoke, so this sub needs none.
                     UndoAwayPlayerToBenchFromSubstitute(player)
             End Select
 
             ' Set after the dispatch so the Undo subs see the old status. It is skipped if an
             ' exception reaches the catch here.
-            player.Status = 1
+            player.Status = MatchPlayer.MatchPlayerStatus.Bench
 
         Catch ex As Exception
             LogModule.LogMessage(178, ex.Message)
@@ -214,16 +214,16 @@ Partial Public Class MatchForm
                 Select Case player.Status
                     ' The dispatch reads the previous Status before it is overwritten with 2
                     ' below. A player already at 2 still gets the quarter check below.
-                    Case 0 ' Field
+                    Case MatchPlayer.MatchPlayerStatus.Field ' Field
                         DoAwayPlayerToSubstituteFromField(player)
-                    Case 1 ' Bench
+                    Case MatchPlayer.MatchPlayerStatus.Bench ' Bench
                         DoAwayPlayerToSubstituteFromBench(player)
-                    Case 2 ' Substitute
+                    Case MatchPlayer.MatchPlayerStatus.Substitute ' Substitute
                         ' Do Nothing
                 End Select
 
                 ' Update Settings
-                player.Status = 2
+                player.Status = MatchPlayer.MatchPlayerStatus.Substitute
                 ' Do not SubOut Players before first bounce.
                 If GlobalMatch.CurrentQuarter > 0 Then
                     ' Before the first bounce (quarter 0) the status still becomes 2, but
@@ -262,10 +262,10 @@ Partial Public Class MatchForm
                     UpdateAwayTimeline(player)
 
                     ' Create the new player's timeline
-                    CreatePlayerTimeline(player, 5)
+                    CreatePlayerTimeline(player, TimelineEventValue.OnSubstitute)
                     ' Unlike the move to the bench, this leaves IsSubstituted alone and counts no
                     ' position rotation.
-                    CreateAwayTimeline(player, 3)
+                    CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryOut)
 
                     ' Set Current Time
                     player.CurrentTime = 0
@@ -320,8 +320,8 @@ Partial Public Class MatchForm
                 UpdateAwayTimeline(player)
 
                 ' Create the new player's timeline
-                CreatePlayerTimeline(player, 5)
-                CreateAwayTimeline(player, 3)
+                CreatePlayerTimeline(player, TimelineEventValue.OnSubstitute)
+                CreateAwayTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryOut)
 
                 ' Set Status Time
                 player.StatusTime = 0
@@ -344,16 +344,16 @@ Partial Public Class MatchForm
 
                 ' Undo the current status
                 Select Case player.Status
-                    Case 0 ' Field
+                    Case MatchPlayer.MatchPlayerStatus.Field ' Field
                         UndoAwayPlayerToSubstituteFromField(player)
-                    Case 1 ' Bench
+                    Case MatchPlayer.MatchPlayerStatus.Bench ' Bench
                         UndoAwayPlayerToSubstituteFromBench(player)
-                    Case 2 ' Substitute
+                    Case MatchPlayer.MatchPlayerStatus.Substitute ' Substitute
                         ' No changes needed
                 End Select
 
                 ' Update Settings
-                player.Status = 2
+                player.Status = MatchPlayer.MatchPlayerStatus.Substitute
                 ' Clears the flag and the "-" that DoAwayPlayerToSubstitute sets once a quarter
                 ' has started.
                 player.IsSubstituted = False
@@ -416,10 +416,10 @@ Partial Public Class MatchForm
                 If awayFieldPlayerButton(0) IsNot Nothing Then
 
                     ' Declare the temporary variables
-                    Dim activePlayers As New List(Of MatchPlayer)
-                    Dim inactivePlayers As New List(Of MatchPlayer)
-                    Dim activePlayer As MatchPlayer
-                    Dim inactivePlayer As MatchPlayer
+                    Dim reservePlayers As New List(Of MatchPlayer)
+                    Dim benchPlayers As New List(Of MatchPlayer)
+                    Dim reservePlayer As MatchPlayer
+                    Dim benchPlayer As MatchPlayer
                     Dim i As Long
                     Dim j As Long
                     Dim k As Long
@@ -430,31 +430,31 @@ Partial Public Class MatchForm
                     For Each player In GlobalMatch.AwayTeam.Players
 
                         ' Players with Status 2 and bench players flagged by InjuryStatus go to
-                        ' the active list, stacked from the bottom of the bench panel; other bench
-                        ' players go to the inactive list, stacked from the top; players matching
+                        ' the reserve list, stacked from the bottom of the bench panel; other bench
+                        ' players go to the bench list, stacked from the top; players matching
                         ' neither test are not moved here.
-                        If player.Status = 2 Or (player.Status = 1 And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status = MatchPlayer.MatchPlayerStatus.Bench And (player.InjuryStatus = MatchPlayerInjuryStatus.Injured Or player.InjuryStatus = MatchPlayerInjuryStatus.Iced)) Then
 
-                            activePlayers.Add(player)
+                            reservePlayers.Add(player)
 
-                        ElseIf player.Status = 1 Then
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
 
-                            inactivePlayers.Add(player)
+                            benchPlayers.Add(player)
 
                         End If
 
                     Next player
 
-                    ' Sort the inactive players by last time subbed out (desc)
-                    k = inactivePlayers.Count - 1
+                    ' Sort the bench players by last time subbed out (desc)
+                    k = benchPlayers.Count - 1
                     ' Descending bubble sort on CurrentTime. For example, times 5, 9, 2 become 9,
                     ' 5, 2. With zero or one player, k - 1 is below 0 and neither loop runs.
                     For i = 0 To k - 1
                         For j = 0 To k - i - 1
-                            If inactivePlayers(j).CurrentTime < inactivePlayers(j + 1).CurrentTime Then
-                                placeHolder = inactivePlayers(j)
-                                inactivePlayers(j) = inactivePlayers(j + 1)
-                                inactivePlayers(j + 1) = placeHolder
+                            If benchPlayers(j).CurrentTime < benchPlayers(j + 1).CurrentTime Then
+                                placeHolder = benchPlayers(j)
+                                benchPlayers(j) = benchPlayers(j + 1)
+                                benchPlayers(j + 1) = placeHolder
                             End If
                         Next j
                     Next i
@@ -464,27 +464,27 @@ Partial Public Class MatchForm
                     ' Buttons stack downward from y 3, each placed one button height below the
                     ' previous one. FieldLocation is set on the team list entry whose MatchID
                     ' matches.
-                    For Each inactivePlayer In inactivePlayers
+                    For Each benchPlayer In benchPlayers
                         For Each player In GlobalMatch.AwayTeam.Players
-                            If player.MatchID = inactivePlayer.MatchID Then
+                            If player.MatchID = benchPlayer.MatchID Then
                                 player.FieldLocation = New Point(4, topLoc)
                                 Me.SetAwayPlayerControlLocation(player)
-                                topLoc += Me.awayFieldPlayerButton(inactivePlayer.MatchID).Height
+                                topLoc += Me.awayFieldPlayerButton(benchPlayer.MatchID).Height
                                 Exit For
                             End If
                         Next player
-                    Next inactivePlayer
+                    Next benchPlayer
 
                     ' Verify Off Field Player Button Location
                     topLoc = Me.AwayFieldRotationsListView.Top - 3
                     ' Buttons stack upward from 3 px above AwayFieldRotationsListView, in team
-                    ' order, so the first active player sits lowest. For example, with Top at 400
+                    ' order, so the first reserve player sits lowest. For example, with Top at 400
                     ' and 30 px buttons, the first goes to y 367 and the second to y 337.
-                    For Each activePlayer In activePlayers
-                        topLoc -= Me.awayFieldPlayerButton(activePlayer.MatchID).Height
-                        activePlayer.FieldLocation = New Point(4, topLoc)
-                        Me.SetAwayPlayerControlLocation(activePlayer)
-                    Next activePlayer
+                    For Each reservePlayer In reservePlayers
+                        topLoc -= Me.awayFieldPlayerButton(reservePlayer.MatchID).Height
+                        reservePlayer.FieldLocation = New Point(4, topLoc)
+                        Me.SetAwayPlayerControlLocation(reservePlayer)
+                    Next reservePlayer
 
 
                 End If
@@ -516,7 +516,7 @@ Partial Public Class MatchForm
         ServerThread = New Threading.Thread(AddressOf NetworkServerModule.StartServer)
         ServerThread.Start()
         MyNetworkID = 0
-        UpdateNetworkControls(1)
+        UpdateNetworkControls(ControlMode.NetworkConnect)
 
     End Sub
 
@@ -553,12 +553,12 @@ Partial Public Class MatchForm
             ' port and client count.
             If GlobalModule.IsNetworkClient() Then
                 Select Case status
-                    Case 0 ' Disconnected
+                    Case ControlMode.NetworkDisconnect ' Disconnected
                         Me.ConnectionLabel.ForeColor = System.Drawing.Color.Red
                         Me.ConnectionLabel.Image = My.Resources.DisconnectedIcon
                         Me.ConnectionLabel.Text = "Disconnected"
                         Me.RunServerMenuItem.Text = "Reconnect"
-                    Case 1 ' Connected
+                    Case ControlMode.NetworkConnect ' Connected
                         Me.ConnectionLabel.ForeColor = System.Drawing.Color.Green
                         Me.ConnectionLabel.Image = My.Resources.ConnectedIcon
                         Me.ConnectionLabel.Text = String.Format("Connected to {0}, Port {1}", NetworkClientModule.ServerConnection.IPAddress, NetworkClientModule.ServerConnection.PortNumber)
@@ -566,7 +566,7 @@ Partial Public Class MatchForm
                 End Select
             Else
                 Select Case status
-                    Case 0 ' Disconnected
+                    Case ControlMode.NetworkDisconnect ' Disconnected
                         Me.ConnectionLabel.ForeColor = System.Drawing.Color.Red
                         Me.ConnectionLabel.Image = My.Resources.DisconnectedIcon
                         Me.ConnectionLabel.Text = "Server Stopped"
@@ -575,7 +575,7 @@ Partial Public Class MatchForm
                         ' Change Players only before quarter 1. While it runs, both are hidden.
                         Me.ReplayQuarterButton.Visible = (GlobalMatch.Status = "FULL TIME")
                         Me.ChangePlayersButton.Visible = (GlobalMatch.CurrentQuarter = 0)
-                    Case 1 ' Connected
+                    Case ControlMode.NetworkConnect ' Connected
                         Me.ConnectionLabel.ForeColor = System.Drawing.Color.Green
                         Me.ConnectionLabel.Image = My.Resources.ConnectedIcon
                         ' ClientCount is read at call time, so the label changes only when this

@@ -29,8 +29,8 @@ Partial Public Class MatchForm
                     ' so they still see the times from before the change.
                     UpdatePlayerTimeline(player)
                     UpdateHomeTimeline(player)
-                    CreatePlayerTimeline(player, 5)
-                    CreateHomeTimeline(player, 3)
+                    CreatePlayerTimeline(player, TimelineEventValue.OnSubstitute)
+                    CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryOut)
                     'Then we have to deduct the total time played before being subbed off. Set the time back to 0.
                     player.CurrentTime = 0
                     player.StatusTime = 0
@@ -104,8 +104,8 @@ Partial Public Class MatchForm
                 UpdatePlayerTimeline(player)
                 UpdateHomeTimeline(player)
                 'Create a new current time negative of quarter.
-                CreatePlayerTimeline(player, 5)
-                CreateHomeTimeline(player, 3)
+                CreatePlayerTimeline(player, TimelineEventValue.OnSubstitute)
+                CreateHomeTimeline(player, MatchTeamTimeline.TimelineTypes.InjuryOut)
                 'This statement remains the same no matter if being subbed off the bench or not.
                 player.StatusTime = 0
             End If
@@ -122,15 +122,15 @@ Partial Public Class MatchForm
             Try
                 ' Status 0 returns the button to the bench panel. Status 1 and 2 move no controls.
                 Select Case player.Status
-                    Case 0
+                    Case MatchPlayer.MatchPlayerStatus.Field
                         UndoHomePlayerToSubstituteFromField(player)
-                    Case 1
+                    Case MatchPlayer.MatchPlayerStatus.Bench
                         UndoHomePlayerToSubstituteFromBench(player)
-                    Case 2
+                    Case MatchPlayer.MatchPlayerStatus.Substitute
                 End Select
                 ' Every undo ends with the player at Status 2 and not substituted. Rotation counts
                 ' and timelines are left as they are.
-                player.Status = 2
+                player.Status = MatchPlayer.MatchPlayerStatus.Substitute
                 player.IsSubstituted = False
                 HomeBenchListView.Items(player.BenchListID).SubItems(HomeBenchCurrentColumn.Index).Text = CalculationsModule.CalcMinutes(player.CurrentTime)
             Catch ex As Exception
@@ -170,21 +170,21 @@ Partial Public Class MatchForm
             Try
                 'We need to get all the players currently on the bench and create a new list for them.
                 If homeFieldPlayerButton(0) IsNot Nothing Then
-                    Dim tmpBenchList As New List(Of MatchPlayer)
-                    Dim tmpFieldList As New List(Of MatchPlayer)
-                    'We need to get all the players currently on the field and create a new list for them.
+                    Dim reservePlayers As New List(Of MatchPlayer)
+                    Dim benchPlayers As New List(Of MatchPlayer)
+                    'We need to get all the players currently off the field and create a new list for them.
                     For Each player In GlobalMatch.HomeTeam.Players
                         ' Status 2 players and injured Status 1 players (InjuryStatus 2 or 3) go
-                        ' to tmpBenchList. Other Status 1 players go to tmpFieldList. Status 0
+                        ' to reservePlayers. Other Status 1 players go to benchPlayers. Status 0
                         ' players are not repositioned here.
-                        If player.Status = 2 Or (player.Status = 1 And (player.InjuryStatus = 2 Or player.InjuryStatus = 3)) Then
-                            tmpBenchList.Add(player)
-                        ElseIf player.Status = 1 Then
-                            tmpFieldList.Add(player)
+                        If player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or (player.Status = MatchPlayer.MatchPlayerStatus.Bench And (player.InjuryStatus = MatchPlayerInjuryStatus.Injured Or player.InjuryStatus = MatchPlayerInjuryStatus.Iced)) Then
+                            reservePlayers.Add(player)
+                        ElseIf player.Status = MatchPlayer.MatchPlayerStatus.Bench Then
+                            benchPlayers.Add(player)
                         End If
                     Next
                     'Now sort the players in the list based on their current time on the bench.
-                    Dim maxI As Long = tmpFieldList.Count - 1
+                    Dim maxI As Long = benchPlayers.Count - 1
                     Dim i As Long
                     Dim j As Long
                     Dim tempPlayer As MatchPlayer
@@ -193,16 +193,16 @@ Partial Public Class MatchForm
                     ' team order. With zero or one player maxI is -1 or 0, so neither loop runs.
                     For i = 0 To maxI - 1
                         For j = 0 To maxI - i - 1
-                            If tmpFieldList(j).CurrentTime < tmpFieldList(j + 1).CurrentTime Then
-                                tempPlayer = tmpFieldList(j)
-                                tmpFieldList(j) = tmpFieldList(j + 1)
-                                tmpFieldList(j + 1) = tempPlayer
+                            If benchPlayers(j).CurrentTime < benchPlayers(j + 1).CurrentTime Then
+                                tempPlayer = benchPlayers(j)
+                                benchPlayers(j) = benchPlayers(j + 1)
+                                benchPlayers(j + 1) = tempPlayer
                             End If
                         Next
                     Next
                     Dim fieldTop As Integer = 3
 
-                    For Each player In tmpFieldList
+                    For Each player In benchPlayers
                         For Each tmpPlayer In GlobalMatch.HomeTeam.Players
                             If player.MatchID = tmpPlayer.MatchID Then
                                 tmpPlayer.FieldLocation = New Point(4, fieldTop)
@@ -217,7 +217,7 @@ Partial Public Class MatchForm
                     'When then loop through the list and set the new location of them to the buttons.
                     Dim benchTop As Integer = HomeFieldRotationsListView.Top - 3
 
-                    For Each player In tmpBenchList
+                    For Each player In reservePlayers
                         ' Height is subtracted before placing, so the list stacks upward and the
                         ' lowest button ends 3 px above HomeFieldRotationsListView. With that list
                         ' at top 500 and 44 px buttons, tops are 453, 409.
@@ -282,7 +282,7 @@ Partial Public Class MatchForm
                         ' A Status 0 button is taken as clicked only if it still sits at
                         ' _playerFieldStart. If it has moved, the mouse-up ends a drag and does
                         ' not select. Other statuses, or LockFieldDrag, always select.
-                        If GlobalMatch.AwayTeam.Players(sender.Tag).Status > 0 Or GlobalSettings.Interchange.LockFieldDrag Or (_playerFieldStart.X = GlobalMatch.AwayTeam.Players(sender.Tag).FieldLocation.X And _playerFieldStart.Y = GlobalMatch.AwayTeam.Players(sender.Tag).FieldLocation.Y) Then
+                        If GlobalMatch.AwayTeam.Players(sender.Tag).Status > MatchPlayer.MatchPlayerStatus.Field Or GlobalSettings.Interchange.LockFieldDrag Or (_playerFieldStart.X = GlobalMatch.AwayTeam.Players(sender.Tag).FieldLocation.X And _playerFieldStart.Y = GlobalMatch.AwayTeam.Players(sender.Tag).FieldLocation.Y) Then
                             SendNetworkMessage(406, Format(sender.Tag, "00"))
                             DoAwayPlayerField(GlobalMatch.AwayTeam.Players(sender.Tag), False)
                         End If
@@ -314,7 +314,7 @@ Partial Public Class MatchForm
             ElseIf GlobalMatch.AwayTeam.FieldSwitchID = player.MatchID Then
                 GlobalMatch.AwayTeam.FieldSwitchID = -1
                 SetAwayPlayerColours(player, True)
-            ElseIf player.Status > 0 And player.Status = GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID).Status Then
+            ElseIf player.Status > MatchPlayer.MatchPlayerStatus.Field And player.Status = GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID).Status Then
                 Dim tmpSwitchid As Integer = GlobalMatch.AwayTeam.FieldSwitchID
                 GlobalMatch.AwayTeam.FieldSwitchID = -1
                 SetAwayPlayerColours(player, True)
@@ -324,7 +324,7 @@ Partial Public Class MatchForm
                 ' When the action arrives by network message after the first quarter and either
                 ' player has Status 2, nothing happens. FieldSwitchID stays set and
                 ' ClearAwayFieldRotations is not reached.
-                If networkMessage And GlobalMatch.CurrentQuarter > 0 And (player.Status = 2 Or GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID).Status = 2) Then
+                If networkMessage And GlobalMatch.CurrentQuarter > 0 And (player.Status = MatchPlayer.MatchPlayerStatus.Substitute Or GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID).Status = MatchPlayer.MatchPlayerStatus.Substitute) Then
                     Exit Sub
                 Else
                     DoAwayPlayerSwitch(player, GlobalMatch.AwayTeam.Players(GlobalMatch.AwayTeam.FieldSwitchID), False)
