@@ -135,6 +135,18 @@ Public Class SelectPlayersForm
         Next
         UpdateAwayCount()
     End Sub
+
+    ''' <summary>Refills a list after its players were sorted, keeping the ticks made on this form.</summary>
+    Private Sub RefillKeepingTicks(ByVal list As ListView, ByVal fill As Action)
+        Dim checkedIDs As New List(Of Object)
+        For Each item As ListViewItem In list.CheckedItems
+            checkedIDs.Add(item.Tag)
+        Next
+        fill()
+        For Each item As ListViewItem In list.Items
+            item.Checked = checkedIDs.Contains(item.Tag)
+        Next
+    End Sub
 #End Region
 
 #Region "Home Players"
@@ -145,14 +157,7 @@ Public Class SelectPlayersForm
             Case 1
                 _homePlayers.Sort()
         End Select
-        Dim checkedIDs As New List(Of Object)
-        For Each item As ListViewItem In HomeListView.CheckedItems
-            checkedIDs.Add(item.Tag)
-        Next
-        FillHomePlayers()
-        For Each item As ListViewItem In HomeListView.Items
-            item.Checked = checkedIDs.Contains(item.Tag)
-        Next
+        RefillKeepingTicks(HomeListView, AddressOf FillHomePlayers)
     End Sub
 
     Private Sub HomeListView_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles HomeListView.ItemChecked
@@ -197,14 +202,7 @@ Public Class SelectPlayersForm
             Case 1
                 _awayPlayers.Sort()
         End Select
-        Dim checkedIDs As New List(Of Object)
-        For Each item As ListViewItem In AwayListView.CheckedItems
-            checkedIDs.Add(item.Tag)
-        Next
-        FillAwayPlayers()
-        For Each item As ListViewItem In AwayListView.Items
-            item.Checked = checkedIDs.Contains(item.Tag)
-        Next
+        RefillKeepingTicks(AwayListView, AddressOf FillAwayPlayers)
     End Sub
 
     Private Sub AwayListView_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles AwayListView.ItemChecked
