@@ -301,7 +301,7 @@ Public Class ListManagementForm
                 'Obtain selected team
                 selectedTeam = (From team In LoadLeague(AddExistingLeagueComboBox.Text).Teams Where team.Name = AddExistingTeamComboBox.Text Select team).Single
                 'Obtain selected player
-                selectedPlayer = (From player In selectedTeam.Players Where String.Format("{0}, {1}", player.LastName, player.FirstName) = AddExistingPlayerComboBox.Text Select player).ElementAt(SameNameIndex(AddExistingPlayerComboBox))
+                selectedPlayer = ChosenPlayer(selectedTeam.Players, AddExistingPlayerComboBox)
                 'If no number is specified, set default number (100)
                 If AddExistingNumberTextBox.Text = "" Then
                     ' Only Number is changed on the chosen player. It keeps the ID it had in its
@@ -437,12 +437,13 @@ Public Class ListManagementForm
 #Region "Edit Existing Events"
 
     ''' <summary>
-    ''' The player combos are sorted by "Last, First", so players sharing a name stand together.
-    ''' This counts those above the selected item, which picks the same-named player in team
-    ''' order.
+    ''' The team's player chosen in a player combo. The combos are sorted by "Last, First", so
+    ''' players sharing a name stand together; the items above the chosen one with its name tell
+    ''' which of them, in team order, it is.
     ''' </summary>
-    Private Function SameNameIndex(ByVal combo As ComboBox) As Integer
-        Return combo.Items.Cast(Of String).Take(combo.SelectedIndex).Count(Function(item) item = combo.Text)
+    Private Function ChosenPlayer(ByVal players As List(Of Player), ByVal combo As ComboBox) As Player
+        Dim sameNameAbove As Integer = combo.Items.Cast(Of String).Take(combo.SelectedIndex).Count(Function(item) item = combo.Text)
+        Return (From player In players Where String.Format("{0}, {1}", player.LastName, player.FirstName) = combo.Text Select player).ElementAt(sameNameAbove)
     End Function
 
     Private Sub EditExistingPlayerComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditExistingPlayerComboBox.SelectedIndexChanged
@@ -450,7 +451,7 @@ Public Class ListManagementForm
         ' by their order, so each can be loaded.
         If EditExistingPlayerComboBox.Text <> "" Then
             'Declare selected player
-            Dim selectedPlayer As Player = (From player In (From team In _manageLeague.Teams Where team.Name = _manageTeam Select team).Single.Players Where String.Format("{0}, {1}", player.LastName, player.FirstName) = EditExistingPlayerComboBox.Text Select player).ElementAt(SameNameIndex(EditExistingPlayerComboBox))
+            Dim selectedPlayer As Player = ChosenPlayer((From team In _manageLeague.Teams Where team.Name = _manageTeam Select team).Single.Players, EditExistingPlayerComboBox)
             'If user does not specify a number, default number is loaded. This allows user to avoid having to enter 100 to specify a change
             If selectedPlayer.Number = "100" Then
                 ' This is the inverse of the "100" default on save. A stored "100" shows as a
