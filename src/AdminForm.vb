@@ -278,7 +278,7 @@ Public Class AdminForm
                 Try
                     LogFileTextBox.Text = .FileName
                     Using fs As New IO.FileStream(.FileName, IO.FileMode.Open)
-                        Dim bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter
+                        Dim bf As New Runtime.Serialization.Formatters.Binary.BinaryFormatter With {.Binder = New DataFileBinder}
                         _selectedLog = bf.Deserialize(fs)
                     End Using
 
@@ -305,6 +305,7 @@ Public Class AdminForm
     End Sub
 
     Private Sub LogFileConvertButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LogFileConvertButton.Click
+        If _selectedLog Is Nothing Then Exit Sub
         Using textWriter As New IO.StreamWriter(LogFileTextBox.Text & ".txt")
             For Each log In _selectedLog
                 textWriter.WriteLine(String.Format("[{0}] {1} - {2}", log.TimeOfDay, log.Code, Trim(log.Message)))

@@ -173,7 +173,7 @@ Module LoadModule
         Dim file As New FileStream(filePath, FileMode.Open)
         Try
             'Create a new binary formatter instance
-            Dim bf As New BinaryFormatter
+            Dim bf As New BinaryFormatter With {.Binder = New DataFileBinder}
             Dim returnMatch As Match = CType(bf.Deserialize(file), Match)
             file.Close()
 
@@ -193,7 +193,7 @@ Module LoadModule
         Dim file As New FileStream(Path.Combine(globalSettings.LeagueFileDirectory, leagueName & My.Resources.DataFileExtension), FileMode.Open)
         Try
             'Create a new binary formatter instance
-            Dim bf As New BinaryFormatter
+            Dim bf As New BinaryFormatter With {.Binder = New DataFileBinder}
             Dim returnLeague As League = CType(bf.Deserialize(file), League)
             file.Close()
 

@@ -84,11 +84,11 @@ Public Class MatchListForm
                         .Text = season.Year
                         .Name = season.Year
 
-                        'Data controls
-                        _matchListViews.Add(TemplateListView())
-                        .Controls.Add(_matchListViews(_matchListViews.Count - 1))
+                        'Data controls, at the season's place so that tab, list view and season share one index
+                        _matchListViews.Insert(_seasonList.IndexOf(season), TemplateListView())
+                        .Controls.Add(_matchListViews(_seasonList.IndexOf(season)))
 
-                        MatchTabControl.TabPages.Add(newTabPage)
+                        MatchTabControl.TabPages.Insert(_seasonList.IndexOf(season), newTabPage)
                     End With
                 Catch ex As Exception
                     MessageBox.Show("Error: Unable to create tab - " & season.Year & "." & ControlChars.NewLine & ex.Message & ControlChars.NewLine & _seasonList.Count & "/" & _matchListViews.Count)

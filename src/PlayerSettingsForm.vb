@@ -421,7 +421,7 @@ Public Class PlayerSettingsForm
                     'read in state
                     Dim psList As List(Of MatchPlayerSettings)
                     Using f As New FileStream(.FileName, FileMode.Open)
-                        Dim b As New BinaryFormatter
+                        Dim b As New BinaryFormatter With {.Binder = New DataFileBinder}
                         psList = CType(b.Deserialize(f), List(Of MatchPlayerSettings))
                     End Using
                     'update settings

@@ -307,7 +307,7 @@ Partial Public Class MatchForm
             ' line.
             If IO.File.Exists(IO.Path.Combine(GlobalSettings.MatchFileDirectory, "Backup" & My.Resources.MatchFileExtension)) Then IO.File.Delete(IO.Path.Combine(GlobalSettings.MatchFileDirectory, "Backup" & My.Resources.MatchFileExtension))
         Catch ex As Exception
-
+            MessageBox.Show(String.Format("Error: Unable to save the match.{0}{1}", vbCrLf, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
         End Try
     End Sub
 

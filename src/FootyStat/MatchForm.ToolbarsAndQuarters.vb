@@ -465,6 +465,7 @@ Partial Public Class MatchForm
                 End If
             Catch ex As Exception
                 LogModule.LogMessage(LogMessageType.Error, ex.Message)
+                MessageBox.Show(String.Format("Error: Unable to save the match.{0}{1}", vbCrLf, ex.Message), My.Resources.MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
             End Try
 
             Try

@@ -220,7 +220,7 @@ Partial Public Class SettingsForm
 
                 'Get the file and populate the FootyStat settings object
                 Using fs As New FileStream(fd.FileName, FileMode.Open)
-                    formatBuild = New BinaryFormatter()
+                    formatBuild = New BinaryFormatter() With {.Binder = New DataFileBinder}
                     FootyStatSettings = formatBuild.Deserialize(fs)
                 End Using
 

@@ -61,6 +61,7 @@ Partial Public Class MatchForm
 			File.Delete(Path.Combine(GlobalSettings.MatchFileDirectory, "Backup" & MatchFileExtension))
 		Catch ex As Exception
 			LogMessage(90, ex.Message)
+			MessageBox.Show(String.Format("Error: Unable to save the match.{0}{1}", vbCrLf, ex.Message), MessageBoxCaption, MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
 		End Try
 
 		Try

@@ -22,6 +22,9 @@ Module NetworkClientModule
 
     Private _serverStream As NetworkStream
 
+    ' Reads the server's messages, one a line; what it reads ahead stays in it for the next message
+    Private _serverReader As StreamReader
+
     Private _accessLock As New Object
 
 #End Region
@@ -120,7 +123,7 @@ Module NetworkClientModule
         If _serverStream.CanWrite = True And _serverStream.CanRead = True Then
             Try
                 'retrieve the latest match data from the server
-                Dim binaryFormat As New BinaryFormatter
+                Dim binaryFormat As New BinaryFormatter With {.Binder = New DataFileBinder}
                 GlobalMatch = CType(binaryFormat.Deserialize(_serverStream), FTLibrary.Match)
                 _serverStream.Flush()
             Catch ex As Exception
@@ -134,10 +137,9 @@ Module NetworkClientModule
 
             Try
                 _serverStream = _clientSocket.GetStream
-                Dim buffer(10024) As Byte
-                _serverStream.Read(buffer, 0, buffer.Length)
+                _serverReader = New StreamReader(_serverStream, ASCIIEncoding.ASCII)
                 _serverStream.Flush()
-                MyNetworkID = CInt(ASCIIEncoding.ASCII.GetString(buffer))
+                MyNetworkID = CInt(_serverReader.ReadLine())
             Catch ex As Exception
                 LogMessage(283, ex.Message)
 
@@ -246,11 +248,10 @@ Module NetworkClientModule
                     End If
                 End SyncLock
                 _serverStream = _clientSocket.GetStream
-                Dim buffer(10024) As Byte
-                _serverStream.Read(buffer, 0, buffer.Length)
                 _serverStream.Flush()
                 Dim networkMessage As String
-                networkMessage = ASCIIEncoding.ASCII.GetString(buffer)
+                networkMessage = _serverReader.ReadLine()
+                If networkMessage Is Nothing Then Throw New IOException("The server closed the connection.")
 
                 Select Case MyNetworkType
                     Case NetworkType.Server
@@ -282,7 +283,7 @@ Module NetworkClientModule
     Public Sub ClientSendMessage(ByVal message As Long)
         Try
             'send a message to the server.
-            Dim buffer As Byte() = ASCIIEncoding.ASCII.GetBytes(CStr(message))
+            Dim buffer As Byte() = ASCIIEncoding.ASCII.GetBytes(CStr(message) & vbLf)
             _serverStream.Write(buffer, 0, buffer.Length)
             _serverStream.Flush()
 

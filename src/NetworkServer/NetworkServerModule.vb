@@ -57,6 +57,13 @@ Module NetworkServerModule
 
     Private _clientList As New List(Of Client)
 
+    ' A copy of the client list for the client threads to walk, as a client may connect meanwhile
+    Private Function Clients() As List(Of Client)
+        SyncLock _accessLock
+            Return New List(Of Client)(_clientList)
+        End SyncLock
+    End Function
+
     Public Sub ClearClients()
         ' Clear the client table
         Try
@@ -75,7 +82,7 @@ Module NetworkServerModule
     Public Sub DisconnectClient(ByVal clientID As Integer)
         ' Find the client in the client list
         Try
-            For Each activeClient As Client In _clientList
+            For Each activeClient As Client In Clients()
                 If activeClient.ID = clientID Then
                     ' End the client's thread
                     activeClient.EndThread = True
@@ -207,8 +214,10 @@ Module NetworkServerModule
                 serverSocket = _serverSocket.AcceptTcpClient()
                 _nextClientID += 1
 
-                ' Add client to client lists
-                _clientTable(_nextClientID) = serverSocket
+                ' Add client to client lists, while no client thread copies them
+                SyncLock _accessLock
+                    _clientTable(_nextClientID) = serverSocket
+                End SyncLock
 
                 ' Send the global match details to the client
                 Try
@@ -221,7 +230,7 @@ Module NetworkServerModule
                 ' Send the client's ID number
                 Try
                     Dim sentBuffer() As Byte
-                    sentBuffer = Encoding.ASCII.GetBytes(CStr(_nextClientID))
+                    sentBuffer = Encoding.ASCII.GetBytes(CStr(_nextClientID) & vbLf)
                     Dim clientStream As NetworkStream = serverSocket.GetStream
                     clientStream.Write(sentBuffer, 0, sentBuffer.Length)
                     clientStream.Flush()
@@ -232,7 +241,9 @@ Module NetworkServerModule
                 ' Start a thread to attend to the client
                 Try
                     Dim newClient As New Client
-                    _clientList.Add(newClient)
+                    SyncLock _accessLock
+                        _clientList.Add(newClient)
+                    End SyncLock
                     newClient.StartClient(serverSocket, _nextClientID, _clientTable)
                 Catch ex As Exception
                     LogModule.LogMessage(LogMessageType.NewClientClass, ex.Message)
@@ -260,7 +271,7 @@ Module NetworkServerModule
         ' Message to respond to when 1 (this server) is the recipient
         Select Case CInt(receivedMessage.ToString.Substring(3, 3))
             Case Global.LanmeRel.NetworkMessage.InitialiseClient
-                For Each activeClient As Client In _clientList
+                For Each activeClient As Client In Clients()
                     If activeClient.ID = CInt(receivedMessage.ToString.Substring(0, 3)) - 100 Then
                         ' Set the client type
                         activeClient.Type = CInt(receivedMessage.ToString.Substring(6, 1))
@@ -291,7 +302,11 @@ Module NetworkServerModule
     Public Sub BroadcastMessage(ByVal receivedMessage As Long)
         ' Handle a message sent to the server that should be broadcast to clients
         ' Declare a dictionary enumerator object
-        Dim clientEnumerator As IDictionaryEnumerator = _clientTable.GetEnumerator
+        ' Walk a copy, as a client may connect meanwhile
+        Dim clientEnumerator As IDictionaryEnumerator
+        SyncLock _accessLock
+            clientEnumerator = New Hashtable(_clientTable).GetEnumerator
+        End SyncLock
         Dim currentClient As DictionaryEntry
         Dim sentBuffer() As Byte
         Dim ReceivingClient As TcpClient
@@ -307,7 +322,7 @@ Module NetworkServerModule
                 Try
                     ReceivingClient = CType(currentClient.Value, TcpClient)
                     sendingStream = ReceivingClient.GetStream
-                    sentBuffer = Encoding.ASCII.GetBytes(CStr(CLng(Format(MyNetworkID, "100") & CLng(receivedMessage.ToString.Substring(3, receivedMessage.ToString.Length - 3)))))
+                    sentBuffer = Encoding.ASCII.GetBytes(CStr(CLng(Format(MyNetworkID, "100") & CLng(receivedMessage.ToString.Substring(3, receivedMessage.ToString.Length - 3)))) & vbLf)
                     sendingStream.Write(sentBuffer, 0, sentBuffer.Length)
                     sendingStream.Flush()
                 Catch ex As InvalidOperationException
@@ -327,7 +342,7 @@ Module NetworkServerModule
         ' Return the client's type
         Dim clientType As Integer
 
-        For Each activeClient As Client In _clientList
+        For Each activeClient As Client In Clients()
             If activeClient.ID = clientID Then
                 clientType = activeClient.Type
                 Exit For
@@ -338,7 +353,7 @@ Module NetworkServerModule
 
     Private Sub SetClientDisconnected(ByVal clientID As Integer)
         ' Set the client disconnected flag
-        For Each activeClient As Client In _clientList
+        For Each activeClient As Client In Clients()
             If activeClient.ID = clientID Then
                 activeClient.Disconnected = True
                 Exit For
@@ -348,7 +363,7 @@ Module NetworkServerModule
 
     Private Function IsClientDisconnected(ByVal clientID As Integer) As Boolean
         ' Return the client's disconnected flag
-        For Each activeClient As Client In _clientList
+        For Each activeClient As Client In Clients()
             If activeClient.ID = clientID Then
                 Return activeClient.Disconnected
             End If
@@ -366,6 +381,8 @@ Module NetworkServerModule
         Private _clientID As Integer
         Private _clientType As Integer
         Private _clientList As Hashtable
+        ' Reads the client's messages, one a line; what it reads ahead stays in it for the next message
+        Private _clientReader As StreamReader
 
         Public Property EndThread As Boolean
             Get
@@ -417,6 +434,7 @@ Module NetworkServerModule
                 _clientSocket = clientSocket
                 _clientID = clientID
                 _clientList = clientList
+                _clientReader = New StreamReader(clientSocket.GetStream, Encoding.ASCII)
 
                 ' Start a new thread to handle the client
                 Dim newThread As New Thread(AddressOf HandleMessage)
@@ -432,21 +450,16 @@ Module NetworkServerModule
             ' Listen for the message
             ' Read the message from the client into the read() object
             While Not _endThread
-                Dim receivedBuffer() As Byte                 ' Buffer for storing incoming data
                 Dim receivedMessage As String                ' Store message received
-                Dim activeStream As NetworkStream
 
                 Try
                     ' Only read the message if the break variable is set to false
                     If _endThread Then
                         Exit While
                     End If
-                    activeStream = _clientSocket.GetStream
-                    receivedBuffer = New Byte(10024) {}
-                    ' Read from the stream (read(receivedBuffer,offset,length))
-                    activeStream.Read(receivedBuffer, 0, receivedBuffer.Length)
-                    ' Convert the message into human readable form using the encoding object
-                    receivedMessage = Encoding.ASCII.GetString(receivedBuffer)
+                    ' Read the next message; Nothing once the client has closed the connection
+                    receivedMessage = _clientReader.ReadLine()
+                    If receivedMessage Is Nothing Then Throw New IOException("The client closed the connection.")
 
                     ' Only accept messages that carry the ID assigned to this connection
                     If CInt(receivedMessage.Substring(0, 3)) - 100 <> _clientID Then

@@ -160,7 +160,13 @@ Public Class FootyEditJobTests
         Assert.Equal({"Goal"}, GlobalMatch.Quarter(1).DataTags.Select(Function(t) t.Name))
         Assert.Equal(1, form.DataTagListView.Items.Count)
 
+        ' A save that fails at quarter end is reported (a folder stands where the match file goes).
+        Dim matchFile As String = Path.Combine(GlobalSettings.MatchFileDirectory, GlobalMatch.Year(), GlobalMatch.Title & Global.LanmeRel.My.Resources.MatchFileExtension)
+        IO.File.Delete(matchFile)
+        Directory.CreateDirectory(matchFile)
         Click(form, "DataTagStartQuarterButton")
+        Assert.Contains(Answered, Function(text) text.Contains("Error: Unable to save the match."))
+        Directory.Delete(matchFile)
         Assert.False(GlobalMatch.InProgress)
         Assert.Equal("QUARTER TIME", Member(Of ToolStripLabel)(form, "DataTagCurrentTimeLabel").Text)
         Assert.Equal("Start Quarter", Member(Of ToolStripButton)(form, "DataTagStartQuarterButton").Text)

@@ -238,15 +238,18 @@ Public Class MatchListJobTests
 
     <Fact>
     Public Sub ImportByButtonMenuAndDropAddsEachMatchOnce()
-        Dim first As String = Path.Combine(_folder, "first.lrm"), second As String = Path.Combine(_folder, "second.lrm")
+        Dim first As String = Path.Combine(_folder, "first.lrm"), second As String = Path.Combine(_folder, "second.lrm"), third As String = Path.Combine(_folder, "third.lrm")
         IO.File.Move(CreateMatchAndReturn("6"), first)
         IO.File.Move(CreateMatchAndReturn("7", "Geelong", Now.AddYears(-1)), second)
+        IO.File.Move(CreateMatchAndReturn("8", "Sydney", Now.AddYears(-2)), third)
         Forms.MatchListForm.Close()
         Forms.MatchListForm.Show()
         Assert.Empty(Rows())
 
-        AnswerFile(first)
+        AnswerFile(first, third)
         Member(Of Object)(Forms.MatchListForm, "ImportButton").PerformClick()
+        Member(Of Object)(Forms.MatchListForm, "ImportButton").PerformClick()
+        ' The year dropped next gets its tab between the two, beside its season.
         Handle(Forms.MatchListForm, "MatchListView_DragDrop", {Nothing, New DragEventArgs(New DataObject(DataFormats.FileDrop, {second}), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
         AnswerFile(first)
         Member(Of Object)(Forms.MatchListForm, "ImportMatchMenuItem").PerformClick()
@@ -256,6 +259,9 @@ Public Class MatchListJobTests
         Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedIndex = 1
         Assert.Equal((Now.Year - 1).ToString, Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedTab.Text)
         Assert.Equal({"7 Geelong vs. Carlton"}, Rows())
+        Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedIndex = 2
+        Assert.Equal((Now.Year - 2).ToString, Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedTab.Text)
+        Assert.Equal({"8 Sydney vs. Carlton"}, Rows())
         Assert.Contains(Answered, Function(a) a.EndsWith("Match already exists in the list."))
         Assert.DoesNotContain(Answered, Function(a) a.Contains("Error"))
     End Sub
@@ -525,6 +531,8 @@ Public Class MatchListJobTests
         Member(Of Object)(form, "CreateTeamIDTextBox").Text = "2000"
         Member(Of Object)(form, "CreateTeamButton").PerformClick()
         Member(Of Object)(form, "MainTabControl").SelectedTab = Member(Of Object)(form, "LogViewerTabPage")
+        ' Convert before any log is open does nothing.
+        Member(Of Object)(form, "LogFileConvertButton").PerformClick()
         AnswerFile(Path.Combine(DataFileDirectory, "Logs", Format(Now, "yyyyMMdd") & "_" & Environment.MachineName & ".dat"))
         Member(Of Object)(form, "LogFileButton").PerformClick()
         Member(Of Object)(form, "LogListView").Items(0).Selected = True

@@ -321,6 +321,7 @@ Public Class NetworkJobTests
     End Function
 
     Private Shared Sub Send(stream As NetworkStream, message As String)
+        message &= vbLf
         stream.Write(Encoding.ASCII.GetBytes(message), 0, message.Length)
         Pump(300)
     End Sub
@@ -346,18 +347,18 @@ Public Class NetworkJobTests
         ' [100 + sender][type][data]; 2xx goes to every client but its sender: the Interchange
         ' client starts the quarter, and the others get it as sent by the server (0).
         Send(interchange, $"{_senders(interchange)}201")
-        Assert.Equal({"100201", "", "100201"}, {Received(footyStat), Received(interchange), Received(other)})
+        Assert.Equal({"100201" & vbLf, "", "100201" & vbLf}, {Received(footyStat), Received(interchange), Received(other)})
         Assert.Equal(1, GlobalMatch.CurrentQuarter)
 
         ' 3xx goes to FootyStat clients only: the server selects the forward zone (303).
         Press(form, "ZoneForwardButton")
         Pump(300)
-        Assert.Equal({"1003033", "", "1003033"}, {Received(footyStat), Received(interchange), Received(other)})
+        Assert.Equal({"1003033" & vbLf, "", "1003033" & vbLf}, {Received(footyStat), Received(interchange), Received(other)})
 
         ' A client's stat (301: Home, player 03, stat 00) reaches the other FootyStat client, not its
         ' sender, and the server's form records it.
         Send(footyStat, $"{_senders(footyStat)}30110300")
-        Assert.Equal({"", "", "10030110300"}, {Received(footyStat), Received(interchange), Received(other)})
+        Assert.Equal({"", "", "10030110300" & vbLf}, {Received(footyStat), Received(interchange), Received(other)})
         Dim stat = GlobalMatch.Quarter(1).Stats.Single()
         Assert.Equal($"{GlobalMatch.StatCollection(0).Name},Home,3", $"{stat.Name},{stat.Team},{stat.Player}")
 
@@ -365,6 +366,11 @@ Public Class NetworkJobTests
         Send(footyStat, $"{_senders(other)}30110300")
         Assert.Equal({"", "", ""}, {Received(footyStat), Received(interchange), Received(other)})
         Assert.Single(GlobalMatch.Quarter(1).Stats)
+
+        ' Two messages in one write are two stats, each relayed on a line of its own.
+        Send(footyStat, $"{_senders(footyStat)}30110300{vbLf}{_senders(footyStat)}30110300")
+        Assert.Equal({"", "", $"10030110300{vbLf}10030110300{vbLf}"}, {Received(footyStat), Received(interchange), Received(other)})
+        Assert.Equal(3, GlobalMatch.Quarter(1).Stats.Count)
     End Sub
 
 End Class
