@@ -19,10 +19,14 @@ Public Class InterchangeEventJobTests
         Pump(100)
     End Sub
 
-    ''' <summary>Lets the match clock run until the quarter reaches the given second.</summary>
+    ''' <summary>
+    ''' Lets the match clock run until the quarter reaches the given second, and for one tick at
+    ''' least, so that what the tick shows follows the steps before (a slow step may outlast a second).
+    ''' </summary>
     Private Shared Sub WaitForClock(seconds As Integer)
         Dim until As Date = Now.AddSeconds(seconds + 5)
-        Do While GlobalMatch.CurrentTime < seconds And Now < until
+        Dim before As Integer = GlobalMatch.CurrentTime
+        Do While (GlobalMatch.CurrentTime < seconds Or GlobalMatch.CurrentTime = before) And Now < until
             Pump(20)
         Loop
     End Sub
