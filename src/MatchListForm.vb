@@ -85,10 +85,11 @@ Public Class MatchListForm
                         .Name = season.Year
 
                         'Data controls, at the season's place so that tab, list view and season share one index
-                        _matchListViews.Insert(_seasonList.IndexOf(season), TemplateListView())
-                        .Controls.Add(_matchListViews(_seasonList.IndexOf(season)))
+                        Dim index As Integer = _seasonList.IndexOf(season)
+                        _matchListViews.Insert(index, TemplateListView())
+                        .Controls.Add(_matchListViews(index))
 
-                        MatchTabControl.TabPages.Insert(_seasonList.IndexOf(season), newTabPage)
+                        MatchTabControl.TabPages.Insert(index, newTabPage)
                     End With
                 Catch ex As Exception
                     MessageBox.Show("Error: Unable to create tab - " & season.Year & "." & ControlChars.NewLine & ex.Message & ControlChars.NewLine & _seasonList.Count & "/" & _matchListViews.Count)
