@@ -115,6 +115,13 @@ Public Class NetworkJobTests
                                            End Sub))
         Assert.Equal(DialogResult.OK, server.ShowDialog())
         Handle(form, "StartServer", New Object() {})
+        ' The server listens on a thread of its own: wait until it does.
+        Dim listener = GetType(NetworkServer.NetworkServerModule).GetField("_serverSocket", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
+        Dim until As Date = Now.AddSeconds(5)
+        Do Until If(CType(listener.GetValue(Nothing), TcpListener)?.Server.IsBound, False) OrElse Now > until
+            Pump(10)
+        Loop
+        Pump(50)
     End Sub
 
     ''' <summary>The other copy connects through its client module and opens the match in the product.</summary>
