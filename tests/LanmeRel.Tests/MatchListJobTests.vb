@@ -95,13 +95,6 @@ Public Class MatchListJobTests
         Return False
     End Function
 
-    Private Shared Sub PumpUntil(condition As Func(Of Boolean))
-        Dim until As Date = Now.AddSeconds(15)
-        Do
-            Pump(50)
-        Loop Until condition() Or Now > until
-    End Sub
-
     ''' <summary>The list of the Match List's selected year tab.</summary>
     Private Shared Function MatchList() As ListView
         Return Member(Of Object)(Forms.MatchListForm, "MatchTabControl").SelectedTab.Controls(0)

@@ -117,10 +117,7 @@ Public Class NetworkJobTests
         Handle(form, "StartServer", New Object() {})
         ' The server listens on a thread of its own: wait until it does.
         Dim listener = GetType(NetworkServer.NetworkServerModule).GetField("_serverSocket", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic)
-        Dim until As Date = Now.AddSeconds(5)
-        Do Until If(CType(listener.GetValue(Nothing), TcpListener)?.Server.IsBound, False) OrElse Now > until
-            Pump(10)
-        Loop
+        PumpUntil(Function() If(CType(listener.GetValue(Nothing), TcpListener)?.Server.IsBound, False))
         Pump(50)
     End Sub
 

@@ -87,6 +87,13 @@ Public MustInherit Class ProgramTest
         Loop While Now < until
     End Sub
 
+    Protected Shared Sub PumpUntil(condition As Func(Of Boolean))
+        Dim until As Date = Now.AddSeconds(15)
+        Do
+            Pump(50)
+        Loop Until condition() Or Now > until
+    End Sub
+
     Protected Const Members As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic
 
     ''' <summary>A field or property of an object (a form's control or menu item by its name in the designer).</summary>
